@@ -1,0 +1,49 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MnuPrintSetSaleRtn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetPO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetPDC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetCrPurc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetCshPurc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetPurcRtn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuHPrintSetSO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetSDC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetQT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetCshSale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetCrsale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuHPrintSetSaleRtn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCompanyInfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAcRptSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSMSApiSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptSalePurcChart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUserMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuReminder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptDayEnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGroupMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptPriceList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLblUser As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MnuPurcReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSaleReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuPurcReturnRpt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSaleReturnRpt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAssetMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAssetTypeMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBOM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuProduction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuProductionRpt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuYearEnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBackup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEWM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuTerms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuOutstanding As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuReOrderLevelStock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuPettyCash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptPettyCash As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuFixTaxesSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUserLog As System.Windows.Forms.ToolStripMenuItem
+End Class

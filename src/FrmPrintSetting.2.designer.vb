@@ -1,0 +1,4 @@
+Partial Class FrmPrintSetting
+    Inherits System.Windows.Forms.Form
+
+End Class

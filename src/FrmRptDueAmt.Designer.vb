@@ -1,0 +1,120 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmRptDueAmt
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle7 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.BtnShow = New System.Windows.Forms.Button()
+        Me.DTPDate1 = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.DGV1 = New System.Windows.Forms.DataGridView()
+        Me.BtnPrint = New System.Windows.Forms.Button()
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'BtnShow
+        '
+        Me.BtnShow.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnShow.Location = New System.Drawing.Point(234, 3)
+        Me.BtnShow.Name = "BtnShow"
+        Me.BtnShow.Size = New System.Drawing.Size(85, 27)
+        Me.BtnShow.TabIndex = 1
+        Me.BtnShow.Text = "&SHOW"
+        Me.BtnShow.UseVisualStyleBackColor = True
+        '
+        'DTPDate1
+        '
+        Me.DTPDate1.CustomFormat = "dd/MM/yyyy"
+        Me.DTPDate1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DTPDate1.Location = New System.Drawing.Point(99, 6)
+        Me.DTPDate1.Name = "DTPDate1"
+        Me.DTPDate1.Size = New System.Drawing.Size(106, 20)
+        Me.DTPDate1.TabIndex = 0
+        Me.DTPDate1.Value = New Date(2013, 5, 11, 0, 0, 0, 0)
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(19, 10)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(30, 13)
+        Me.Label2.TabIndex = 110
+        Me.Label2.Text = "Date"
+        '
+        'DGV1
+        '
+        Me.DGV1.AllowUserToAddRows = False
+        Me.DGV1.AllowUserToDeleteRows = False
+        DataGridViewCellStyle7.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.DGV1.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle7
+        Me.DGV1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.DGV1.BackgroundColor = System.Drawing.Color.White
+        Me.DGV1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DGV1.GridColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.DGV1.Location = New System.Drawing.Point(-1, 47)
+        Me.DGV1.MultiSelect = False
+        Me.DGV1.Name = "DGV1"
+        Me.DGV1.ReadOnly = True
+        Me.DGV1.RowHeadersVisible = False
+        Me.DGV1.Size = New System.Drawing.Size(870, 515)
+        Me.DGV1.TabIndex = 3
+        '
+        'BtnPrint
+        '
+        Me.BtnPrint.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnPrint.Location = New System.Drawing.Point(325, 3)
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.Size = New System.Drawing.Size(85, 27)
+        Me.BtnPrint.TabIndex = 2
+        Me.BtnPrint.Text = "&PRINT"
+        Me.BtnPrint.UseVisualStyleBackColor = True
+        '
+        'FrmRptDueAmt
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(871, 562)
+        Me.Controls.Add(Me.BtnPrint)
+        Me.Controls.Add(Me.BtnShow)
+        Me.Controls.Add(Me.DTPDate1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.DGV1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FrmRptDueAmt"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Due Report."
+        CType(Me.DGV1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents BtnShow As System.Windows.Forms.Button
+    Friend WithEvents DTPDate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DGV1 As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+End Class

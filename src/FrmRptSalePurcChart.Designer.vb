@@ -1,0 +1,70 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmRptSalePurcChart
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.BtnShow = New System.Windows.Forms.Button
+        Me.CRV1 = New CrystalDecisions.Windows.Forms.CrystalReportViewer
+        Me.SuspendLayout()
+        '
+        'BtnShow
+        '
+        Me.BtnShow.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BtnShow.Location = New System.Drawing.Point(396, 12)
+        Me.BtnShow.Name = "BtnShow"
+        Me.BtnShow.Size = New System.Drawing.Size(180, 27)
+        Me.BtnShow.TabIndex = 4
+        Me.BtnShow.Text = "&SHOW"
+        Me.BtnShow.UseVisualStyleBackColor = True
+        '
+        'CRV1
+        '
+        Me.CRV1.ActiveViewIndex = -1
+        Me.CRV1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CRV1.Location = New System.Drawing.Point(0, 55)
+        Me.CRV1.Name = "CRV1"
+        Me.CRV1.SelectionFormula = ""
+        Me.CRV1.Size = New System.Drawing.Size(900, 476)
+        Me.CRV1.TabIndex = 5
+        Me.CRV1.ViewTimeSelectionFormula = ""
+        '
+        'FrmRptSalePurcChart
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(900, 532)
+        Me.Controls.Add(Me.CRV1)
+        Me.Controls.Add(Me.BtnShow)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FrmRptSalePurcChart"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Sale / Purchase Report"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents BtnShow As System.Windows.Forms.Button
+    Friend WithEvents CRV1 As CrystalDecisions.Windows.Forms.CrystalReportViewer
+End Class

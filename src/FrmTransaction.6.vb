@@ -1,0 +1,441 @@
+Imports HPLib
+
+Partial Public Class FrmTransaction
+    Inherits System.Windows.Forms.Form
+
+    Private Sub BtnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdd.Click
+        'FOR ADD
+        If TxtITemID.Text = "" Then
+            MsgBox("Select Item", MsgBoxStyle.Critical, Me.Text)
+            TxtITemID.Focus()
+            Exit Sub
+        End If
+
+        ' Val returns 0 for empty or non-numeric text, so blank, zero, negative and unreadable
+        ' quantities are all refused here.
+        If Val(TxtQty.Text) < 0.01 Then
+            MsgBox("Enter Quantity", MsgBoxStyle.Critical, Me.Text)
+            TxtQty.Focus()
+            Exit Sub
+        End If
+        Dim Netamt As Double
+        Dim Taxamt As Double
+        Dim DisPer As Double
+        Dim nAmount As Double
+        Dim Stock As Double
+        Dim Qty As Double
+        If ChkInclusiveGST.Checked = True Then
+            'Function for calculate tax inclusive and exclusive
+            If Val(TxtDisPer.Text) > 0 Then
+                DisPer = Val(TxtDisPer.Text)
+            Else
+                DisPer = 0
+            End If
+            Qty = Val(TxtQty.Text)
+            Dim TotalInclusiveAmount As Double = Val(TxtRate.Text) * Val(TxtQty.Text)
+            ' Prices here already include tax, so the tax is taken back out using VAT% plus Exp%
+            ' as the combined rate; IGST% is not part of this split. For example, rate 118, qty 1,
+            ' VAT 9 and Exp 9 gives 100 / 118 * 118 = 100 before tax.
+            Dim InclusiveAmount As Double = 100 / (100 + Val(TxtExpPer.Text) + Val(TxtVATPer.Text)) * TotalInclusiveAmount
+            ' The tax portion is split evenly between the VAT and Exp fields whatever their
+            ' separate percentages are. In the example above, 18 splits into 9 and 9.
+            Dim OtherAmount1 As Double = (TotalInclusiveAmount - InclusiveAmount) / 2
+            Dim OtherAmnouta1 As Double = (TotalInclusiveAmount - InclusiveAmount) / 2
+            Dim NewRate As Double = (Val(100 / (100 - DisPer) * InclusiveAmount)) / Qty
+            TxtRate.Text = Format(NewRate, "0.00")
+            TxtAmount.Text = Format(InclusiveAmount, "0.00")
+            TxtVAT.Text = Format(OtherAmount1, "0.00")
+            TxtExp.Text = Format(OtherAmnouta1, "0.00")
+
+            If Val(TxtDisPer.Text) > 0 Then
+                nAmount = Val(Val(TxtRate.Text) * Val(TxtQty.Text)) - Val(TxtAmount.Text)
+                TxtDiscount.Text = Format(nAmount, "0.00")
+            Else
+                TxtDiscount.Text = Format(0, "0.00")
+            End If
+            ' The gross amount including tax is kept as the line total without formatting.
+            TxtTotal.Text = (TotalInclusiveAmount)
+        End If
+
+        'Check Update Stock
+        Update_Stock = CheckUpdateStock()
+        If Update_Stock = True Then
+            If Trim(TxtRwNo.Text) = "" Then
+                If StockUpdateFor = "O" Then
+                    ' Outward stock is checked only when adding a new row, against the total over
+                    ' all batches of this item in the chosen godown. Quotes in the godown name are
+                    ' doubled to keep the SQL literal intact.
+                    Dim QrySalesStock As String = "Select sum(Qty) from SysBatchWiseStock where Item_ID=" & Val(TxtITemID.Text) & " and Godown='" & Replace(CmbGodown.Text, "'", "''") & "'"
+                    Dim SalesStock As Double = Val(DBHandel.ViewSingleRecord(QrySalesStock))
+                    If Val(TxtQty.Text) > SalesStock Then MsgBox("Stock Not Available!", MsgBoxStyle.Critical, Me.Text) : Exit Sub
+                End If
+            End If
+        End If
+
+        'check date validation
+        If TxtExpDate.Text <> "  /  /" Then
+            Dim YearMon As String = Strings.Left(TxtExpDate.Text, 5)
+            Dim Mon As Integer = Val(Strings.Left(YearMon, 2))
+            Dim Year As Integer = Val(Strings.Right(YearMon, 2))
+            Dim Day As Integer = Val(Strings.Right(TxtExpDate.Text, 4))
+            Dim D As Date
+            ' Any typed value that cannot be built into a Date is reported, and focus is kept on
+            ' the date field.
+            Try
+                D = New Date(Day, Year, Mon)
+            Catch ex As Exception
+                MsgBox("Invalid Expiry Date", MsgBoxStyle.Critical, Me.Text)
+                TxtExpDate.Focus()
+                Exit Sub
+            End Try
+        End If
+
+        If ReadByBarcode = True Then
+            ReadByBarcode = False
+            Dim nIndex As Integer = -1
+            For i As Integer = 0 To DGV1.Rows.Count - 1
+                If DGV1.Rows(i).Cells.Item(1).Value.ToString = TxtITemID.Text Then
+                    nIndex = i
+                End If
+            Next
+
+            If nIndex > -1 Then
+                With DGV1
+                    ' These cell indexes must stay in step with the ones written below, column for
+                    ' column.
+                    TxtITemID.Text = .CurrentRow.Cells(1).Value.ToString
+                    TxtItemCode.Text = .CurrentRow.Cells(2).Value.ToString
+                    TxtBrandName.Text = .CurrentRow.Cells(3).Value.ToString
+                    TxtItemName.Text = .CurrentRow.Cells(4).Value.ToString
+                    TxtItemDesc.Text = .CurrentRow.Cells(5).Value.ToString
+                    TxtItemType.Text = .CurrentRow.Cells(6).Value.ToString
+                    TxtCompany.Text = .CurrentRow.Cells(7).Value.ToString
+                    TxtPackingSize.Text = .CurrentRow.Cells(8).Value.ToString
+                    TxtColour.Text = .CurrentRow.Cells(9).Value.ToString
+                    TxtItemSize.Text = .CurrentRow.Cells(10).Value.ToString
+                    TxtModel.Text = .CurrentRow.Cells(11).Value.ToString
+                    TxtBatchNo.Text = .CurrentRow.Cells(12).Value.ToString
+                    If .CurrentRow.Cells(13).Value.ToString <> "" Then
+                        TxtExpDate.Text = Format(.CurrentRow.Cells(13).Value, "dd/MM/yyyy")
+                    Else
+                        TxtExpDate.Text = "  /  /"
+                    End If
+                    TxtQty.Text = .CurrentRow.Cells(14).Value.ToString
+                    TxtUnit.Text = .CurrentRow.Cells(15).Value.ToString
+                    TxtRate.Text = .CurrentRow.Cells(16).Value.ToString
+                    TxtMRP.Text = .CurrentRow.Cells(17).Value.ToString
+                    TxtAmount.Text = .CurrentRow.Cells(18).Value.ToString
+                    TxtFreeQty.Text = .CurrentRow.Cells(19).Value.ToString
+                    TxtDisPer.Text = .CurrentRow.Cells(20).Value.ToString
+                    TxtDiscount.Text = .CurrentRow.Cells(21).Value.ToString
+                    TxtVATPer.Text = .CurrentRow.Cells(22).Value.ToString
+                    TxtVAT.Text = .CurrentRow.Cells(23).Value.ToString
+                    TxtExpPer.Text = .CurrentRow.Cells(24).Value.ToString
+                    TxtExp.Text = .CurrentRow.Cells(25).Value.ToString
+                    txtIGSTPer.Text = .CurrentRow.Cells(26).Value.ToString
+                    txtIGST.Text = .CurrentRow.Cells(27).Value.ToString
+                    TxtTotal.Text = .CurrentRow.Cells(28).Value.ToString
+                    TxtUNO.Text = .CurrentRow.Cells(29).Value.ToString
+                    TxtSysBatchNo.Text = .CurrentRow.Cells(30).Value.ToString
+                    TxtRwNo.Text = DGV1.CurrentRow.Index
+                End With
+                TxtQty.Text = Val(TxtQty.Text) + 1
+                TxtTotal.Text = Format(CalculateTotal, "0.00")
+            End If
+        End If
+
+        With DGV1
+            Dim RwIndex As Integer
+            If Trim(TxtRwNo.Text) <> "" Then
+                RwIndex = Val(TxtRwNo.Text)
+                ' The consumed-quantity check applies only when editing an existing row of an
+                ' inward entry that has a system batch number.
+                If Update_Stock = True Then
+                    If StockUpdateFor = "I" Then
+                        If Val(TxtSysBatchNo.Text) > 0 Then
+                            Dim Stck As Double = Val(DBHandel.ViewSingleRecord("Select Qty from SysBatchWiseStock where Item_ID=" & Val(TxtITemID.Text) & " and SysBatchNo=" & Val(TxtSysBatchNo.Text)))
+                            ' On an inward edit, the quantity already taken from this batch is the
+                            ' row's old quantity minus what is left in stock. For example, old qty
+                            ' 10 with 4 left means 6 are gone, so a new qty below 6 is refused.
+                            Dim CanSell As Double = Val(DGV1.Rows.Item(RwIndex).Cells.Item(14).Value.ToString) - Stck
+                            If Val(TxtQty.Text) < CanSell Then MsgBox("You Can not Decrese qty less than " & CanSell & ". Because another qty is sold.", MsgBoxStyle.Critical, Me.Text) : Exit Sub
+                        End If
+                    End If
+                End If
+            Else
+                .Rows.Add()
+                RwIndex = .Rows.Count - 1
+            End If
+
+
+            ' Column 0 holds the 1-based line number. It is rewritten on every save, including
+            ' edits.
+            .Rows(RwIndex).Cells(0).Value = RwIndex + 1
+
+            .Rows(RwIndex).Cells(1).Value = TxtITemID.Text
+            .Rows(RwIndex).Cells(2).Value = TxtItemCode.Text
+            .Rows(RwIndex).Cells(3).Value = TxtBrandName.Text
+            .Rows(RwIndex).Cells(4).Value = TxtItemName.Text
+
+            .Rows(RwIndex).Cells(5).Value = TxtItemDesc.Text
+            .Rows(RwIndex).Cells(6).Value = TxtItemType.Text
+            .Rows(RwIndex).Cells(7).Value = TxtCompany.Text
+            .Rows(RwIndex).Cells(8).Value = TxtPackingSize.Text
+            .Rows(RwIndex).Cells(9).Value = TxtColour.Text
+            .Rows(RwIndex).Cells(10).Value = TxtItemSize.Text
+            .Rows(RwIndex).Cells(11).Value = TxtModel.Text
+            .Rows(RwIndex).Cells(12).Value = TxtBatchNo.Text
+            If TxtExpDate.Text <> "  /  /" Then
+                .Rows(RwIndex).Cells(13).Value = TxtExpDate.Text
+            Else
+                .Rows(RwIndex).Cells(13).Value = ""
+            End If
+
+            .Rows(RwIndex).Cells(14).Value = TxtQty.Text
+            .Rows(RwIndex).Cells(15).Value = TxtUnit.Text
+            .Rows(RwIndex).Cells(16).Value = TxtRate.Text
+            .Rows(RwIndex).Cells(17).Value = TxtMRP.Text
+            .Rows(RwIndex).Cells(18).Value = TxtAmount.Text
+            .Rows(RwIndex).Cells(19).Value = TxtFreeQty.Text
+            .Rows(RwIndex).Cells(20).Value = TxtDisPer.Text
+            .Rows(RwIndex).Cells(21).Value = TxtDiscount.Text
+            .Rows(RwIndex).Cells(22).Value = TxtVATPer.Text
+            .Rows(RwIndex).Cells(23).Value = TxtVAT.Text
+            .Rows(RwIndex).Cells(24).Value = TxtExpPer.Text
+            .Rows(RwIndex).Cells(25).Value = TxtExp.Text
+            .Rows(RwIndex).Cells(26).Value = txtIGSTPer.Text
+            .Rows(RwIndex).Cells(27).Value = txtIGST.Text
+            .Rows(RwIndex).Cells(28).Value = TxtTotal.Text
+            .Rows(RwIndex).Cells(29).Value = TxtUNO.Text
+            .Rows(RwIndex).Cells(30).Value = TxtSysBatchNo.Text
+
+        End With
+        ' This scrolls the grid so that the last row is visible after the add.
+        DGV1.FirstDisplayedCell = DGV1.Item(1, (DGV1.RowCount - 1))
+        TxtTotalAmount.Text = ""
+        TxtNetAmount.Text = ""
+        TxtRwNo.Text = ""
+        TxtPurcRate.Text = ""
+        TxtSysBatchNo.Text = ""
+        ' The total is summed again from every row's column 28 rather than adjusted by the changed
+        ' amount, so edits and new rows are both counted once.
+        For i As Integer = 0 To DGV1.Rows.Count - 1
+            TxtTotalAmount.Text = Format(Val(TxtTotalAmount.Text) + Val(DGV1.Rows(i).Cells(28).Value.ToString), "0.00")
+        Next
+        TxtNetAmount.Text = Format(Val(TxtTotalAmount.Text), "0.00")
+
+        CalculatePer()
+        CalculateGrossAmount()
+        ' Fields are cleared only after the totals are built, because CalculatePer and
+        ' CalculateGrossAmount run before the form is reset.
+        Call DBHandel.ClearForm(TableLayoutPanel2)
+        TxtExpDate.Text = "  /  /"
+        PanelSaleAnalysis.Visible = False
+        PanelStock.Visible = False
+        TxtITemID.Focus()
+    End Sub
+
+    Private Function CalculateTotal() As Double
+        'Function for Get Total
+        Dim Dis As Double
+        Dim Exp As Double
+        Dim Tax As Double
+        Dim Total As Double
+
+        If ChkInclusiveGST.Checked = True Then
+        Else
+        End If
+
+        Total = (Val(TxtQty.Text) * Val(TxtRate.Text))
+        TxtAmount.Text = Format(Total, "0.00")
+
+        If Val(TxtVATPer.Text) > 0 Then
+            ' Taxes are taken on the amount less the discount already in TxtDiscount. The discount
+            ' is recalculated from TxtDisPer only further down, so a new percentage shows in the
+            ' taxes on the next call. For example, qty 2 at 50 with 10 in TxtDiscount and VAT 9%
+            ' gives 9% of 90 = 8.10.
+            Tax = ((Total - Val(TxtDiscount.Text)) * Val(TxtVATPer.Text)) / 100
+            TxtVAT.Text = Format(Tax, "0.00")
+        Else
+            TxtVAT.Text = Format(0, "0.00")
+        End If
+
+        If Val(TxtExpPer.Text) > 0 Then
+            Exp = ((Total - Val(TxtDiscount.Text)) * Val(TxtExpPer.Text)) / 100
+            TxtExp.Text = Format(Exp, "0.00")
+        Else
+            TxtExp.Text = Format(0, "0.00")
+        End If
+
+        If Val(txtIGSTPer.Text) > 0 Then
+            Exp = ((Total - Val(TxtDiscount.Text)) * Val(txtIGSTPer.Text)) / 100
+            txtIGST.Text = Format(Exp, "0.00")
+        Else
+            txtIGST.Text = Format(0, "0.00")
+        End If
+        If Val(TxtDisPer.Text) > 0 Then
+            Dis = Total * Val(TxtDisPer.Text) / 100
+            TxtDiscount.Text = Format(Dis, "0.00")
+        Else
+            TxtDiscount.Text = Format(0, "0.00")
+        End If
+        TxtAmount.Text = Format((Total - (Val(TxtDiscount.Text))), "0.00")
+        Total = Total + Val(TxtVAT.Text) + Val(TxtExp.Text) + Val(txtIGST.Text) - Val(TxtDiscount.Text)
+        Return Total
+
+    End Function
+
+    Private Sub TxtQty_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtRate_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRate.Leave
+
+        TxtTotal.Text = Format(CalculateTotal, "0.00")
+    End Sub
+
+    Private Sub TxtDisPer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDisPer.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtDiscount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtDiscount.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtVATPer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtVATPer.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtVAT_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtVAT.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtExpPer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtExpPer.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtExp_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtExp.Leave
+
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub TxtTotal_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotal.Leave
+        ' Totals under 1 leave the rate unchanged, which also keeps the result from being a
+        ' division by a zero total.
+        If Val(TxtTotal.Text) < 1 Then Exit Sub
+        ' This solves for the rate that gives the typed total. Every part of CalculateTotal grows
+        ' in step with the rate when discount and taxes are given as percentages. For example,
+        ' rate 100 with a computed total of 118 and a typed total of 236 gives rate 200.
+        ' CalculateTotal also rewrites the fields from the old rate first.
+        Dim Rate As Double = (Val(TxtTotal.Text) * Val(TxtRate.Text)) / CalculateTotal()
+        TxtRate.Text = Format(Rate, "0.00")
+        BtnAdd.Focus()
+    End Sub
+
+    Private Sub TxtPer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPer.Leave
+
+        Dim amt As Double
+        If Val(TxtPer.Text) > 0 Then
+            ' The extra amount is rounded to two decimals before it is added to the base. For
+            ' example, base 200 at 5% gives 210.00. A percentage of zero or blank leaves TxtAmt
+            ' unchanged.
+            amt = Format((Val(txttaxAmt.Text)) * Val(TxtPer.Text) / 100, "0.00")
+            TxtAmt.Text = Format(amt + Val(txttaxAmt.Text), "0.00")
+        Else
+        End If
+
+    End Sub
+
+    Private Sub TxtAmt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtAmt.KeyPress
+
+        If e.KeyChar = Chr(13) Then
+            ' Enter with no tax name closes the panel without saving a row. It then moves focus
+            ' on, to BtnTaxAdd for discounts or CmbSalesMan for taxes.
+            If CmbTax.Text = "" Then
+                CmbTax.SelectedIndex = -1
+                CmbOn.SelectedIndex = -1
+                TxtPer.Text = ""
+                TxtAmt.Text = ""
+                PanelTaxes.Visible = False
+                If TaxFor = "DIS" Then
+                    e.Handled = True
+                    BtnTaxAdd.Focus()
+                End If
+                If TaxFor = "TAX" Then
+                    e.Handled = True
+                    CmbSalesMan.Focus()
+                End If
+                Exit Sub
+            End If
+            If CmbOn.Text = "" Then
+                MsgBox("Select Tax On", MsgBoxStyle.Critical, Me.Text)
+                CmbOn.Focus()
+                Exit Sub
+            End If
+            If CmbPM.Text = "" Then
+                MsgBox("Select Plus / Minus", MsgBoxStyle.Critical, Me.Text)
+                TxtPer.Text = ""
+                CmbPM.Focus()
+                Exit Sub
+
+            End If
+
+            Dim RwIndex As Integer = 0
+            ' A row number means an existing row is being edited; with none, a new row is added.
+            If TxtRowNo.Text <> "" Then
+                RwIndex = Val(TxtRowNo.Text)
+            End If
+            If TaxFor = "TAX" Then
+                With DGVTax
+                    If TxtRowNo.Text = "" Then
+                        .Rows.Add()
+                        RwIndex = .Rows.Count - 1
+                    End If
+                    .Rows(RwIndex).Cells(0).Value = CmbTax.Text
+                    .Rows(RwIndex).Cells(1).Value = CmbOn.Text
+                    .Rows(RwIndex).Cells(2).Value = CmbPM.Text
+                    .Rows(RwIndex).Cells(3).Value = Format(Val(txttaxAmt.Text), "0.00")
+                    .Rows(RwIndex).Cells(4).Value = Format(Val(TxtPer.Text), "0.00")
+                    .Rows(RwIndex).Cells(5).Value = Format(Val(TxtAmt.Text), "0.00")
+                    ' Column 6 is never filled from the panel; when it is Nothing it is set to an
+                    ' empty string. This is checked on the last row, not on RwIndex.
+                    If .Rows(.Rows.Count - 1).Cells(6).Value = Nothing Then .Rows(.Rows.Count - 1).Cells(6).Value = ""
+                End With
+            ElseIf TaxFor = "DIS" Then
+                With DGVDis
+                    If TxtRowNo.Text = "" Then
+                        .Rows.Add()
+                        RwIndex = .Rows.Count - 1
+                    End If
+                    .Rows(RwIndex).Cells(0).Value = CmbTax.Text
+                    .Rows(RwIndex).Cells(1).Value = CmbOn.Text
+                    .Rows(RwIndex).Cells(2).Value = CmbPM.Text
+                    .Rows(RwIndex).Cells(3).Value = Format(Val(txttaxAmt.Text), "0.00")
+                    .Rows(RwIndex).Cells(4).Value = Format(Val(TxtPer.Text), "0.00")
+                    .Rows(RwIndex).Cells(5).Value = Format(Val(TxtAmt.Text), "0.00")
+                    If .Rows(.Rows.Count - 1).Cells(6).Value = Nothing Then .Rows(.Rows.Count - 1).Cells(6).Value = ""
+                End With
+
+            End If
+            ' Gross amount is recalculated before the panel is reset, so it sees the row just
+            ' saved.
+            CalculateGrossAmount()
+
+            CmbTax.SelectedIndex = -1
+            CmbOn.SelectedIndex = -1
+            TxtPer.Text = ""
+            TxtAmt.Text = ""
+            PanelTaxes.Visible = False
+
+            If TaxFor = "DIS" Then BtnDisAdd.Focus()
+            If TaxFor = "TAX" Then BtnTaxAdd.Focus()
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuItemMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAcMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGenralAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCustAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSupAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuExpAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBankAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnSecuredLoanAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuEmpAc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuTransaction As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuPO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuPurcDC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCreditPurc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAdmin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuFieldSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuItemMastSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStockFieldSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAcMastSetting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuItemSettingforSP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuSaleOrder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuSaleDC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGenMaster As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuAreaMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuBrandNameMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCmpMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuGodownMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuItemTypeMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUnitMast As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuQuotation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MnuPaymentVoucher As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuReceiptVoucher As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuJournalEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptLedger As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptDue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DaywiseDueReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmountwiseDueReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptAcList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptStock As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptStockDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuStockTransfer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuRptProfit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BankLoanAccountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUtility As System.Windows.Forms.ToolStripMenuItem
+End Class
