@@ -1,0 +1,31 @@
+Public Class RptIEChart1
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "RptIEChart1.rpt"
+        End Get
+        Set(ByVal value As String)
+            'Do nothing
+        End Set
+    End Property
+
+	Public Overrides Property NewGenerator() As Boolean
+		Get
+			Return true
+		End Get
+		Set(ByVal value As Boolean)
+			'Do nothing
+		End Set
+	End Property
+
+	Public Overrides Property FullResourceName() As String
+		Get
+			Return "GalnoTix.RptIEChart1.rpt"
+		End Get
+		Set(ByVal value As String)
+			'Do nothing
+		End Set
+	End Property
+
+End Class
