@@ -320,7 +320,7 @@ Public Class FrmBankEntry
         InvDs.Tables("Tbl1").Rows.Add(dr)
         da.Update(InvDs, "Tbl1")
 
-        UpdateLog(EventType:="UPDATE", TableName:="Ledger", LogNumber:=TxtVouNo.Text)
+        UpdateLog("UPDATE", "Ledger", TxtVouNo.Text)
 
         MsgBox("Record Sucessfully Submited!", MsgBoxStyle.Information, Me.Text)
         ' The thank-you SMS goes only for new RECEIPT vouchers, is sent to account 1, and is
@@ -371,7 +371,7 @@ Public Class FrmBankEntry
             ExecuteCmd(SqlStr)
             SqlStr = "Delete from BankEntry where EntryNo=" & LNo & " and EntryType = '" & LblVouType.Text & "'"
             ExecuteCmd(SqlStr)
-            UpdateLog(EventType:="DELETE", TableName:="Ledger", LogNumber:=LNo)
+            UpdateLog("DELETE", "Ledger", LNo)
 
             MsgBox("Transaction Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)
             ReturnValue = ""

@@ -50,8 +50,8 @@ Public Class FrmContraEntry
     End Sub
 
     Private Sub FrmContraEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim YY1 As String = Left(GlobalData.CurrentYear, 4)
-        Dim YY2 As String = Right(GlobalData.CurrentYear, 2)
+        Dim YY1 As String = Strings.Left(GlobalData.CurrentYear, 4)
+        Dim YY2 As String = Strings.Right(GlobalData.CurrentYear, 2)
         YY2 = "20" & YY2
         ' The financial year runs from 1 April to 31 March. For example, CurrentYear "2013-14"
         ' gives YY1 "2013" and YY2 "2014", so dates are limited to 1 Apr 2013 through 31 Mar 2014.

@@ -64,7 +64,7 @@ Public Class FrmRptDue
                     DtRow("Receipt_Amount") = Total
                     DtRow("Due_Amount") = Val(dt.Rows(I).Item("DR").ToString) - Total
                     Total = 0.0
-                    Dim interval_type As Integer = DateInterval.Day
+                    Dim interval_type As DateInterval = DateInterval.Day
                     Dim date1 As Date = CDate(dt.Rows(I).Item("EntryDate"))
                     Dim date2 As Date = Now()
                     ' Due days run from the entry date to today, not to the end of the selected

@@ -296,8 +296,8 @@ Public Class FrmRptLedgerInterest
         ' CurrentYear's first four characters give the start year and its last two give the end
         ' year. For example, "2023-24" gives 1 Apr 2023 to 31 Mar 2024.
         If IsDaily = False Then
-            Dim F As String = Left(CurrentYear, 4)
-            Dim T As String = Right(CurrentYear, 2)
+            Dim F As String = Strings.Left(CurrentYear, 4)
+            Dim T As String = Strings.Right(CurrentYear, 2)
             T = "20" & T
             DTPDate1.Value = New Date(F, 4, 1)
             DTPDate2.Value = New Date(T, 3, 31)

@@ -7,7 +7,7 @@ Public Class FrmRptSalePurcChart
     Private Sub BtnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnShow.Click
         ' The first four characters of CurrentYear are taken as the calendar year in which the
         ' April-to-March financial year starts.
-        Dim CurYear As String = Left(CurrentYear, 4)
+        Dim CurYear As String = Strings.Left(CurrentYear, 4)
         Dim dtChart As New DataTable
         dtChart.Columns.Add("MonthName")
         dtChart.Columns.Add("Sale", GetType(Double))

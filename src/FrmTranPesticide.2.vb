@@ -13,6 +13,8 @@ Partial Public Class FrmTranPesticide
     Public Shared UseStockAnalisys As Boolean
     Public Shared UseProfitAnalisys As Boolean
     Public Shared Update_Stock As Boolean
+    Public Shared Update_Ac As Boolean
+    Public Shared AcUpdateFor As String = "P"
 
     Friend WithEvents TxtPartyAddress As System.Windows.Forms.TextBox
     Friend WithEvents CmbArea As System.Windows.Forms.ComboBox
@@ -346,4 +348,14 @@ Partial Public Class FrmTranPesticide
         End If
     End Sub
 
+    Function CheckUpdateStock() As Boolean
+        ' Bills move stock unless they name a delivery challan; challans and returns always do.
+        Select Case LblTransactionType.Text
+            Case "Credit Purchase", "Cash Purchase", "Credit Sale", "Cash Sale", SaleWholeSale
+                Return CmbDCNo.Text = ""
+            Case "Purchase Delivery Challan", "Sale Delivery Challan", "Purchase Return", "Sale Return"
+                Return True
+        End Select
+        Return False
+    End Function
 End Class

@@ -464,4 +464,22 @@ Partial Public Class FrmTranPesticide
         End If
     End Sub
 
+    Private Sub CalculatePer()
+        For Each G As DataGridView In {DGVDis, DGVTax}
+            For i As Integer = 0 To G.Rows.Count - 1
+                FrmTransaction.CalculatePerRow(G, i, TxtTotalAmount.Text, TxtNetAmount.Text)
+                ' The net is rebuilt after each row, so a later "Net Amount" row sees the rows above it.
+                CalculateGrossAmount()
+            Next
+        Next
+    End Sub
+
+    Private Sub CalculateGrossAmount()
+        TxtNetAmount.Text = Format(Val(TxtTotalAmount.Text) + FrmTransaction.SignedTotal(DGVDis), "0.00")
+        Dim Gross As Double = Val(TxtNetAmount.Text) + FrmTransaction.SignedTotal(DGVTax)
+        If Not ChkManualRoundOff.Checked Then TxtRoundOf.Text = Format(Math.Round(Gross, MidpointRounding.AwayFromZero) - Gross, "0.00")
+        TxtGrossAmount.Text = Format(Gross + Val(TxtRoundOf.Text), "0.00")
+        TxtAmtInText.Text = AmountInWords(Val(TxtGrossAmount.Text), Country.India, True, True)
+    End Sub
+
 End Class

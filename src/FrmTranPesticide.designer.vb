@@ -2324,4 +2324,37 @@ Partial Class FrmTranPesticide
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents lbl30 As System.Windows.Forms.Label
+    Friend WithEvents lblPest As System.Windows.Forms.Label
+    Friend WithEvents lblcrop As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents BtnTaxClose As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents ChkManualRoundOff As System.Windows.Forms.CheckBox
+    Friend WithEvents LblAddAreaTip As System.Windows.Forms.Label
+    Friend WithEvents BtnReturn As System.Windows.Forms.Button
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TxtDispatchBy As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl9 As System.Windows.Forms.Label
+    Friend WithEvents TxtDisDocNo As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl3 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents LblAcBal As System.Windows.Forms.Label
+    Friend WithEvents LblAddTip As System.Windows.Forms.Label
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents CmbItemType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LblQTip As System.Windows.Forms.Label
+    Friend WithEvents TxtPartyCode As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents LastBill As System.Windows.Forms.Button
+    Friend WithEvents PanelLastBill As System.Windows.Forms.Panel
+    Friend WithEvents dg1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmbPaytype As System.Windows.Forms.ComboBox
+    Friend WithEvents lblPaytype As System.Windows.Forms.Label
+    Friend WithEvents CmbCashBank As System.Windows.Forms.ComboBox
+    Friend WithEvents LblCashBank As System.Windows.Forms.Label
 End Class

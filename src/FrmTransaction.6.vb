@@ -438,4 +438,54 @@ Partial Public Class FrmTransaction
         End If
     End Sub
 
+    Private Sub CalculatePer()
+        For Each G As DataGridView In {DGVDis, DGVTax}
+            For i As Integer = 0 To G.Rows.Count - 1
+                CalculatePerRow(G, i, TxtTotalAmount.Text, TxtNetAmount.Text)
+                ' The net is rebuilt after each row, so a later "Net Amount" row sees the rows above it.
+                CalculateGrossAmount()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Net = total with the DGVDis rows, gross = net with the DGVTax rows plus the round off, which
+    ''' rounds to whole rupees unless it is typed by hand.
+    ''' </summary>
+    Private Sub CalculateGrossAmount()
+        TxtNetAmount.Text = Format(Val(TxtTotalAmount.Text) + SignedTotal(DGVDis), "0.00")
+        Dim Gross As Double = Val(TxtNetAmount.Text) + SignedTotal(DGVTax)
+        If Not ChkManualRoundOff.Checked Then TxtRoundOf.Text = Format(Math.Round(Gross, MidpointRounding.AwayFromZero) - Gross, "0.00")
+        TxtGrossAmount.Text = Format(Gross + Val(TxtRoundOf.Text), "0.00")
+        TxtAmtInText.Text = AmountInWords(Val(TxtGrossAmount.Text), Country.India, True, True)
+    End Sub
+
+    ''' <summary>
+    ''' For the DGVDis and DGVTax of this form and FrmTranPesticide: 0 name, 1 On, 2 +/-, 3 taxable,
+    ''' 4 %, 5 amount, 6 UENO. A row with a percentage takes its taxable from On (the total, the net
+    ''' or an earlier row of the grid by name) and its amount is the taxable plus the percentage.
+    ''' </summary>
+    Friend Shared Sub CalculatePerRow(ByVal G As DataGridView, ByVal i As Integer, ByVal Total As String, ByVal Net As String)
+        With G.Rows(i)
+            If Val(.Cells(4).Value.ToString) <= 0 Then Exit Sub
+            Dim Base As Double = Val(.Cells(3).Value.ToString)
+            If .Cells(1).Value.ToString = "Total Amount" Then Base = Val(Total)
+            If .Cells(1).Value.ToString = "Net Amount" Then Base = Val(Net)
+            For j As Integer = 0 To i - 1
+                If G.Rows(j).Cells(0).Value.ToString = .Cells(1).Value.ToString Then Base = Val(G.Rows(j).Cells(5).Value.ToString)
+            Next
+            .Cells(3).Value = Format(Base, "0.00")
+            .Cells(5).Value = Format(Base * (1 + Val(.Cells(4).Value.ToString) / 100), "0.00")
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The sum of column 5, where a "+" row adds and any other row subtracts.
+    ''' </summary>
+    Friend Shared Function SignedTotal(ByVal G As DataGridView) As Double
+        For Each R As DataGridViewRow In G.Rows
+            SignedTotal += If(R.Cells(2).Value.ToString = "+", 1, -1) * Val(R.Cells(5).Value.ToString)
+        Next
+    End Function
+
 End Class
