@@ -36,7 +36,7 @@ CREATE TABLE UserRights (
 );
 
 INSERT INTO CompanyInfo (CmpCode, CmpName, Address1, Address2, Address3, Address4, Address5, LicenNos, Terms, Declearation, ForSign, MobileNo, MachineCode, RegDate)
-VALUES ('DEMO', 'DEMO', 'Address Line 1', 'Address Line 2', 'Address Line 3', '', '', '', '', '', 'DEMO', '9999999999', '12345678901234567890', '2026-04-01 00:00:00');
+VALUES ('DEMO', 'DEMO', 'Address Line 1', 'Address Line 2', 'Address Line 3', '', '', '', '', '', 'DEMO', '9999999999', '01234560123456012345', '2026-04-01 00:00:00');
 INSERT INTO UserMaster (ShortName, User_Password, Full_Name, MobileNo, User_Role, CmpCode)
 VALUES ('admin', 'admin', 'Administrator', '', 'ADMIN', 'DEMO');
 
