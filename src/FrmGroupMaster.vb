@@ -85,6 +85,11 @@ Public Class FrmGroupMaster
 
     End Sub
 
+    Public Sub SaveTable1(ByVal RW As DataRow)
+        RW("Group_Name") = TxtGroupName.Text
+        RW("Under") = CmbUnder.Text
+    End Sub
+
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
         Dim ans As Integer
         Dim temp As String

@@ -474,7 +474,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ItemMasterForPestisizeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ItemMasterForPestisizeToolStripMenuItem.Click
-        If FrmItemMastPestisize.IsMdiChild Then FrmItemMastPestisize.Show()
+        If FrmItemMastPestisize.IsMdiChild Then FrmItemMastPestisize.Close()
         FrmItemMastPestisize.MdiParent = Me
         FrmItemMastPestisize.Show()
     End Sub

@@ -66,7 +66,7 @@ Partial Public Class FrmMain
 
     Private Sub MnuItemMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuItemMaster.Click
         If FrmItemMast.IsMdiChild = True Then
-            FrmItemMast.Show()
+            FrmItemMast.Close()
         End If
         ' Setting MdiParent to Me opens the item master inside the main window.
         FrmItemMast.MdiParent = Me
