@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Threading
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' Gives each test a fresh copy of the databases the build made beside the program, and logs in to
@@ -10,7 +11,7 @@ Public Module TestDb
 
     Public ReadOnly Property BuiltDatabase As String
         Get
-            Dim Here As String = Path.GetDirectoryName(GetType(TestDb).Assembly.Location)
+            Dim Here As String = Path.GetDirectoryName(New Uri(GetType(TestDb).Assembly.CodeBase).LocalPath)
             Return Path.GetFullPath(Path.Combine(Here, "..", "..", "..", "..", "..", "src", "bin", "Debug", "net48", "Database"))
         End Get
     End Property
