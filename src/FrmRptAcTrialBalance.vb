@@ -94,7 +94,7 @@ Public Class FrmRptAcTrialBalance
         ' only when both cells read exactly "0".
         For I = DGV1.Rows.Count - 1 To 0 Step -1
             If DGV1.Rows.Item(I).Cells(1).Value.ToString = "0" And DGV1.Rows.Item(I).Cells(2).Value.ToString = "0" Then
-                DGV1.Rows.RemoveAt(I)
+                DT.Rows.RemoveAt(I)
             End If
         Next I
     End Sub

@@ -198,7 +198,7 @@ Public Class FrmRptStkDetail
             .Columns(12).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns(4).DefaultCellStyle.Format = "dd-MMM-yyyy"
             .Columns(9).DefaultCellStyle.Format = "dd-MMM-yyyy"
-            .Columns(8).Width = 2
+            .Columns(8).Width = 5
             For I As Integer = 0 To DGV1.Columns.Count - 1
                 ' Row order carries the grouping of opening, entries, Total and Closing Stock per
                 ' item; sorting would scatter them.
