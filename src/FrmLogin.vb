@@ -62,7 +62,7 @@ Public Class FrmLogin
         If CmbCompany.Text = "" Then Exit Sub
         CmbYear.Items.Clear()
         If System.IO.Directory.Exists(DBFolderPath & "\" & CmbCompany.Text) Then
-            For Each FileNm As String In System.IO.Directory.GetFiles(DBFolderPath & "\" & CmbCompany.Text)
+            For Each FileNm As String In System.IO.Directory.GetFiles((DBFolderPath & "\" & CmbCompany.Text).Replace("\", "/"))
                 FileNm = Strings.Right(FileNm, 13)
                 FileNm = Strings.Left(FileNm, 7)
                 CmbYear.Items.Add(FileNm)

@@ -37,6 +37,22 @@ Partial Public Class FrmMain
     Friend WithEvents LedgerReportInterestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SMSWhatsAppSettingToolStripMenuItem As ToolStripMenuItem
 
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GlobalData.SysFnt = New Font("Microsoft Sans Serif", 9.75!)
+        FrmLogin.ShowDialog()
+        If GlobalData.CmpName = "" Then End
+        HPLib.DBHandel.Cnstr = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & GlobalData.DatabasePath & "; Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+        GlobalData.YrStDate = New Date(Strings.Left(GlobalData.CurrentYear, 4), 4, 1)
+        GlobalData.YrEnDate = New Date("20" & Strings.Right(GlobalData.CurrentYear, 2), 3, 31)
+        FrmSecurity.ShowDialog()
+        GlobalData.GetSystemAc()
+        FunModule.GetSMSInfo()
+        GetRights()
+        StatusLblUser.Text = "User : " & GlobalData.LoginUser
+        StatusLblDate.Text = "Date : " & Format(Today, "dd/MM/yyyy")
+        StatusLblCmp.Text = GlobalData.CmpFullName & " (" & GlobalData.CurrentYear & ")"
+    End Sub
+
     Private Sub GetRights()
         Dim Sqlstr As String
         Dim Menus As String
@@ -50,12 +66,12 @@ Partial Public Class FrmMain
         ' With no rows, no menu item is enabled here.
         Dtr = OtherDBModule.ViewTableFromOtherDB(Sqlstr, GlobalData.MainDBCnStr)
         For I = 0 To Dtr.Rows.Count - 1
-            ' Each Rights value is the Name of a menu item. Find with True also searches submenus
-            ' at every depth.
+            ' Each Rights value is the Name of a menu item, at any depth.
             Menus = Dtr.Rows(I)("Rights").ToString
-            ' If no menu item has that name, Find returns an empty array and taking element 0
-            ' throws, so every Rights value must match an existing item.
-            MenuItem = Me.MenuStrip1.Items.Find(Menus, True)(0)
+            ' Mono's Items.Find does not look inside drop-down menus, so each level is searched
+            ' here. If no menu item has that name, setting Enabled on Nothing throws, so every
+            ' Rights value must match an existing item.
+            MenuItem = FindMenuItem(Me.MenuStrip1.Items, Menus)
             ' This only ever sets Enabled to True. An item with no matching row keeps whatever
             ' state it already has, and duplicate rows enable the same item again with no further
             ' effect.
@@ -63,6 +79,17 @@ Partial Public Class FrmMain
         Next
     End Sub
 
+
+    Private Function FindMenuItem(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
+        For Each Item As ToolStripItem In Items
+            If TypeOf Item Is ToolStripMenuItem Then
+                If String.Compare(Item.Name, Name, True) = 0 Then Return Item
+                FindMenuItem = FindMenuItem(CType(Item, ToolStripMenuItem).DropDownItems, Name)
+                If FindMenuItem IsNot Nothing Then Return FindMenuItem
+            End If
+        Next
+        Return Nothing
+    End Function
 
     Private Sub MnuItemMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuItemMaster.Click
         If FrmItemMast.IsMdiChild = True Then
