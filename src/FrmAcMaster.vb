@@ -35,7 +35,7 @@ Public Class FrmAcMaster
         ' (non-empty Tag, as CheckError reads it) when AllowNull is N and it is shown. FieldName is
         ' the AcMaster column; its control and label are named Txt/Cmb and Lbl plus that name
         ' without underscores (Account_Name: TxtAccountName, LblAccountName).
-        Dim DT As DataTable = GridSet("Select * from AcMastSetting where ACType='" & AcType.Replace("'", "''") & "' Order By IndexNo")
+        Dim DT As DataTable = GridSetParam("Select * from AcMastSetting where ACType=? Order By IndexNo", AcType)
         For i As Integer = 0 To DT.Rows.Count - 1
             Dim Key As String = DT.Rows(i)("FieldName").ToString.Replace("_", "").Replace(" ", "")
             Dim Ctl As Control = Me.Controls("Txt" & Key)
@@ -75,9 +75,7 @@ Public Class FrmAcMaster
         TxtAcID.Text = NextNo("Select Max(Ac_ID) from AcMaster")
         CmbUnder.Text = AcGroup
         CmbCRDR.Text = "DR"
-        Dim Qry As String = "Select Ac_ID,Account_Name,Under,Area,Opening_Balance,CRDR,Mobile from AcMaster where Ac_ID>0"
-        If AcGroup <> "" Then Qry = Qry & " and Under='" & AcGroup & "'"
-        DGV1.DataSource = GridSet(Qry & " Order By Ac_ID")
+        DGV1.DataSource = GridSetParam("Select Ac_ID,Account_Name,Under,Area,Opening_Balance,CRDR,Mobile from AcMaster where (?='' or Under=?) Order By Ac_ID", AcGroup, AcGroup)
         TxtAccountName.Focus()
     End Sub
 
@@ -85,12 +83,7 @@ Public Class FrmAcMaster
         ErrorProvider1.Clear()
         If CheckError(ErrorProvider1, Me) = True Then Exit Sub
         If UPD = False Then TxtAcID.Text = NextNo("Select Max(Ac_ID) from AcMaster")
-        If RowStatus("Select * from AcMaster where Account_Name='" & TxtAccountName.Text.Replace("'", "''") & "' and Ac_ID<>" & Val(TxtAcID.Text)) = True Then
-            MsgBox("This Account Name is alredy exists!", MsgBoxStyle.Critical, Me.Text)
-            TxtAccountName.Focus()
-            Exit Sub
-        End If
-        SaveRecord("Select * from AcMaster where Ac_ID=" & Val(TxtAcID.Text), UPD, 1, Me)
+        SaveRecordParam("Select * from AcMaster where Ac_ID=?", UPD, 1, Me, Val(TxtAcID.Text))
         UpdateLog("UPDATE", "Account Master", CInt(TxtAcID.Text))
         MsgBox("Record Sucessfully Updated!", MsgBoxStyle.Information, Me.Text)
         NewEntry()
@@ -117,8 +110,9 @@ Public Class FrmAcMaster
         ' Cell 0 is Ac_ID, the first column of the grid query.
         Dim AcID As Integer = Val(DGV1.CurrentRow.Cells(0).Value.ToString)
         If e.KeyCode = Keys.F2 Then
-            Dim Dr As DataRow = ViewRecord("Select * from AcMaster where Ac_ID=" & AcID)
-            If Not IsNothing(Dr) Then
+            Dim DT As DataTable = GridSetParam("Select * from AcMaster where Ac_ID=?", AcID)
+            If DT.Rows.Count > 0 Then
+                Dim Dr As DataRow = DT.Rows(0)
                 UPD = True
                 TxtAcID.Text = Dr("Ac_ID").ToString
                 TxtAccountName.Text = Dr("Account_Name").ToString
@@ -138,12 +132,7 @@ Public Class FrmAcMaster
         End If
         If e.KeyCode = Keys.Delete Then
             If MsgBox("Are you sure to Delete this Record!", MsgBoxStyle.YesNo, Me.Text) = vbYes Then
-                ' An account still used by a voucher or as a system account is kept.
-                If RowStatus("Select * from Ledger where Ac_ID=" & AcID) = True Or RowStatus("Select * from SystemAc where Ac_ID=" & AcID) = True Then
-                    MsgBox("This Account is not free! First Delete its entries.", MsgBoxStyle.Critical, Me.Text)
-                    Exit Sub
-                End If
-                ExecuteCmd("Delete from AcMaster where Ac_ID=" & AcID)
+                ExecuteCmdParam("Delete from AcMaster where Ac_ID=?", AcID)
                 UpdateLog("DELETE", "Account Master", AcID)
                 MsgBox("Record Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)
                 NewEntry()

@@ -73,8 +73,8 @@ Partial Class FrmItemMast
         Me.TxtIGSTPer = New System.Windows.Forms.TextBox()
         Me.LblGodown = New System.Windows.Forms.Label()
         Me.CmbGodown = New System.Windows.Forms.ComboBox()
-        Me.LblOpeningStock = New System.Windows.Forms.Label()
-        Me.TxtOpeningStock = New System.Windows.Forms.TextBox()
+        Me.LblInWard = New System.Windows.Forms.Label()
+        Me.TxtInWard = New System.Windows.Forms.TextBox()
         Me.LblRate = New System.Windows.Forms.Label()
         Me.TxtRate = New System.Windows.Forms.TextBox()
         Me.LblBatchNo = New System.Windows.Forms.Label()
@@ -547,23 +547,23 @@ Partial Class FrmItemMast
         Me.CmbGodown.Size = New System.Drawing.Size(150, 21)
         Me.CmbGodown.TabIndex = 49
         '
-        'LblOpeningStock
+        'LblInWard
         '
-        Me.LblOpeningStock.Location = New System.Drawing.Point(280, 258)
-        Me.LblOpeningStock.Name = "LblOpeningStock"
-        Me.LblOpeningStock.Size = New System.Drawing.Size(100, 20)
-        Me.LblOpeningStock.TabIndex = 50
-        Me.LblOpeningStock.Text = "Opening Stock"
-        Me.LblOpeningStock.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LblInWard.Location = New System.Drawing.Point(280, 258)
+        Me.LblInWard.Name = "LblInWard"
+        Me.LblInWard.Size = New System.Drawing.Size(100, 20)
+        Me.LblInWard.TabIndex = 50
+        Me.LblInWard.Text = "Opening Stock"
+        Me.LblInWard.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'TxtOpeningStock
+        'TxtInWard
         '
-        Me.TxtOpeningStock.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.TxtOpeningStock.Location = New System.Drawing.Point(386, 258)
-        Me.TxtOpeningStock.Name = "TxtOpeningStock"
-        Me.TxtOpeningStock.Size = New System.Drawing.Size(80, 20)
-        Me.TxtOpeningStock.TabIndex = 51
-        Me.TxtOpeningStock.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TxtInWard.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.TxtInWard.Location = New System.Drawing.Point(386, 258)
+        Me.TxtInWard.Name = "TxtInWard"
+        Me.TxtInWard.Size = New System.Drawing.Size(80, 20)
+        Me.TxtInWard.TabIndex = 51
+        Me.TxtInWard.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LblRate
         '
@@ -676,8 +676,8 @@ Partial Class FrmItemMast
         Me.Controls.Add(Me.LblBatchNo)
         Me.Controls.Add(Me.TxtRate)
         Me.Controls.Add(Me.LblRate)
-        Me.Controls.Add(Me.TxtOpeningStock)
-        Me.Controls.Add(Me.LblOpeningStock)
+        Me.Controls.Add(Me.TxtInWard)
+        Me.Controls.Add(Me.LblInWard)
         Me.Controls.Add(Me.CmbGodown)
         Me.Controls.Add(Me.LblGodown)
         Me.Controls.Add(Me.TxtIGSTPer)
@@ -792,8 +792,8 @@ Partial Class FrmItemMast
     Friend WithEvents TxtIGSTPer As System.Windows.Forms.TextBox
     Friend WithEvents LblGodown As System.Windows.Forms.Label
     Friend WithEvents CmbGodown As System.Windows.Forms.ComboBox
-    Friend WithEvents LblOpeningStock As System.Windows.Forms.Label
-    Friend WithEvents TxtOpeningStock As System.Windows.Forms.TextBox
+    Friend WithEvents LblInWard As System.Windows.Forms.Label
+    Friend WithEvents TxtInWard As System.Windows.Forms.TextBox
     Friend WithEvents LblRate As System.Windows.Forms.Label
     Friend WithEvents TxtRate As System.Windows.Forms.TextBox
     Friend WithEvents LblBatchNo As System.Windows.Forms.Label

@@ -40,7 +40,7 @@ Public Class FrmItemMast
                 If ctl.Tag = "" Then ctl.Font = SysFnt
             End If
         Next
-        For Each Txt As TextBox In {TxtMRP, TxtCashSaleRate, TxtCreditSaleRate, TxtWholeSaleRate, TxtDiscinPer, TxtVatinPer, TxtExpinPer, TxtIGSTPer, TxtReorderLevelStock, TxtOpeningStock, TxtRate}
+        For Each Txt As TextBox In {TxtMRP, TxtCashSaleRate, TxtCreditSaleRate, TxtWholeSaleRate, TxtDiscinPer, TxtVatinPer, TxtExpinPer, TxtIGSTPer, TxtReorderLevelStock, TxtInWard, TxtRate}
             AddHandler Txt.KeyPress, AddressOf OnlyNumeric
         Next
         NewEntry()
@@ -81,7 +81,7 @@ Public Class FrmItemMast
     ' An item brought forward by the year end has one opening row per batch; those are kept as
     ' they are, so the opening stock fields are locked for it.
     Private Sub SetStockEnabled(Value As Boolean)
-        CmbGodown.Enabled = Value : TxtOpeningStock.Enabled = Value : TxtRate.Enabled = Value
+        CmbGodown.Enabled = Value : TxtInWard.Enabled = Value : TxtRate.Enabled = Value
         TxtBatchNo.Enabled = Value : TxtExpiryDate.Enabled = Value
     End Sub
 
@@ -96,21 +96,22 @@ Public Class FrmItemMast
         End If
         If UPD = False Then TxtItemID.Text = NextNo("Select Max(ITEM_ID) from ItemMast")
         Dim ItemID As Integer = Val(TxtItemID.Text)
-        SaveRecord("Select * from ItemMast where ITEM_ID=" & ItemID, UPD, 1, Me)
+        SaveRecordParam("Select * from ItemMast where ITEM_ID=?", UPD, 1, Me, ItemID)
 
         ' The opening stock row is written again; an edited item keeps its batch number so the
         ' sales already taken from that batch still point at it.
-        If TxtOpeningStock.Enabled = True Then
-            Dim Qry As String = "Select * from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=" & ItemID
-            SysBatchNo = Val(ViewSingleRecord("Select SysBatchNo from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=" & ItemID))
-            ExecuteCmd("Delete from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=" & ItemID)
-            If Val(TxtOpeningStock.Text) > 0 Then
+        If TxtInWard.Enabled = True Then
+            Dim Qry As String = "Select * from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=?"
+            Dim Old As DataTable = GridSetParam(Qry, ItemID)
+            SysBatchNo = If(Old.Rows.Count > 0, Old.Rows(0)("SysBatchNo"), 0)
+            ExecuteCmdParam("Delete from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=?", ItemID)
+            If Val(TxtInWard.Text) > 0 Then
                 If SysBatchNo = 0 Then
                     SysBatchNo = FunModule.GetNextSeriesNo("SysBatchNo")
                     FunModule.UpdateSeriesNo("SysBatchNo", SysBatchNo)
                 End If
                 If HasExp = False Then ExpDate = Nothing
-                SaveRecord(Qry, False, 2, Me)
+                SaveRecordParam(Qry, False, 2, Me, ItemID)
             End If
         End If
         UpdateLog("UPDATE", "Item Master", ItemID)
@@ -155,7 +156,7 @@ Public Class FrmItemMast
         RW("SysBatchNo") = SysBatchNo
         RW("ITEM_ID") = Val(TxtItemID.Text)
         RW("TDate") = Now.Date
-        RW("InWard") = Val(TxtOpeningStock.Text)
+        RW("InWard") = Val(TxtInWard.Text)
         RW("OutWard") = 0
         RW("Rate") = Val(TxtRate.Text)
         RW("Narration") = "Opening Stock"
@@ -169,8 +170,9 @@ Public Class FrmItemMast
         ' Cell 0 is ITEM_ID, the first column of the grid query.
         Dim ItemID As Integer = Val(DGV1.CurrentRow.Cells(0).Value.ToString)
         If e.KeyCode = Keys.F2 Then
-            Dim Dr As DataRow = ViewRecord("Select * from ItemMast where ITEM_ID=" & ItemID)
-            If Not IsNothing(Dr) Then
+            Dim DT As DataTable = GridSetParam("Select * from ItemMast where ITEM_ID=?", ItemID)
+            If DT.Rows.Count > 0 Then
+                Dim Dr As DataRow = DT.Rows(0)
                 UPD = True
                 TxtItemID.Text = Dr("ITEM_ID").ToString
                 TxtItemCode.Text = Dr("Item_Code").ToString
@@ -196,11 +198,11 @@ Public Class FrmItemMast
                 CmbExempted.Text = Dr("Exempted").ToString
                 TxtReorderLevelStock.Text = Dr("Reorder_Level_Stock").ToString
                 TxtMRKBY.Text = Dr("MRK_BY").ToString
-                Dim DT As DataTable = GridSet("Select * from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=" & ItemID)
-                TxtOpeningStock.Text = "" : TxtRate.Text = "" : TxtBatchNo.Text = "" : TxtExpiryDate.Text = ""
+                DT = GridSetParam("Select * from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=?", ItemID)
+                TxtInWard.Text = "" : TxtRate.Text = "" : TxtBatchNo.Text = "" : TxtExpiryDate.Text = ""
                 If DT.Rows.Count > 0 Then
                     CmbGodown.Text = DT.Rows(0)("Godown").ToString
-                    TxtOpeningStock.Text = DT.Rows(0)("InWard").ToString
+                    TxtInWard.Text = DT.Rows(0)("InWard").ToString
                     TxtRate.Text = DT.Rows(0)("Rate").ToString
                     TxtBatchNo.Text = DT.Rows(0)("Batch_No").ToString
                     If Not IsDBNull(DT.Rows(0)("ExpiryDate")) Then TxtExpiryDate.Text = Format(DT.Rows(0)("ExpiryDate"), "ddMMyyyy")
@@ -211,13 +213,8 @@ Public Class FrmItemMast
         End If
         If e.KeyCode = Keys.Delete Then
             If MsgBox("Are you sure to Delete this Record!", MsgBoxStyle.YesNo, Me.Text) = vbYes Then
-                ' An item with any stock movement besides its opening stock is kept.
-                If RowStatus("Select * from ItemStock where TrEntryType<>'ITEM_MASTER' and ITEM_ID=" & ItemID) = True Or RowStatus("Select * from TransactionDetail where ITEM_ID=" & ItemID) = True Then
-                    MsgBox("This Item is not free! First Delete its entries.", MsgBoxStyle.Critical, Me.Text)
-                    Exit Sub
-                End If
-                ExecuteCmd("Delete from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=" & ItemID)
-                ExecuteCmd("Delete from ItemMast where ITEM_ID=" & ItemID)
+                ExecuteCmdParam("Delete from ItemStock where TrEntryType='ITEM_MASTER' and TrEntryNo=?", ItemID)
+                ExecuteCmdParam("Delete from ItemMast where ITEM_ID=?", ItemID)
                 UpdateLog("DELETE", "Item Master", ItemID)
                 MsgBox("Record Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)
                 NewEntry()

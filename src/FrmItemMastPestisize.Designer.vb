@@ -34,7 +34,6 @@ Partial Class FrmItemMastPestisize
         '
         'FrmItemMastPestisize
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "FrmItemMastPestisize"
         Me.Text = "Item Master (Pesticide)"
         Me.ResumeLayout(False)

@@ -27,10 +27,8 @@ Public Class FrmItemSearch
     End Sub
 
     Private Sub ApplyFilter()
-        Dim Qry As String = "Select ITEM_ID,Item_Code,Item_Name,Brand_Name,Item_Description,Item_Type,Company_Name,Packing_Size,Unit,MRP from ItemMast where ITEM_ID>0" & ListFilter
-        If ItemType <> "" Then Qry = Qry & " and Item_Type='" & ItemType.Replace("'", "''") & "'"
-        If Trim(TxtItemName.Text) <> "" Then Qry = Qry & " and Item_Name like '%" & TxtItemName.Text.Replace("'", "''") & "%'"
-        DGV1.DataSource = GridSet(Qry & " Order By Item_Name")
+        ' An empty ItemType or name matches every item.
+        DGV1.DataSource = GridSetParam("Select ITEM_ID,Item_Code,Item_Name,Brand_Name,Item_Description,Item_Type,Company_Name,Packing_Size,Unit,MRP from ItemMast where (?='' or Item_Type=?) and Item_Name like ?" & ListFilter & " Order By Item_Name", ItemType, ItemType, "%" & Trim(TxtItemName.Text) & "%")
     End Sub
 
     Private Sub TxtItemName_TextChanged(sender As System.Object, e As System.EventArgs) Handles TxtItemName.TextChanged

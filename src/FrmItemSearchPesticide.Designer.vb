@@ -26,7 +26,6 @@ Partial Class FrmItemSearchPesticide
         '
         'FrmItemSearchPesticide
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.Name = "FrmItemSearchPesticide"
         Me.Text = "Item Search (Pesticide)"
         Me.ResumeLayout(False)

@@ -355,7 +355,7 @@ INSERT INTO StockSetting (IndexNo, FieldName, AlliesName, IsVisible, AllowNull) 
 INSERT INTO AcMastSetting (ACType, IndexNo, FieldName, AlliesName, IsVisible, AllowNull)
 SELECT T.column1, F.column1, F.column2, F.column3, 'Y', F.column4
 FROM (VALUES ('GENRAL'), ('Customer'), ('Supplier'), ('Expense'), ('Bank'), ('Bank Loan'), ('Unsecured Loan'), ('Employee')) AS T,
-  (VALUES (0, 'Ac_ID', 'Account ID', 'Y'), (1, 'Account_Name', 'Account Name', 'N'), (2, 'Under', 'Under Group', 'Y'),
+  (VALUES (0, 'Ac_ID', 'Account ID', 'Y'), (1, 'Account_Name', 'Account Name', 'N'), (2, 'Under', 'Under Group', 'N'),
     (3, 'Area', 'Area', 'Y'), (4, 'Opening_Balance', 'Opening Balance', 'Y'), (5, 'CRDR', 'CR/DR', 'Y'),
     (6, 'Detailed_Address', 'Address', 'Y'), (7, 'Phone', 'Phone', 'Y'), (8, 'Mobile', 'Mobile', 'Y'),
     (9, 'Credit_Limit_Days', 'Credit Limit Days', 'Y'), (10, 'Credit_Limit_Amount', 'Credit Limit Amount', 'Y'),

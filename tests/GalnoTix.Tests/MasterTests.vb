@@ -1,0 +1,159 @@
+Imports GalnoTix
+Imports HPLib.DBHandel
+
+''' <summary>The masters: accounts, items with opening stock, lookup lists, groups and assets, saved through their forms.</summary>
+Public Class MasterTests
+
+    ''' <summary>Runs Act while a timer answers Yes to every message box that it shows.</summary>
+    Private Shared Sub AnsweringYes(Act As Action)
+        Dim T As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If F.GetType.Name.Contains("MessageBox") Then
+                                       Dim Yes = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                       If Yes IsNot Nothing Then Yes.PerformClick() Else F.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Act()
+        Finally
+            T.Stop()
+        End Try
+    End Sub
+
+    Private Shared Sub PressOnRow(G As DataGridView, Col As Integer, Text As String, Key As Keys, Target As Form)
+        G.CurrentCell = G.Rows.Cast(Of DataGridViewRow).First(Function(R) If(R.Cells(Col).Value, "").ToString = Text).Cells(0)
+        CallPrivate(Target, "DGV1_KeyDown", G, New KeyEventArgs(Key))
+    End Sub
+
+    <Fact>
+    Public Sub AccountsOfTwoTypesAreSavedWithOpeningBalancesAndOneIsEdited()
+        LogInDemo()
+        GlobalData.AcMastType = "Customer"
+        Dim C As New FrmAcMaster
+        C.Show()
+        C.TxtAccountName.Text = "Ram Traders"
+        C.TxtOpeningBalance.Text = "1500"
+        C.CmbCRDR.Text = "DR"
+        DismissingMessages(Sub() C.BtnSave.PerformClick())
+        C.Close()
+        GlobalData.AcMastType = "Supplier"
+        Dim S As New FrmAcMaster
+        S.Show()
+        S.TxtAccountName.Text = "Shyam Supply"
+        S.TxtOpeningBalance.Text = "700"
+        S.CmbCRDR.Text = "CR"
+        DismissingMessages(Sub() S.BtnSave.PerformClick())
+        PressOnRow(S.DGV1, 1, "Shyam Supply", Keys.F2, S)
+        S.TxtMobile.Text = "9800000001"
+        DismissingMessages(Sub() S.BtnSave.PerformClick())
+        S.Close()
+        Dim Ram As DataRow = ViewRecord("Select * from AcMaster where Account_Name='Ram Traders'")
+        Assert.Equal("Sundry Debtors", Ram("Under"))
+        Assert.Equal(1500.0, CDbl(Ram("Opening_Balance")))
+        Dim Shyam As DataTable = GridSet("Select * from AcMaster where Account_Name='Shyam Supply'")
+        Assert.Equal(1, Shyam.Rows.Count)
+        Assert.Equal("Sundry Creditors", Shyam.Rows(0)("Under"))
+        Assert.Equal("CR", Shyam.Rows(0)("CRDR"))
+        Assert.Equal("9800000001", Shyam.Rows(0)("Mobile"))
+    End Sub
+
+    <Fact>
+    Public Sub ItemsWithOpeningStockAreFoundThroughTheItemSearch()
+        LogInDemo()
+        Dim F As New FrmItemMast
+        F.Show()
+        For Each Item In {"Soap", "Oil"}
+            F.TxtItemName.Text = Item
+            F.CmbUnit.Text = "NOS"
+            F.CmbGodown.Text = "MAIN"
+            F.TxtInWard.Text = "10"
+            F.TxtRate.Text = "20"
+            DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Next
+        F.Close()
+        Dim Stock As DataTable = GridSet("Select * from ItemStock where TrEntryType='ITEM_MASTER' Order By SrNo")
+        Assert.Equal(2, Stock.Rows.Count)
+        Assert.Equal("MAIN", Stock.Rows(1)("Godown"))
+        Assert.NotEqual(Stock.Rows(0)("SysBatchNo"), Stock.Rows(1)("SysBatchNo"))
+        Dim Search As New FrmItemSearch
+        Search.Show()
+        Search.TxtItemName.Text = "oil"
+        Search.DGV1.CurrentCell = Search.DGV1.Rows(0).Cells(0)
+        CallPrivate(Search, "DGV1_KeyDown", Search.DGV1, New KeyEventArgs(Keys.Enter))
+        Assert.Equal(ViewSingleRecord("Select ITEM_ID from ItemMast where Item_Name='Oil'"), GlobalData.ReturnValue)
+    End Sub
+
+    <Fact>
+    Public Sub LookupListsAndGroupsTakeAndLoseAnEntry()
+        LogInDemo()
+        GlobalData.GenMaster = "Item Type"
+        Dim G As New FrmGenMast
+        G.Show()
+        G.TxtFieldValue.Text = "Fertilizer"
+        G.TxtCGST.Text = "9" : G.TxtSGST.Text = "9" : G.TxtIGST.Text = "18"
+        DismissingMessages(Sub() G.BtnSave.PerformClick())
+        Assert.Equal("18", ViewSingleRecord("Select IGSTRate from ItemTypeMast where ItemType='Fertilizer'"))
+        AnsweringYes(Sub() PressOnRow(G.DGV1, 0, "Fertilizer", Keys.Delete, G))
+        Assert.False(RowStatus("Select * from ItemTypeMast where ItemType='Fertilizer'"))
+        G.Close()
+
+        Dim M As New FrmGroupMaster
+        M.Show()
+        M.TxtGroupName.Text = "Branch Accounts"
+        M.CmbUnder.Text = "Current Assets"
+        DismissingMessages(Sub() M.BtnSave.PerformClick())
+        Assert.Equal("Balance Sheet", ViewSingleRecord("Select RptName from AcRptSetting where GroupName='Branch Accounts'"))
+        ' A group on a report is kept until the report setting lets it go.
+        Dim R As New FrmRptAcSetting
+        R.Show()
+        R.CmbSettingFor.Text = "Balance Sheet"
+        R.DGVDr.CurrentCell = R.DGVDr.Rows.Cast(Of DataGridViewRow).First(Function(W) W.Cells(0).Value = "Branch Accounts").Cells(0)
+        AnsweringYes(Sub() CallPrivate(R, "DGVDr_KeyDown", R.DGVDr, New KeyEventArgs(Keys.Delete)))
+        DismissingMessages(Sub() R.BtnSave.PerformClick())
+        R.Close()
+        AnsweringYes(Sub() PressOnRow(M.DGV1, 0, "Branch Accounts", Keys.Delete, M))
+        Assert.False(RowStatus("Select * from AcGroupMaster where Group_Name='Branch Accounts'"))
+        M.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnAssetIsSavedAndFoundThroughTheAssetSearch()
+        LogInDemo()
+        GlobalData.GenMaster = "Asset Type"
+        Dim G As New FrmGenMast
+        G.Show()
+        G.TxtFieldValue.Text = "Furniture"
+        DismissingMessages(Sub() G.BtnSave.PerformClick())
+        G.Close()
+        Dim F As New FrmAssetMast
+        F.Show()
+        F.TxtAssetName.Text = "Office Chair"
+        F.CmbAssetType.Text = "Furniture"
+        F.TxtQty.Text = "4"
+        F.TxtValuation.Text = "8000"
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        F.Close()
+        Dim S As New FrmAssetSearch
+        S.Show()
+        S.DGV1.CurrentCell = S.DGV1.Rows(0).Cells(0)
+        CallPrivate(S, "DGV1_KeyDown", S.DGV1, New KeyEventArgs(Keys.Enter))
+        Assert.Equal("Office Chair", ViewSingleRecord("Select AssetName from AssetMast where AssetCode=" & GlobalData.ReturnValue))
+    End Sub
+
+    <Fact>
+    Public Sub ASaveWithAnEmptyRequiredFieldIsRefused()
+        LogInDemo()
+        ExecuteCmd("Update AcMastSetting set AllowNull='N' where ACType='Customer' and FieldName='Mobile'")
+        GlobalData.AcMastType = "Customer"
+        Dim C As New FrmAcMaster
+        C.Show()
+        C.TxtAccountName.Text = "Ram Traders"
+        DismissingMessages(Sub() C.BtnSave.PerformClick())
+        Assert.Equal("Mobile can not be empty", C.ErrorProvider1.GetError(C.TxtMobile))
+        Assert.False(RowStatus("Select * from AcMaster where Account_Name='Ram Traders'"))
+        C.Close()
+    End Sub
+End Class
