@@ -12,7 +12,7 @@ Public Class PesticideTests
             M.Show()
             M.TxtItemCode.Text = Left(Name, 1) : M.TxtItemName.Text = Name : M.TxtMRKBY.Text = "Agro " & Name : M.CmbUnit.Text = "LTR"
             M.TxtMRP.Text = "120" : M.TxtCreditSaleRate.Text = "118" : M.TxtVatinPer.Text = "9" : M.TxtExpinPer.Text = "9"
-            M.CmbMaintainStock.Text = "YES" : M.CmbGodown.Text = "MAIN" : M.TxtOpeningStock.Text = "10" : M.TxtRate.Text = "80"
+            M.CmbMaintainStock.Text = "YES" : M.CmbGodown.Text = "MAIN" : M.TxtInWard.Text = "10" : M.TxtRate.Text = "80"
             DismissingMessages(Sub() M.BtnSave.PerformClick())
             M.Close()
         Next
