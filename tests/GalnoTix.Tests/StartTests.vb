@@ -24,4 +24,41 @@ Public Class StartTests
         Assert.Equal(1500.0, FunModule.GetAcClBal(3, #5/10/2026#))
         Assert.Equal(1300.0, FunModule.GetAcClBal(3, #5/11/2026#))
     End Sub
+
+    <Fact>
+    Public Sub LoginListsDemoAndAcceptsOnlyTheRightPassword()
+        FreshCopy()
+        GlobalData.CmpName = ""
+        Dim F As New FrmLogin
+        F.Show()
+        Assert.Equal("DEMO", F.CmbCompany.Text)
+        Assert.Matches("^\d{4}-\d{2}$", F.CmbYear.Text)
+        F.TxtPwd.Text = "wrong"
+        Dim Shown = DismissingMessages(Sub() F.BtnLogin.PerformClick())
+        Assert.Single(Shown)
+        Assert.Equal("", GlobalData.CmpName)
+        F.TxtPwd.Text = "admin"
+        F.BtnLogin.PerformClick()
+        Assert.Equal("DEMO", GlobalData.CmpName)
+        Assert.Equal("admin", GlobalData.LoginUser)
+        Assert.Equal(F.CmbYear.Text, GlobalData.CurrentYear)
+    End Sub
+
+    <Fact>
+    Public Sub GetRightsEnablesExactlyTheUsersItems()
+        LogInDemo()
+        OtherDBModule.ExecuteCMDfromOtherDB("Insert into UserRights(ShortName,Rights,CmpCode) values('clerk','MnuItemMaster','DEMO')", GlobalData.MainDBCnStr)
+        OtherDBModule.ExecuteCMDfromOtherDB("Insert into UserRights(ShortName,Rights,CmpCode) values('clerk','MnuRptLedger','DEMO')", GlobalData.MainDBCnStr)
+        GlobalData.LoginUser = "clerk"
+        Dim F As New FrmMain
+        Dim Before = AllItems(F.MenuStrip1.Items).Where(Function(M) Not M.Enabled).ToList
+        CallPrivate(F, "GetRights")
+        Dim Enabled = Before.Where(Function(M) M.Enabled).Select(Function(M) M.Name).OrderBy(Function(N) N)
+        Assert.Equal({"MnuItemMaster", "MnuRptLedger"}, Enabled)
+    End Sub
+
+    Private Function AllItems(Items As ToolStripItemCollection) As IEnumerable(Of ToolStripMenuItem)
+        Dim Menus = Items.OfType(Of ToolStripMenuItem)()
+        Return Menus.Concat(Menus.SelectMany(Function(M) AllItems(M.DropDownItems)))
+    End Function
 End Class
