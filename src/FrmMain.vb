@@ -66,12 +66,12 @@ Partial Public Class FrmMain
         ' With no rows, no menu item is enabled here.
         Dtr = OtherDBModule.ViewTableFromOtherDB(Sqlstr, GlobalData.MainDBCnStr)
         For I = 0 To Dtr.Rows.Count - 1
-            ' Each Rights value is the Name of a menu item, at any depth.
+            ' Each Rights value is the name of a menu item field, matched without case at any depth
+            ' (Mono's Items.Find does not search submenus).
             Menus = Dtr.Rows(I)("Rights").ToString
-            ' Mono's Items.Find does not look inside drop-down menus, so each level is searched
-            ' here. If no menu item has that name, setting Enabled on Nothing throws, so every
-            ' Rights value must match an existing item.
-            MenuItem = FindMenuItem(Me.MenuStrip1.Items, Menus)
+            ' If no menu item has that name, GetProperty returns Nothing and GetValue throws, so
+            ' every Rights value must match an existing item.
+            MenuItem = Me.GetType.GetProperty(Menus, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase).GetValue(Me, Nothing)
             ' This only ever sets Enabled to True. An item with no matching row keeps whatever
             ' state it already has, and duplicate rows enable the same item again with no further
             ' effect.
@@ -79,17 +79,6 @@ Partial Public Class FrmMain
         Next
     End Sub
 
-
-    Private Function FindMenuItem(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
-        For Each Item As ToolStripItem In Items
-            If TypeOf Item Is ToolStripMenuItem Then
-                If String.Compare(Item.Name, Name, True) = 0 Then Return Item
-                FindMenuItem = FindMenuItem(CType(Item, ToolStripMenuItem).DropDownItems, Name)
-                If FindMenuItem IsNot Nothing Then Return FindMenuItem
-            End If
-        Next
-        Return Nothing
-    End Function
 
     Private Sub MnuItemMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuItemMaster.Click
         If FrmItemMast.IsMdiChild = True Then
