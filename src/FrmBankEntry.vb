@@ -38,7 +38,7 @@ Public Class FrmBankEntry
                 TxtAcName1.Text = ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & dt.Rows(0)("AC_ID").ToString)
             End If
             SqlStr = "Select * from Ledger where EntryNo=" & ReturnValue & "" & _
-                        " and CR>0 and EntryType = '" & LblVouType.Text & "'"
+                        " and SrNo=2 and EntryType = '" & LblVouType.Text & "'"
             dt = GridSet(SqlStr)
             If dt.Columns.Count > 0 Then
                 ' The Ledger row's ManualNo replaces the one just read from BankEntry.
@@ -125,9 +125,8 @@ Public Class FrmBankEntry
         DTPDate.Value = Now.Date
         UPD = False
         ChkClere.Checked = True
-        ' Numbers are counted per voucher type from Ledger. Saving a new voucher takes the number
-        ' again.
-        TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger where EntryType = '" & LblVouType.Text & "'")
+        ' Numbers are counted over all of Ledger. Saving a new voucher takes the number again.
+        TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
         ' Going to -1 first makes setting 0 raise SelectedIndexChanged even when 0 was already
         ' selected.
         CmbCashBank.SelectedIndex = -1
@@ -238,7 +237,7 @@ Public Class FrmBankEntry
             SqlStr = "Delete from BankEntry where EntryNo=" & TxtVouNo.Text & " and EntryType = '" & LblVouType.Text & "'"
             ExecuteCmd(SqlStr)
         Else
-            TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger where EntryType = '" & LblVouType.Text & "'")
+            TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
         End If
 
         ' The fill gives NewRow and the command builder the table's columns. Only the added row is

@@ -15,6 +15,7 @@ Public Class FrmContraEntry
             Str = "Select * from Ledger where EntryNo=" & Val(ReturnValue) & " and CR>0"
             DRow = ViewRecord(Str)
             If Not IsNothing(DRow) Then
+                Me.TxtVouNo.Text = ReturnValue : UPD = True
                 Me.DTPDate.Value = DRow("EntryDate")
                 Me.TxtNarration.Text = DRow("Narration").ToString
                 Me.TxtAcCode1.Text = DRow("AC_ID").ToString
