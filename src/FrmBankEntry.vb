@@ -125,8 +125,9 @@ Public Class FrmBankEntry
         DTPDate.Value = Now.Date
         UPD = False
         ChkClere.Checked = True
-        ' Numbers are counted over all of Ledger. Saving a new voucher takes the number again.
-        TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
+        ' Numbers are counted per voucher type from Ledger. Saving a new voucher takes the number
+        ' again.
+        TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger where EntryType = '" & LblVouType.Text & "'")
         ' Going to -1 first makes setting 0 raise SelectedIndexChanged even when 0 was already
         ' selected.
         CmbCashBank.SelectedIndex = -1
@@ -237,7 +238,7 @@ Public Class FrmBankEntry
             SqlStr = "Delete from BankEntry where EntryNo=" & TxtVouNo.Text & " and EntryType = '" & LblVouType.Text & "'"
             ExecuteCmd(SqlStr)
         Else
-            TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
+            TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger where EntryType = '" & LblVouType.Text & "'")
         End If
 
         ' The fill gives NewRow and the command builder the table's columns. Only the added row is

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Debit note and credit note voucher; GlobalData.LedgerType ("DebitNote" or "CreditNote") picks
 ''' the type when the form opens. Each voucher is two Ledger rows with that EntryType and one
-''' EntryNo, counted over all of Ledger: SrNo 1 is the party, debited on a debit note and credited on a
+''' EntryNo, counted per type: SrNo 1 is the party, debited on a debit note and credited on a
 ''' credit note, and SrNo 2 is the other account on the other side.
 ''' </summary>
 Public Class FrmLedgerEntryNew
@@ -27,7 +27,7 @@ Public Class FrmLedgerEntryNew
     End Function
 
     Private Function NextVouNo() As Integer
-        Return Val(GetTable("Select Max(EntryNo) from Ledger").Rows(0)(0).ToString) + 1
+        Return Val(GetTable("Select Max(EntryNo) from Ledger where EntryType=?", LblVouType.Text).Rows(0)(0).ToString) + 1
     End Function
 
     Private Sub DeleteEntry(ByVal LNo As Integer)

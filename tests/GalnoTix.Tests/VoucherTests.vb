@@ -70,7 +70,7 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
-    Public Sub BankDepositTakesTheNextLedgerNumberAndReopensWithItsCashAccount()
+    Public Sub BankDepositIsNumberedPerTypeAndReopensWithItsCashAccount()
         LogInDemo(Licensed:=True)
         ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,1,'PAYMENT',#01-May-2026#,1,11,10,0,'YES')")
         GlobalData.LedgerType = "BankEntry"
@@ -82,10 +82,10 @@ Public Class VoucherTests
         Dim B = Rows("Select Ac_ID, Amount, TrascType from BankEntry where EntryType='BankEntry'")
         Assert.Equal(1, B.Rows.Count)
         Assert.Equal("DEPOSIT", B.Rows(0)("TrascType"))
-        Assert.Equal(2, CInt(ViewSingleRecord("Select Count(*) from Ledger where EntryNo=2 and EntryType='BankEntry'")))
+        Assert.Equal(2, CInt(ViewSingleRecord("Select Count(*) from Ledger where EntryNo=1 and EntryType='BankEntry'")))
         Assert.Equal(1000.0, FunModule.GetAcClBal(3, Now.Date.AddDays(1)))
         Assert.Equal(-1000.0, FunModule.GetAcClBal(12, Now.Date.AddDays(1)))
-        GlobalData.ReturnValue = "2"
+        GlobalData.ReturnValue = "1"
         CallPrivate(F, "DisplayRecord")
         Assert.Equal({"12", "3"}, {F.TxtAcCode1.Text, F.TxtAcCode2.Text})
         F.Close()
