@@ -467,9 +467,7 @@ Partial Public Class FrmTranPesticide
     Private Sub CalculatePer()
         For Each G As DataGridView In {DGVDis, DGVTax}
             For i As Integer = 0 To G.Rows.Count - 1
-                FrmTransaction.CalculatePerRow(G, i, TxtTotalAmount.Text, TxtNetAmount.Text)
-                ' The net is rebuilt after each row, so a later "Net Amount" row sees the rows above it.
-                CalculateGrossAmount()
+                FrmTransaction.CalculatePerRow(G, i)
             Next
         Next
     End Sub

@@ -167,7 +167,7 @@ Partial Public Class FrmTransaction
         ReturnValue = ""
     End Sub
 
-    Private Sub FrmTransaction_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmTransaction_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Dispose()
     End Sub
 
@@ -175,7 +175,7 @@ Partial Public Class FrmTransaction
     ''' Escape closes one layer per press, in this order: other details, stock, taxes. The form
     ''' closes only when none of these panels is open.
     ''' </summary>
-    Private Sub FrmTransaction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmTransaction_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             If PanelOtherDetail.Visible = True Then
                 PanelOtherDetail.Visible = False
@@ -320,7 +320,7 @@ Partial Public Class FrmTransaction
         End If
     End Sub
 
-    Private Sub FrmTransaction_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTransaction_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The financial year comes from CurrentYear. The first four characters give the start
         ' year, and the last two, with "20" in front, give the end year. The allowed range runs
         ' from 1 April of the start year to 31 March of the end year. The "20" prefix only yields

@@ -158,22 +158,22 @@ Partial Public Class FrmTransaction
                         End If
                     End If
                     ' The party gets lines only when the bill is not fully paid. For example,
-                    ' gross 1180 and cash 500 give Net1 680, so the party is debited 1180 and
-                    ' credited 500. With cash 1180, Net1 is 0 and no party line is added.
+                    ' gross 1180 and cash 500 give Net1 680, so the party is credited 1180 and
+                    ' debited 500. With cash 1180, Net1 is 0 and no party line is added.
                     Dim Net1 As Double = Val(TxtGrossAmount.Text) - Val(TxtCash.Text)
                     If Net1 <> 0 Then
                         .Rows.Add()
                         .Rows(.Rows.Count - 1).Cells(0).Value = TxtAcID.Text
                         .Rows(.Rows.Count - 1).Cells(1).Value = TxtAccountName.Text
-                        .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtGrossAmount.Text)
-                        .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                        .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtGrossAmount.Text)
+                        .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         ' A zero or negative paid amount adds no second party line.
                         If Val(TxtCash.Text) > 0 Then
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = TxtAcID.Text
                             .Rows(.Rows.Count - 1).Cells(1).Value = TxtAccountName.Text
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
 
                     End If
@@ -255,7 +255,7 @@ Partial Public Class FrmTransaction
                             .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
                         End If
                     End If
-                    ' Party lines use the same rule and the same sides as in purchase.
+                    ' Party lines: the gross is debited and the paid amount credited.
                     Dim Net1 As Double = Val(TxtGrossAmount.Text) - Val(TxtCash.Text)
                     If Net1 <> 0 Then
                         .Rows.Add()
@@ -469,20 +469,20 @@ Partial Public Class FrmTransaction
                             .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
                         End If
                     End If
-                    ' The party lines keep the same sides as in every other branch.
+                    ' The party is credited the gross and debited the paid amount, as in purchase.
                     Dim Net1 As Double = Val(TxtGrossAmount.Text) - Val(TxtCash.Text)
                     If Net1 <> 0 Then
                         .Rows.Add()
                         .Rows(.Rows.Count - 1).Cells(0).Value = TxtAcID.Text
                         .Rows(.Rows.Count - 1).Cells(1).Value = TxtAccountName.Text
-                        .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtGrossAmount.Text)
-                        .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                        .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtGrossAmount.Text)
+                        .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         If Val(TxtCash.Text) > 0 Then
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = TxtAcID.Text
                             .Rows(.Rows.Count - 1).Cells(1).Value = TxtAccountName.Text
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
 
                     End If

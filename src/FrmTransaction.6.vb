@@ -441,9 +441,7 @@ Partial Public Class FrmTransaction
     Private Sub CalculatePer()
         For Each G As DataGridView In {DGVDis, DGVTax}
             For i As Integer = 0 To G.Rows.Count - 1
-                CalculatePerRow(G, i, TxtTotalAmount.Text, TxtNetAmount.Text)
-                ' The net is rebuilt after each row, so a later "Net Amount" row sees the rows above it.
-                CalculateGrossAmount()
+                CalculatePerRow(G, i)
             Next
         Next
     End Sub
@@ -462,20 +460,13 @@ Partial Public Class FrmTransaction
 
     ''' <summary>
     ''' For the DGVDis and DGVTax of this form and FrmTranPesticide: 0 name, 1 On, 2 +/-, 3 taxable,
-    ''' 4 %, 5 amount, 6 UENO. A row with a percentage takes its taxable from On (the total, the net
-    ''' or an earlier row of the grid by name) and its amount is the taxable plus the percentage.
+    ''' 4 GST %, 5 amount, 6 UENO. As in the tax panel (TxtPer_Leave), the amount is the taxable plus
+    ''' its percentage; SaveTable1 books column 3 as taxable and 5 less 3 as GST.
     ''' </summary>
-    Friend Shared Sub CalculatePerRow(ByVal G As DataGridView, ByVal i As Integer, ByVal Total As String, ByVal Net As String)
+    Friend Shared Sub CalculatePerRow(ByVal G As DataGridView, ByVal i As Integer)
         With G.Rows(i)
             If Val(.Cells(4).Value.ToString) <= 0 Then Exit Sub
-            Dim Base As Double = Val(.Cells(3).Value.ToString)
-            If .Cells(1).Value.ToString = "Total Amount" Then Base = Val(Total)
-            If .Cells(1).Value.ToString = "Net Amount" Then Base = Val(Net)
-            For j As Integer = 0 To i - 1
-                If G.Rows(j).Cells(0).Value.ToString = .Cells(1).Value.ToString Then Base = Val(G.Rows(j).Cells(5).Value.ToString)
-            Next
-            .Cells(3).Value = Format(Base, "0.00")
-            .Cells(5).Value = Format(Base * (1 + Val(.Cells(4).Value.ToString) / 100), "0.00")
+            .Cells(5).Value = Format(Val(.Cells(3).Value.ToString) * (1 + Val(.Cells(4).Value.ToString) / 100), "0.00")
         End With
     End Sub
 
@@ -487,5 +478,260 @@ Partial Public Class FrmTransaction
             SignedTotal += If(R.Cells(2).Value.ToString = "+", 1, -1) * Val(R.Cells(5).Value.ToString)
         Next
     End Function
+
+
+    Private Sub BtnSave1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave1.Click
+        If TxtAcID.Text = "" Then
+            MsgBox("Select Account", MsgBoxStyle.Critical, Me.Text)
+            BtnAccount.Focus()
+            Exit Sub
+        End If
+        If DGV1.RowCount < 1 Then
+            MsgBox("Select Items!", MsgBoxStyle.Critical, Me.Text)
+            TxtITemID.Focus()
+            Exit Sub
+        End If
+        ' A new bill takes its numbers at save time, so bills saved since the form opened are counted.
+        If UPD = False Then GenrateNextNo()
+        Update_Stock = CheckUpdateStock()
+        SaveRecord("Select * from TransactionMast where UTNO=" & Val(TxtUniqTNO.Text), UPD, 1, Me)
+        ' Lines, charges and stock of the bill are written again from the grids on every save.
+        ExecuteCmd("Delete from TransactionDetail where UTNO=" & Val(TxtUniqTNO.Text))
+        ExecuteCmd("Delete from TransactionTaxes where UTNO=" & Val(TxtUniqTNO.Text))
+        ExecuteCmd("Delete from ItemStock where TrEntryType='" & Replace(LblTransactionType.Text, "'", "''") & "' and TrEntryNo=" & Val(TxtUniqTNO.Text))
+        For RwNo = 0 To DGV1.RowCount - 1
+            SaveRecord("Select * from TransactionDetail", False, 2, Me)
+        Next
+        TaxDis = "DIS"
+        For RwNo = 0 To DGVDis.RowCount - 1
+            SaveRecord("Select * from TransactionTaxes", False, 3, Me)
+        Next
+        TaxDis = "TAX"
+        For RwNo = 0 To DGVTax.RowCount - 1
+            SaveRecord("Select * from TransactionTaxes", False, 3, Me)
+        Next
+        If Update_Stock = True Then
+            For RwNo = 0 To DGV1.RowCount - 1
+                If StockUpdateFor = "O" Then
+                    SaveOutWard(Val(DGV1.Rows(RwNo).Cells(14).Value.ToString), 4)
+                    SaveOutWard(Val(DGV1.Rows(RwNo).Cells(19).Value.ToString), 5)
+                Else
+                    SaveRecord("Select * from ItemStock", False, 4, Me)
+                    If Val(DGV1.Rows(RwNo).Cells(19).Value.ToString) > 0 Then SaveRecord("Select * from ItemStock", False, 5, Me)
+                End If
+            Next
+        End If
+        If Update_Ac = True Then UpdateAccount()
+        UpdateLog(IIf(UPD, "UPDATE", "INSERT"), LblTransactionType.Text, TxtUniqTNO.Text)
+        If SMSReq = 1 Then SendSMS(Val(TxtAcID.Text), MessageText(SMSMessage), DTPDate.Value)
+        If WHReq = 1 Then SendWhatsapp(TxtAcID.Text, MessageText(WHMessage))
+        MsgBox("Record Sucessfully Updated!", MsgBoxStyle.Information, Me.Text)
+        ReturnValue = ""
+        DGV1.Rows.Clear()
+        FrmTransaction_Load(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Books NewQty of row RwNo out of stock through SaveTable4 or 5, from the batch chosen in cell
+    ''' 30 first, then from the other batches of the item in the godown in entry order.
+    ''' </summary>
+    Private Sub SaveOutWard(ByVal NewQty As Double, ByVal TableNo As Integer)
+        Dim Da As New OleDb.OleDbDataAdapter("Select Qty, SysBatchNo from SysBatchWiseStock where Item_ID=? and Godown=? Order By SrNo", Cnstr)
+        Da.SelectCommand.Parameters.AddWithValue("@Item_ID", Val(DGV1.Rows(RwNo).Cells(1).Value.ToString))
+        Da.SelectCommand.Parameters.AddWithValue("@Godown", CmbGodown.Text)
+        Dim Ds As New DataSet
+        Da.Fill(Ds, "Tbl1")
+        For Each Chosen As Boolean In {True, False}
+            For Each R As DataRow In Ds.Tables("Tbl1").Rows
+                If NewQty <= 0 Then Exit Sub
+                If (R("SysBatchNo").ToString = DGV1.Rows(RwNo).Cells(30).Value.ToString) = Chosen Then
+                    Qty = Math.Min(NewQty, Val(R("Qty").ToString))
+                    SysBatchNo = Val(R("SysBatchNo").ToString)
+                    SaveRecord("Select * from ItemStock", False, TableNo, Me)
+                    NewQty = NewQty - Qty
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The message of SMS_WH_SETTING with its placeholders filled from this bill.
+    ''' </summary>
+    Private Function MessageText(ByVal Msg As String) As String
+        Return Msg.Replace("[CompanyName]", ValidCompName).Replace("[customer]", TxtAccountName.Text).Replace("[TB]", TxtTNo.Text).Replace("[TM]", TxtGrossAmount.Text)
+    End Function
+
+    Private Sub BtnTaxAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTaxAdd.Click
+        TxtRowNo.Text = ""
+        If AcUpdateFor = "P" Then
+            AddCombo("Select Account_Name from AcForTaxQuery where TrType='PURCHASE'", CmbTax, "")
+        Else
+            AddCombo("Select Account_Name from AcForTaxQuery where TrType='SALE'", CmbTax, "")
+        End If
+        CmbOn.Items.Clear()
+        CmbOn.Items.Add("Net Amount")
+        CmbOn.Items.Add("Gross Amount")
+        CmbOn.SelectedIndex = 0
+        CmbPM.SelectedIndex = 0
+        txttaxAmt.Text = TxtNetAmount.Text
+        TaxFor = "TAX"
+        PanelTaxes.Visible = True
+        CmbTax.Focus()
+    End Sub
+
+    Private Sub BtnDisAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDisAdd.Click
+        TxtRowNo.Text = ""
+        CmbTax.Items.Clear()
+        CmbTax.Text = ""
+        CmbOn.Items.Clear()
+        CmbOn.Items.Add("Total Amount")
+        CmbOn.Items.Add("Net Amount")
+        CmbOn.SelectedIndex = 0
+        CmbPM.SelectedIndex = 1
+        txttaxAmt.Text = ""
+        TaxFor = "DIS"
+        PanelTaxes.Visible = True
+        CmbTax.Focus()
+    End Sub
+
+    Private Sub BtnTaxClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnTaxClose.Click
+        PanelTaxes.Visible = False
+    End Sub
+
+    Private Sub txttaxAmt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txttaxAmt.KeyPress
+        OnlyNumeric(sender, e)
+    End Sub
+
+    Private Sub DGVTax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGVTax.KeyDown, DGVDis.KeyDown
+        If e.KeyCode = Keys.Delete AndAlso sender.CurrentRow IsNot Nothing Then
+            If MsgBox("Are you sure to Delete this Tax!", MsgBoxStyle.YesNo, Me.Text) = vbYes Then sender.Rows.RemoveAt(sender.CurrentRow.Index)
+            CalculateGrossAmount()
+        End If
+    End Sub
+
+    Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
+        If e.KeyCode = Keys.Delete AndAlso DGV1.CurrentRow IsNot Nothing Then
+            If MsgBox("Are you sure to Delete this Item!", MsgBoxStyle.YesNo, Me.Text) <> vbYes Then Exit Sub
+            DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)
+            TxtTotalAmount.Text = ""
+            For i As Integer = 0 To DGV1.Rows.Count - 1
+                DGV1.Rows(i).Cells(0).Value = i + 1
+                TxtTotalAmount.Text = Format(Val(TxtTotalAmount.Text) + Val(DGV1.Rows(i).Cells(28).Value.ToString), "0.00")
+            Next
+            CalculateGrossAmount()
+        End If
+    End Sub
+
+    Private Sub DGVStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGVStock.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            If DGVStock.RowCount < 1 Then Exit Sub
+            ' Stock grid columns follow the query: 1 Qty, 2 Rate, 4 Batch_No, 5 ExpiryDate, 7 SysBatchNo.
+            TxtPurcRate.Text = DGVStock.CurrentRow.Cells(2).Value.ToString
+            TxtBatchNo.Text = DGVStock.CurrentRow.Cells(4).Value.ToString
+            If DGVStock.CurrentRow.Cells(5).Value.ToString <> "" Then TxtExpDate.Text = DGVStock.CurrentRow.Cells(5).Value.ToString
+            If StockUpdateFor = "O" Then TxtSysBatchNo.Text = DGVStock.CurrentRow.Cells(7).Value.ToString
+            e.Handled = True
+            PanelStock.Visible = False
+            TxtQty.Focus()
+        End If
+    End Sub
+
+    Private Sub TxtAcID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAcID.TextChanged
+        LblAcBal.Text = Format(GetAcClBal(Val(TxtAcID.Text), DTPDate.Value), "0.00")
+        ' The account's open orders and challans are offered for this bill.
+        Dim TrType As String = IIf(AcUpdateFor = "P", "Purchase", "Sale")
+        AddCombo("Select TNO from TransactionMast where Tr_Type='" & TrType & " Order' and Ac_ID=" & Val(TxtAcID.Text) & " Order By TNO", CmbOrderNo, "")
+        AddCombo("Select TNO from TransactionMast where Tr_Type='" & TrType & " Delivery Challan' and Ac_ID=" & Val(TxtAcID.Text) & " Order By TNO", CmbDCNo, "")
+    End Sub
+
+    Private Sub CmbOrderNo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbOrderNo.SelectedIndexChanged, CmbDCNo.SelectedIndexChanged
+        If sender.Text = "" Or UPD = True Then Exit Sub
+        Dim TrType As String = IIf(AcUpdateFor = "P", "Purchase", "Sale") & IIf(sender Is CmbOrderNo, " Order", " Delivery Challan")
+        Dim DR As DataRow = ViewRecord("Select UTNO, TrDate from TransactionMast where Tr_Type='" & TrType & "' and TNO=" & Val(sender.Text))
+        If IsNothing(DR) Then Exit Sub
+        ' The lines, charges and taxes of the order or challan are taken into this bill as new lines;
+        ' the bill keeps its own number, date and reference.
+        Dim No As String = sender.Text
+        Dim TrDate As Date = DTPDate.Value
+        DGV1.Rows.Clear()
+        ReturnValue = DR("UTNO").ToString
+        DisplayRecord()
+        sender.Text = No
+        DTPDate.Value = TrDate
+        If sender Is CmbOrderNo Then TxtOrderDate.Text = Format(DR("TrDate"), "dd/MM/yyyy") Else TxtDCDate.Text = Format(DR("TrDate"), "dd/MM/yyyy")
+        BtnPrint.Visible = False
+        UPD = False
+        TxtRefNo.Text = ""
+        For i As Integer = 0 To DGV1.Rows.Count - 1
+            DGV1.Rows(i).Cells(29).Value = ""
+        Next
+        For Each G As DataGridView In {DGVDis, DGVTax}
+            For i As Integer = 0 To G.Rows.Count - 1
+                G.Rows(i).Cells(6).Value = ""
+            Next
+        Next
+        GenrateNextNo()
+    End Sub
+
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        ReturnValue = TxtUniqTNO.Text
+        TransactionType = LblTransactionType.Text
+        FrmTRPrintTo.ShowDialog()
+    End Sub
+
+    Private Sub LnkAnotherDetails_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkAnotherDetails.LinkClicked
+        PanelOtherDetail.Visible = True
+        TxtPartyAddress.Focus()
+    End Sub
+
+    Private Sub BtnReturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReturn.Click
+        PanelOtherDetail.Visible = False
+    End Sub
+
+    Private Sub LastBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastBill.Click
+        dg1.DataSource = GridSet("Select TNO, TrDate, Ac_Name, GrossAmount from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "' and UTNO=(Select Max(UTNO) from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "')")
+        PanelLastBill.Visible = True
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        PanelLastBill.Visible = False
+    End Sub
+
+    Private Sub TxtRoundOf_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRoundOf.Leave
+        CalculateGrossAmount()
+    End Sub
+
+    Private Sub txtIGSTPer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIGSTPer.Leave
+        TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    Private Sub CmbItemType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbItemType.SelectedIndexChanged
+        GlobalData.ItemType = CmbItemType.Text
+    End Sub
+
+    Private Sub TxtPurcRate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPurcRate.TextChanged, TxtRate.TextChanged
+        LblPRate.Text = TxtPurcRate.Text
+        LblSRate.Text = TxtRate.Text
+    End Sub
+
+    Private Sub LblPRate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblPRate.TextChanged, LblSRate.TextChanged
+        If Val(LblPRate.Text) > 0 Then LblProfitPer.Text = Format((Val(LblSRate.Text) - Val(LblPRate.Text)) * 100 / Val(LblPRate.Text), "0.00")
+    End Sub
+
+    Private Sub CmbArea_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbArea.Enter
+        LblAddAreaTip.Visible = True
+    End Sub
+
+    Private Sub CmbArea_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbArea.Leave
+        LblAddAreaTip.Visible = False
+    End Sub
+
+    Private Sub CmbSalesMan_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbSalesMan.Enter
+        LblAddTip.Visible = True
+    End Sub
+
+    Private Sub CmbSalesMan_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbSalesMan.Leave
+        LblAddTip.Visible = False
+    End Sub
 
 End Class

@@ -2,8 +2,13 @@ Imports System.Data.SqlClient
 Imports BarcodeLib
 Imports HPLib
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmTransaction
     Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Lbl3 As System.Windows.Forms.Label

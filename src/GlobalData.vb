@@ -1036,7 +1036,7 @@ Module GlobalData
                 FrmTransaction.Update_Stock = True
                 FrmTransaction.StockUpdateFor = "O"
             End If
-            If .LblTransactionType.Text = "Cash Sale" Or .LblTransactionType.Text = "Credit Sale" Or .LblTransactionType.Text = "WholeSale" Or FrmTranPesticide.LblTransactionType.Text = "Pesticide Sale" Then
+            If .LblTransactionType.Text = "Cash Sale" Or .LblTransactionType.Text = "Credit Sale" Or .LblTransactionType.Text = "WholeSale" Or .LblTransactionType.Text = "Pesticide Sale" Then
                 Dim SqlStr As String
                 SqlStr = "Select * from ModuleSelection where ModuleName='Sale Order' and IsRequired='YES'"
                 If RowStatus(SqlStr) = False Then
