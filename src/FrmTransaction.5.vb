@@ -9,7 +9,7 @@ Partial Public Class FrmTransaction
         CalAcValue()
 
         Dim Sql As String
-        Sql = "Delete from Ledger where RefNo=" & TxtUniqTNO.Text
+        Sql = "Delete from Ledger where RefNo=" & TxtUniqTNO.Text & " and EntryType='" & Replace(LblTransactionType.Text, "'", "''") & "'"
         DBHandel.ExecuteCmd(Sql)
 
         Dim EntryNo As Integer
