@@ -610,6 +610,15 @@ Partial Public Class FrmTransaction
     End Sub
 
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
+        ' F2 takes the line back into the entry row; BtnAdd writes it over the same line (TxtRwNo).
+        If e.KeyCode = Keys.F2 AndAlso DGV1.CurrentRow IsNot Nothing Then
+            Dim Boxes() As Control = {Nothing, TxtITemID, TxtItemCode, TxtBrandName, TxtItemName, TxtItemDesc, TxtItemType, TxtCompany, TxtPackingSize, TxtColour, TxtItemSize, TxtModel, TxtBatchNo, TxtExpDate, TxtQty, TxtUnit, TxtRate, TxtMRP, TxtAmount, TxtFreeQty, TxtDisPer, TxtDiscount, TxtVATPer, TxtVAT, TxtExpPer, TxtExp, txtIGSTPer, txtIGST, TxtTotal, TxtUNO, TxtSysBatchNo}
+            For c As Integer = 1 To 30
+                Boxes(c).Text = DGV1.CurrentRow.Cells(c).Value.ToString
+            Next
+            TxtRwNo.Text = DGV1.CurrentRow.Index
+            TxtQty.Focus()
+        End If
         If e.KeyCode = Keys.Delete AndAlso DGV1.CurrentRow IsNot Nothing Then
             If MsgBox("Are you sure to Delete this Item!", MsgBoxStyle.YesNo, Me.Text) <> vbYes Then Exit Sub
             DGV1.Rows.RemoveAt(DGV1.CurrentRow.Index)

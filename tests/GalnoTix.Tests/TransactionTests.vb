@@ -146,14 +146,19 @@ Public Class TransactionTests
         GlobalData.ReturnValue = UTNO
         F = Open("Credit Purchase")
         Assert.Equal(1, F.DGV1.Rows.Count)
+        F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells(1)
+        CallPrivate(F, "DGV1_KeyDown", F.DGV1, New KeyEventArgs(Keys.F2))
+        F.TxtQty.Text = "12"
+        F.TxtTotal.Text = Format(CallPrivate(F, "CalculateTotal"), "0.00")
+        DismissingMessages(Sub() F.BtnAdd.PerformClick())
         AddLine(F, 2, 3, 100)
         Save(F, 101)
         F.Close()
         Assert.Equal("1", ViewSingleRecord("Select Count(*) from TransactionMast"))
-        Assert.Equal(800.0, Val(ViewSingleRecord("Select GrossAmount from TransactionMast where UTNO=" & UTNO)))
-        Assert.Equal(10.0, Stock(1))
+        Assert.Equal(900.0, Val(ViewSingleRecord("Select GrossAmount from TransactionMast where UTNO=" & UTNO)))
+        Assert.Equal(12.0, Stock(1))
         Assert.Equal(3.0, Stock(2))
-        Assert.Equal(-800.0, Posted(UTNO, 101))
+        Assert.Equal(-900.0, Posted(UTNO, 101))
     End Sub
 
     <Fact>
