@@ -573,7 +573,7 @@ Partial Public Class FrmTransaction
         CmbOn.Items.Add("Gross Amount")
         CmbOn.SelectedIndex = 0
         CmbPM.SelectedIndex = 0
-        txttaxAmt.Text = TxtNetAmount.Text
+        txttaxAmt.Text = ""
         TaxFor = "TAX"
         PanelTaxes.Visible = True
         CmbTax.Focus()
@@ -587,7 +587,7 @@ Partial Public Class FrmTransaction
         CmbOn.Items.Add("Total Amount")
         CmbOn.Items.Add("Net Amount")
         CmbOn.SelectedIndex = 0
-        CmbPM.SelectedIndex = 1
+        CmbPM.SelectedIndex = 0
         txttaxAmt.Text = ""
         TaxFor = "DIS"
         PanelTaxes.Visible = True
