@@ -141,14 +141,14 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(3).Value = Disc
                     End If
                     ' Any combo text other than "BANK", including empty, posts to the cash
-                    ' account. Bank goes on the debit side and cash on the credit side.
+                    ' account. Cash and bank paid are credited, as the party is debited what is paid.
                     If Val(TxtCash.Text) <> 0 Then
                         If CmbCashBank.Text = "BANK" Then
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.BankAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "BANK"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
-                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
@@ -239,7 +239,7 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = Disc
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""
                     End If
-                    ' Cash and bank take the same sides as in purchase.
+                    ' Cash and bank received are debited, as the party is credited what is received.
                     If Val(TxtCash.Text) <> 0 Then
                         If CmbCashBank.Text = "BANK" Then
                             .Rows.Add()
@@ -251,8 +251,8 @@ Partial Public Class FrmTransaction
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "Cash A/c"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
                     End If
                     ' Party lines: the gross is debited and the paid amount credited.
@@ -352,7 +352,7 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = Disc
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""
                     End If
-                    ' Cash and bank are not reversed for returns; they keep the purchase sides.
+                    ' Cash and bank refunded are debited, as the party is credited the refund.
                     If Val(TxtCash.Text) <> 0 Then
                         If CmbCashBank.Text = "BANK" Then
                             .Rows.Add()
@@ -364,8 +364,8 @@ Partial Public Class FrmTransaction
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "Cash A/c"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
                     End If
                     ' The party lines are not reversed for returns either: the gross is debited
@@ -459,8 +459,8 @@ Partial Public Class FrmTransaction
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.BankAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "BANK"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
-                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc

@@ -162,6 +162,28 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
+    Public Sub CashOrBankPaidOnABillBalancesAgainstTheParty()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        AddLine(F, 1, 10, 50)
+        F.CmbCashBank.Text = "BANK"
+        F.TxtCash.Text = "200"
+        Dim Purc = Save(F, 101)
+        F.Close()
+        Assert.Equal(-200.0, Posted(Purc, GlobalData.BankAc))
+        AssertBalanced(Purc)
+
+        F = Open("Credit Sale")
+        AddLine(F, 1, 4, 60)
+        F.TxtCash.Text = "100"
+        Dim Sale = Save(F, 102)
+        F.Close()
+        Assert.Equal(100.0, Posted(Sale, GlobalData.CashAc))
+        Assert.Equal(140.0, Posted(Sale, 102))
+        AssertBalanced(Sale)
+    End Sub
+
+    <Fact>
     Public Sub ALineWithNoItemIsRefused()
         LogInWithMasters()
         Dim F = Open("Cash Sale")
