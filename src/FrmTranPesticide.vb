@@ -130,14 +130,13 @@ Partial Class FrmTranPesticide
                     End If
                     If Val(TxtCash.Text) <> 0 Then
                         ' Only the exact text "BANK" selects the bank account; any other selection
-                        ' is treated as cash. In every branch the bank row is written on DR and
-                        ' the cash row on CR.
+                        ' is treated as cash. Cash and bank stand opposite the party's paid line.
                         If CmbCashBank.Text = "BANK" Then
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.BankAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "BANK"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
-                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
@@ -238,8 +237,8 @@ Partial Class FrmTranPesticide
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "Cash A/c"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
                     End If
                     DisRs = Val(TxtGrossAmount.Text) - Val(TxtCash.Text)
@@ -339,8 +338,8 @@ Partial Class FrmTranPesticide
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "Cash A/c"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
-                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
                         End If
                     End If
                     ' The party and cash rows in the return branches use the same sides as the
@@ -428,8 +427,8 @@ Partial Class FrmTranPesticide
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.BankAc
                             .Rows(.Rows.Count - 1).Cells(1).Value = "BANK"
-                            .Rows(.Rows.Count - 1).Cells(2).Value = Val(TxtCash.Text)
-                            .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                            .Rows(.Rows.Count - 1).Cells(3).Value = Val(TxtCash.Text)
+                            .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.CashAc
