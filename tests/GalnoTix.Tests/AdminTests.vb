@@ -1,0 +1,186 @@
+Imports System.IO
+Imports System.Xml.Linq
+Imports GalnoTix
+Imports HPLib.DBHandel
+
+''' <summary>Admin and utility jobs: year end, backup and restore, the Tally export, settings and the licence.</summary>
+Public Class AdminTests
+
+    ''' <summary>Runs Act while a timer answers every message box it shows with the button Answer; returns their texts.</summary>
+    Private Shared Function Answering(Answer As String, Act As Action) As List(Of String)
+        Dim Seen As New List(Of String)
+        Dim T As New Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If F.GetType.Name = "DialogForm" Then Descendants(F).OfType(Of Button).First(Function(C) C.Text.Replace("&", "") = "Save").PerformClick()
+                                   If F.GetType.Name.Contains("MessageBox") Then
+                                       Seen.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F).ToString)
+                                       Dim B = F.Controls.OfType(Of Button).FirstOrDefault(Function(C) C.Text.Replace("&", "") = Answer)
+                                       If B IsNot Nothing Then B.PerformClick() Else F.Close()
+                                   End If
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            Act()
+        Finally
+            T.Stop()
+        End Try
+        Return Seen
+    End Function
+
+    ''' <summary>The project's default instance of a form, as its own code reaches it by the class name.</summary>
+    Private Shared Function DefaultInstance(Name As String) As Form
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim Forms = GetType(FrmMain).Assembly.GetType("GalnoTix.My.MyProject").GetProperty("Forms", Flags).GetValue(Nothing)
+        Return Forms.GetType.GetProperty(Name, Flags).GetValue(Forms)
+    End Function
+
+    Private Shared Function Descendants(C As Control) As IEnumerable(Of Control)
+        Return C.Controls.Cast(Of Control).SelectMany(Function(K) {K}.Concat(Descendants(K)))
+    End Function
+
+    <Fact>
+    Public Sub ANewCompanyIsListedAtLoginAndItsAdminLogsInWithEveryMenu()
+        FreshCopy()
+        GlobalData.CmpName = ""
+        Dim Login As FrmLogin = DefaultInstance("FrmLogin")
+        Login.Show()
+        Dim R As New FrmRegistration
+        R.Show()
+        Assert.Matches("^\d{5}-\d{5}-\d{5}-\d{5}$", R.TxtMachineCode.Text)
+        R.TxtCmpCode.Text = "ACME" : R.TxtCmpName.Text = "Acme Traders" : R.TxtShortName.Text = "boss"
+        R.TxtPwd.Text = "pw" : R.TxtRePwd.Text = "pw"
+        DismissingMessages(Sub() R.BtnSave.PerformClick())
+        Dim Cmp = OtherDBModule.ViewRecordFromOtherDB("Select * from CompanyInfo where CmpCode='ACME'", GlobalData.MainDBCnStr)
+        Assert.Equal(Now.Date, CDate(Cmp("RegDate")))
+        Assert.Equal("", Cmp("SerialKey").ToString)
+        Login.CmbCompany.Text = "ACME"
+        Assert.Equal(1, Login.CmbYear.Items.Count)
+        Login.TxtUName.Text = "boss" : Login.TxtPwd.Text = "pw"
+        Login.BtnLogin.PerformClick()
+        Assert.Equal("ACME", GlobalData.CmpName)
+        Dim M As New FrmMain
+        CallPrivate(M, "GetRights")
+        Assert.True(M.MnuAdmin.Enabled And M.MnuCompanyInfo.Enabled And M.MnuBackup.Enabled)
+        ' The same code again is refused.
+        Dim R2 As New FrmRegistration
+        R2.Show()
+        R2.TxtCmpCode.Text = "acme" : R2.TxtCmpName.Text = "Other" : R2.TxtShortName.Text = "x" : R2.TxtPwd.Text = "x" : R2.TxtRePwd.Text = "x"
+        Assert.Equal({"This Company Code is alredy exists!"}, Answering("OK", Sub() R2.BtnSave.PerformClick()))
+        Login.Close() : R2.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AUsersRightsEnableOnlyTheTickedMenusAtTheirNextLogin()
+        LogInDemo()
+        Dim U As New FrmUserMaster
+        U.Show()
+        U.TxtShortName.Text = "clerk" : U.TxtFullName.Text = "Clerk" : U.TxtPwd.Text = "c1" : U.TxtRePwd.Text = "c1" : U.CmbUserRole.Text = "USER"
+        DismissingMessages(Sub() U.BtnSave.PerformClick())
+        Dim R As New FrmUserRights
+        R.Show()
+        R.CmbUser.Text = "clerk"
+        For Each Key In {"MnuUtility", "MnuReminder", "MnuBackup"}
+            R.TVRights.Nodes.Find(Key, True)(0).Checked = True
+        Next
+        DismissingMessages(Sub() R.BtnSave.PerformClick())
+        GlobalData.LoginUser = "clerk"
+        Dim M As New FrmMain
+        CallPrivate(M, "GetRights")
+        Assert.True(M.MnuReminder.Enabled And M.MnuBackup.Enabled)
+        Assert.False(M.MnuEWM.Enabled Or M.MnuAdmin.Enabled Or M.MnuMaster.Enabled)
+        U.Close() : R.Close()
+    End Sub
+
+    <Fact>
+    Public Sub YearEndMakesTheNextYearWithClosingBalancesAsOpeningAndTheStockCarried()
+        LogInDemo()
+        ReportTests.SeedEntries()
+        Dim F As New FrmYearEnd
+        F.Show()
+        Dim Said = Answering("Yes", Sub() F.BtnYearEnd.PerformClick())
+        Assert.Contains("Year end Process Sucessfully Completed!", String.Join("|", Said))
+        Dim St As Integer = CInt(Left(GlobalData.CurrentYear, 4)) + 1
+        Dim NewYear As String = St & "-" & Format((St + 1) Mod 100, "00")
+        Dim NewDb As String = Path.Combine(GlobalData.DBFolderPath, "DEMO", NewYear & ".accdb")
+        Assert.True(File.Exists(NewDb))
+        Dim Cn As String = "Provider=Microsoft.ACE.OLEDB.12.0; Data Source=" & NewDb
+        Dim Bal = Function(Id As Integer) OtherDBModule.ViewRecordFromOtherDB("Select Opening_Balance, CRDR from AcMaster where Ac_ID=" & Id, Cn)
+        ' Debtor 177 - 50 = 127 Dr; supplier 118 Cr; cash 50 - 20 = 30 Dr.
+        Assert.Equal(127.0, CDbl(Bal(14)("Opening_Balance"))) : Assert.Equal("DR", Bal(14)("CRDR"))
+        Assert.Equal(118.0, CDbl(Bal(15)("Opening_Balance"))) : Assert.Equal("CR", Bal(15)("CRDR"))
+        Assert.Equal("0", OtherDBModule.ViewRecordFromOtherDB("Select Count(*) from Ledger", Cn)(0).ToString)
+        ' Twelve of item 1 left, in two batches.
+        Assert.Equal(12.0, CDbl(OtherDBModule.ViewRecordFromOtherDB("Select Sum(InWard) from ItemStock where ITEM_ID=1", Cn)(0)))
+        ' The login screen lists that year for DEMO.
+        Dim L As New FrmLogin
+        L.Show()
+        L.CmbCompany.Text = "DEMO"
+        Assert.Contains(NewYear, L.CmbYear.Items.Cast(Of Object).Select(Function(O) O.ToString))
+        L.Dispose()
+        ' A second run finds the year made and changes nothing.
+        Dim G As New FrmYearEnd
+        G.Show()
+        Assert.Contains("Year End Process Is Alredy Completed!", String.Join("|", Answering("Yes", Sub() G.BtnYearEnd.PerformClick())))
+        F.Close() : G.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BackupCopiesTheYearFileAndRestoreBringsItBack()
+        LogInDemo()
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "galnotix-bk-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Dir)
+        ExecuteCmd("Update GenralSetting set Terms='Before' where ID=1")
+        Dim F As New FrmBackUp
+        F.Show()
+        F.TxtLocation.Text = Dir
+        DismissingMessages(Sub() F.BtnBackup.PerformClick())
+        Dim Bk As String = Directory.GetFiles(Dir).Single
+        Assert.StartsWith("DEMO_" & GlobalData.CurrentYear & "_", Path.GetFileName(Bk))
+        ExecuteCmd("Update GenralSetting set Terms='After' where ID=1")
+        F.TxtBackupFile.Text = Bk
+        Dim Said = Answering("Yes", Sub() F.BtnRestore.PerformClick())
+        Assert.Equal({"Restore Process Sucessfully Completed!"}, Said)
+        Assert.Equal("Before", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RestoreOfAnotherCompanysFileAsksAndStopsOnNo()
+        LogInDemo()
+        Dim Bk As String = Path.Combine(Path.GetTempPath(), "OTHER_" & GlobalData.CurrentYear & "_x.accdb")
+        File.Copy(GlobalData.DatabasePath, Bk, True)
+        ExecuteCmd("Update GenralSetting set Terms='Kept' where ID=1")
+        File.SetLastWriteTime(Bk, Now)
+        Dim F As New FrmBackUp
+        F.Show()
+        F.TxtBackupFile.Text = Bk
+        Dim Said = Answering("No", Sub() F.BtnRestore.PerformClick())
+        Assert.Contains("Missmatch", String.Join("|", Said))
+        Assert.Equal("Kept", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TallyExportWritesVouchersFromTheLedger()
+        LogInDemo()
+        ReportTests.SeedEntries()
+        Dim F As New FrmExportTally
+        F.Show()
+        Dim Xml As String = Path.Combine(Path.GetTempPath(), "tally-" & Guid.NewGuid.ToString("N") & ".xml")
+        F.SaveFileDialog1.FileName = Xml
+        Answering("OK", Sub() F.BtnTrExport.PerformClick())
+        Dim Doc = XDocument.Load(Xml)
+        Dim V = Doc.Descendants("VOUCHER").ToList
+        Assert.Equal({"Sales", "Purchase", "Receipt"}, V.Select(Function(E) E.Attribute("VCHTYPE").Value).ToArray)
+        Dim Sale = V(0)
+        Assert.Equal("Ram Traders", Sale.Element("PARTYLEDGERNAME").Value)
+        Assert.Equal("-177.00", Sale.Element("LEDGERENTRIES.LIST").Element("AMOUNT").Value)
+        Assert.Equal("Soap", Sale.Element("ALLINVENTORYENTRIES.LIST").Element("STOCKITEMNAME").Value)
+        Dim Rc = V(2)
+        Assert.Equal("Ram Traders", Rc.Element("PARTYLEDGERNAME").Value)
+        Assert.Equal({"50", "-50"}, Rc.Elements("ALLLEDGERENTRIES.LIST").Select(Function(E) E.Element("AMOUNT").Value).ToArray)
+        F.Close()
+    End Sub
+End Class
