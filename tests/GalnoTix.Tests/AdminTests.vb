@@ -3,7 +3,7 @@ Imports System.Xml.Linq
 Imports GalnoTix
 Imports HPLib.DBHandel
 
-''' <summary>Admin and utility jobs: year end, backup and restore, the Tally export, settings and the licence.</summary>
+''' <summary>Admin and utility jobs: a new company, user rights, year end, backup and restore, the Tally export, the licence key.</summary>
 Public Class AdminTests
 
     ''' <summary>Runs Act while a timer answers every message box it shows with the button Answer; returns their texts.</summary>
@@ -181,6 +181,17 @@ Public Class AdminTests
         Dim Rc = V(2)
         Assert.Equal("Ram Traders", Rc.Element("PARTYLEDGERNAME").Value)
         Assert.Equal({"50", "-50"}, Rc.Elements("ALLLEDGERENTRIES.LIST").Select(Function(E) E.Element("AMOUNT").Value).ToArray)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnInvalidSerialKeyIsRefusedAndNotStored()
+        LogInDemo()
+        Dim F As New FrmSerialKey
+        F.Show()
+        F.TxtSerialKey.Text = "ABCDE-FGHIJ-KLMNO-PQRST"
+        Assert.Equal({"Invalid Serial Key"}, Answering("OK", Sub() F.BtnSave.PerformClick()))
+        Assert.Equal("", OtherDBModule.ViewRecordFromOtherDB("Select SerialKey from CompanyInfo where CmpCode='DEMO'", GlobalData.MainDBCnStr)(0).ToString)
         F.Close()
     End Sub
 End Class
