@@ -230,12 +230,13 @@ Module GlobalData
     End Sub
 
     ''' <summary>
-    ''' Enter is turned into a queued Tab, so focus moves to the next control in tab order.
+    ''' Enter moves focus to the next control in tab order, as Tab would.
     ''' </summary>
     Public Sub SetLeaveOnEnter_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
-            SendKeys.Send("{Tab}")
+            ' Mono does not act on a sent Tab key, so focus moves to the next control directly.
+            sender.FindForm.SelectNextControl(sender.FindForm.ActiveControl, True, True, True, True)
         End If
     End Sub
 

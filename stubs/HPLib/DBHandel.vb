@@ -103,10 +103,14 @@ Namespace Global.HPLib
         Public Function CheckError(ByVal Ep As ErrorProvider, ByVal Container As Control) As Boolean
             Dim Found As Boolean = False
             For Each C As Control In Container.Controls
-                If (TypeOf C Is TextBoxBase OrElse TypeOf C Is ComboBox) AndAlso C.Tag IsNot Nothing AndAlso C.Tag.ToString <> "" AndAlso C.Text.Trim = "" Then
-                    Ep.SetError(C, C.Tag.ToString & " can not be empty")
-                    If Not Found Then C.Focus()
-                    Found = True
+                If (TypeOf C Is TextBoxBase OrElse TypeOf C Is ComboBox) AndAlso C.Tag IsNot Nothing AndAlso C.Tag.ToString <> "" Then
+                    If C.Text.Trim <> "" Then
+                        Ep.SetError(C, "")
+                    Else
+                        Ep.SetError(C, C.Tag.ToString & " can not be empty")
+                        If Not Found Then C.Focus()
+                        Found = True
+                    End If
                 End If
             Next
             Return Found
