@@ -277,9 +277,9 @@ Public Class FrmBankEntry
         dr("RefNo") = TxtVouNo.Text
         dr("Ac_ID") = Val(TxtAcCode1.Text)
         ' Both rows carry the same amount on opposite sides, so the voucher balances. For a 500
-        ' deposit, row 1 has DR 0 and CR 500, and row 2 has DR 500 and CR 0. A withdrawal swaps
-        ' the sides.
-        If CmbCashBank.Text = "WITHDRAWAL" Then
+        ' deposit, row 1 (the bank) has DR 500 and CR 0, and row 2 has DR 0 and CR 500. A
+        ' withdrawal swaps the sides.
+        If CmbCashBank.Text = "DEPOSIT" Then
             dr("DR") = Val(TxtAmount1.Text)
             dr("CR") = 0
         Else
@@ -303,7 +303,7 @@ Public Class FrmBankEntry
         dr("EntryDate") = DTPDate.Value
         dr("RefNo") = TxtVouNo.Text
         dr("Ac_ID") = Val(TxtAcCode2.Text)
-        If CmbCashBank.Text = "WITHDRAWAL" Then
+        If CmbCashBank.Text = "DEPOSIT" Then
             dr("DR") = 0
             dr("CR") = Val(TxtAmount1.Text)
         Else

@@ -74,8 +74,9 @@ Public Class FrmRptPrintLedger
                 sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and DR>0  Order by DR"
             ElseIf GlobalData.LedgerType = "RECEIPT" Then
                 sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and CR>0  Order by CR"
-            ElseIf GlobalData.LedgerType = "DebitNote" Or GlobalData.LedgerType = "CreditNote" Then
-                ' Notes keep only the rows whose EntryType equals the ledger type string itself.
+            ElseIf GlobalData.LedgerType = "DebitNote" Or GlobalData.LedgerType = "CreditNote" Or GlobalData.LedgerType = "BankEntry" Then
+                ' Notes and bank entries, numbered per type, keep only the rows whose EntryType
+                ' equals the ledger type string itself.
                 sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and EntryType = '" & GlobalData.LedgerType & "' Order by DR"
             Else
                 sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " Order by DR"

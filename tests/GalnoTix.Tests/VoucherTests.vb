@@ -83,8 +83,8 @@ Public Class VoucherTests
         Assert.Equal(1, B.Rows.Count)
         Assert.Equal("DEPOSIT", B.Rows(0)("TrascType"))
         Assert.Equal(2, CInt(ViewSingleRecord("Select Count(*) from Ledger where EntryNo=1 and EntryType='BankEntry'")))
-        Assert.Equal(1000.0, FunModule.GetAcClBal(3, Now.Date.AddDays(1)))
-        Assert.Equal(-1000.0, FunModule.GetAcClBal(12, Now.Date.AddDays(1)))
+        Assert.Equal(-1000.0, FunModule.GetAcClBal(3, Now.Date.AddDays(1)))
+        Assert.Equal(1000.0, FunModule.GetAcClBal(12, Now.Date.AddDays(1)))
         GlobalData.ReturnValue = "1"
         CallPrivate(F, "DisplayRecord")
         Assert.Equal({"12", "3"}, {F.TxtAcCode1.Text, F.TxtAcCode2.Text})
@@ -203,6 +203,22 @@ Public Class VoucherTests
         Dim Doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = F.CRV1.ReportSource
         Assert.Equal("Sita Stores", Doc.DataSource.Rows(0)("Account_Name"))
         Assert.Equal(800.0, CDbl(Doc.ParameterValues("TxtLedgerAmount")))
+        F.Close()
+        GlobalData.ReturnValue = "" : GlobalData.LedgerType = ""
+    End Sub
+
+    <Fact>
+    Public Sub BankEntryPrintLeavesOutOtherVouchersOfTheSameNumber()
+        LogInDemo(Licensed:=True)
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,1,'PAYMENT',#01-May-2026#,1,11,600,0,'YES')")
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,1,'BankEntry',#01-May-2026#,1,12,1000,0,'YES')")
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,2,'BankEntry',#01-May-2026#,1,3,0,1000,'YES')")
+        GlobalData.ReturnValue = "1" : GlobalData.LedgerType = "BankEntry"
+        Dim F As New FrmRptPrintLedger
+        F.Show()
+        Dim Doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = F.CRV1.ReportSource
+        Assert.Equal(2, Doc.DataSource.Rows.Count)
+        Assert.Equal(1000.0, CDbl(Doc.ParameterValues("TxtLedgerAmount")))
         F.Close()
         GlobalData.ReturnValue = "" : GlobalData.LedgerType = ""
     End Sub
