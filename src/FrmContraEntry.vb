@@ -115,7 +115,7 @@ Public Class FrmContraEntry
         ' On update, both existing rows of the voucher are deleted before the two rows are
         ' inserted again.
         If UPD = True Then
-            File1 = "Delete from Ledger where EntryNo=" & Val(Me.TxtVouNo.Text)
+            File1 = "Delete from Ledger where EntryNo=" & Val(Me.TxtVouNo.Text) & " and EntryType='" & Me.LblVouType.Text & "'"
             ExecuteCmd(File1)
         Else
             ' A new voucher takes its number again at save, so it may differ from the number shown

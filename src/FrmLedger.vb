@@ -343,7 +343,7 @@ Public Class FrmLedger
                     ' replace them. A new voucher takes its number here at save time, not the one
                     ' shown by NewEntry.
                     If UPD Then
-                        QRY = "Delete from Ledger where EntryNo=" & Val(TxtVouNo.Text)
+                        QRY = "Delete from Ledger where EntryNo=" & Val(TxtVouNo.Text) & " and EntryType='" & LblVouType.Text & "'"
                         HPLib.DBHandel.ExecuteCmd(QRY)
                     Else
                         TxtVouNo.Text = HPLib.DBHandel.NextNo("Select Max(EntryNo) from Ledger")
@@ -640,8 +640,8 @@ Public Class FrmLedger
         Ans = MsgBox("Are you sure to Delete this Record?", MsgBoxStyle.YesNo, Me.Text)
         If Ans = DialogResult.Yes Then
             Dim Vno As Integer = Val(TxtVouNo.Text)
-            ' Removes every Ledger row of this voucher, on both sides, in one statement.
-            Dim QRY As String = "Delete from Ledger where EntryNo=" & Vno
+            ' Removes every Ledger row of this voucher, on both sides, and no other type's, in one statement.
+            Dim QRY As String = "Delete from Ledger where EntryNo=" & Vno & " and EntryType='" & LblVouType.Text & "'"
             HPLib.DBHandel.ExecuteCmd(QRY)
             GlobalData.UpdateLog("DELETE", "Ledger", Vno)
             MsgBox("Transaction Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)

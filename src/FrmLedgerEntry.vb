@@ -317,7 +317,7 @@ Public Class FrmLedgerEntry
         ' voucher takes a fresh number at save time, so it can differ from the number shown when
         ' the form opened.
         If UPD = True Then
-            sql = "Delete from Ledger where EntryNo=" & TxtVouNo.Text
+            sql = "Delete from Ledger where EntryNo=" & TxtVouNo.Text & " and EntryType='" & LblVouType.Text & "'"
             DBHandel.ExecuteCmd(sql)
         Else
             TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
@@ -432,8 +432,8 @@ Public Class FrmLedgerEntry
             Dim id As Integer
             id = Val(TxtVouNo.Text)
             Dim sql As String
-            ' Deleting by EntryNo removes both rows of the voucher.
-            sql = "Delete from Ledger where EntryNo=" & id
+            ' Deleting by EntryNo and type removes both rows of the voucher and no other voucher's.
+            sql = "Delete from Ledger where EntryNo=" & id & " and EntryType='" & LblVouType.Text & "'"
             DBHandel.ExecuteCmd(sql)
             UpdateLog("DELETE", "Ledger", id)
             MsgBox("Transaction Sucessfully Deleted!", MsgBoxStyle.Information, Text)

@@ -46,6 +46,25 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
+    Public Sub EditingAPaymentLeavesABankEntryOfTheSameNumber()
+        LogInDemo(Licensed:=True)
+        Parties()
+        GlobalData.LedgerType = "PAYMENT"
+        Dim F As New FrmLedgerEntry
+        F.Show()
+        F.TxtAcCode1.Text = "20" : F.TxtAmount1.Text = "500"
+        Save(F)
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,1,'BankEntry',#01-May-2026#,1,12,0,70,'YES')")
+        GlobalData.ReturnValue = "1"
+        CallPrivate(F, "DisplayRecord")
+        F.TxtAmount1.Text = "600"
+        Save(F)
+        Assert.Equal(600.0, FunModule.GetAcClBal(20, Now.Date.AddDays(1)))
+        Assert.Equal(1, CInt(ViewSingleRecord("Select Count(*) from Ledger where EntryType='BankEntry'")))
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub JournalPostsWhenDebitsEqualCreditsAndIsRefusedOtherwise()
         LogInDemo(Licensed:=True)
         Parties()
