@@ -130,6 +130,7 @@ Public Class FrmRptLedger
             DtLedger.Rows.Add(MRow1)
 
             DGV1.DataSource = DtLedger
+            DGV1.CurrentCell = DGV1(0, 0)
             With DGV1
                 .Columns(0).DefaultCellStyle.Format = "dd-MMM-yyyy"
                 .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

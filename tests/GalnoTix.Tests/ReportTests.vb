@@ -118,6 +118,20 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub LedgerKeepsACurrentRowWhenShownAgainAfterADrillDown()
+        LogInDemo()
+        SeedEntries()
+        Dim L As New FrmRptLedger
+        L.Show()
+        L.TxtAcCode.Text = "14"
+        L.BtnShow.PerformClick()
+        ' Enter on a row reloads the ledger after the document closes, then reads the current row again.
+        CallPrivate(L, "ShowLedger")
+        Assert.NotNull(L.DGV1.CurrentRow)
+        L.Close()
+    End Sub
+
+    <Fact>
     Public Sub StockReportsAgreeWithGetItemClBal()
         LogInDemo()
         SeedEntries()
