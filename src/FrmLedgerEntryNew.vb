@@ -7,27 +7,14 @@
 Public Class FrmLedgerEntryNew
     Dim UPD As Boolean = False
 
-    ''' <summary>
-    ''' Runs a SELECT on the company database with its ? marks filled, in order, from Values.
-    ''' </summary>
-    Private Function GetTable(ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim Da As New OleDb.OleDbDataAdapter(Sql, Cnstr)
-        For i As Integer = 0 To Values.Length - 1
-            Da.SelectCommand.Parameters.AddWithValue("@P" & i, Values(i))
-        Next
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        Return Ds.Tables("Tbl1")
-    End Function
-
     Private Function AcName(ByVal AcID As String) As String
-        Dim Dt As DataTable = GetTable("Select Account_Name from AcMaster where Ac_ID=?", CInt(Val(AcID)))
+        Dim Dt As DataTable = GridSetParam("Select Account_Name from AcMaster where Ac_ID=?", CInt(Val(AcID)))
         If Dt.Rows.Count > 0 Then Return Dt.Rows(0)(0).ToString
         Return ""
     End Function
 
     Private Function NextVouNo() As Integer
-        Return Val(GetTable("Select Max(EntryNo) from Ledger where EntryType=?", LblVouType.Text).Rows(0)(0).ToString) + 1
+        Return Val(GridSetParam("Select Max(EntryNo) from Ledger where EntryType=?", LblVouType.Text).Rows(0)(0).ToString) + 1
     End Function
 
     Private Sub DeleteEntry(ByVal LNo As Integer)
@@ -45,7 +32,7 @@ Public Class FrmLedgerEntryNew
     ''' </summary>
     Private Sub DisplayRecord()
         If ReturnValue = "" Then Exit Sub
-        Dim Dt As DataTable = GetTable("Select * from Ledger where EntryNo=? and EntryType=? Order By SrNo", CInt(Val(ReturnValue)), LblVouType.Text)
+        Dim Dt As DataTable = GridSetParam("Select * from Ledger where EntryNo=? and EntryType=? Order By SrNo", CInt(Val(ReturnValue)), LblVouType.Text)
         If Dt.Rows.Count > 1 Then
             TxtVouNo.Text = Dt.Rows(0)("EntryNo").ToString
             TxtManualNo.Text = Dt.Rows(0)("ManualNo").ToString

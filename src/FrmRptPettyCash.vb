@@ -8,12 +8,7 @@ Public Class FrmRptPettyCash
     ''' Lists the petty cash items dated from the start of the first day to the end of the second.
     ''' </summary>
     Private Sub DisplayRecords()
-        Dim Da As New OleDb.OleDbDataAdapter("Select EntryNo, EntryDate, Particular, Amount from PettyCash where EntryDate>=? and EntryDate<? Order By EntryDate, EntryNo", Cnstr)
-        Da.SelectCommand.Parameters.Add("@FromDate", OleDb.OleDbType.Date).Value = DTPDate1.Value.Date
-        Da.SelectCommand.Parameters.Add("@ToDate", OleDb.OleDbType.Date).Value = DTPDate2.Value.Date.AddDays(1)
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        DGV1.DataSource = Ds.Tables("Tbl1")
+        DGV1.DataSource = GridSetParam("Select EntryNo, EntryDate, Particular, Amount from PettyCash where EntryDate>=? and EntryDate<? Order By EntryDate, EntryNo", DTPDate1.Value.Date, DTPDate2.Value.Date.AddDays(1))
         DGV1.Columns(1).DefaultCellStyle.Format = "dd-MMM-yyyy"
         DGV1.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         LblTotal.Text = "Total: " & Format(HPLib.DBHandel.GetColumnTotal(DGV1, 3), "0.00")

@@ -19,13 +19,7 @@ Public Class FrmRptPriceList
         If Trim(CmbCompanyName.Text) <> "" Then Str &= " and Company_Name=?" : Vals.Add(CmbCompanyName.Text)
         If Trim(TxtPackingSize.Text) <> "" Then Str &= " and Packing_Size like ?" : Vals.Add("%" & TxtPackingSize.Text & "%")
         If Trim(CmbExempted.Text) <> "" Then Str &= " and Exempted=?" : Vals.Add(CmbExempted.Text)
-        Dim Da As New OleDb.OleDbDataAdapter(Str & " Order By Item_Name", Cnstr)
-        For I As Integer = 0 To Vals.Count - 1
-            Da.SelectCommand.Parameters.AddWithValue("@P" & I, Vals(I))
-        Next
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        DGV1.DataSource = Ds.Tables("Tbl1")
+        DGV1.DataSource = GridSetParam(Str & " Order By Item_Name", Vals.ToArray)
         ' Columns 4 to 7 are MRP and the three sale rates.
         For I As Integer = 4 To 7
             DGV1.Columns(I).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -16,12 +16,7 @@ Public Class FrmRptProfit
                             " from TransactionMast M, TransactionDetail D, ItemMast I where M.UTNO=D.UTNO and D.ITEM_ID=I.ITEM_ID" & _
                             " and M.Tr_Type in ('Cash Sale','Credit Sale','WholeSale','Pesticide Sale') and M.TrDate>=? and M.TrDate<?" & _
                             " Order By M.TrDate, M.TNO, D.SrNo"
-        Dim Da As New OleDb.OleDbDataAdapter(Str, Cnstr)
-        Da.SelectCommand.Parameters.Add("@FromDate", OleDb.OleDbType.Date).Value = DTPDate1.Value.Date
-        Da.SelectCommand.Parameters.Add("@ToDate", OleDb.OleDbType.Date).Value = DTPDate2.Value.Date.AddDays(1)
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        DGV1.DataSource = Ds.Tables("Tbl1")
+        DGV1.DataSource = GridSetParam(Str, DTPDate1.Value.Date, DTPDate2.Value.Date.AddDays(1))
         DGV1.Columns(0).DefaultCellStyle.Format = "dd-MMM-yyyy"
         For I As Integer = 5 To 8
             DGV1.Columns(I).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -20,13 +20,7 @@ Public Class FrmRptStock
         If Trim(CmbCompanyName.Text) <> "" Then Str &= " and Company_Name=?" : Vals.Add(CmbCompanyName.Text)
         If Trim(TxtPackingSize.Text) <> "" Then Str &= " and Packing_Size like ?" : Vals.Add("%" & TxtPackingSize.Text & "%")
         If Trim(CmbExempted.Text) <> "" Then Str &= " and Exempted=?" : Vals.Add(CmbExempted.Text)
-        Dim Da As New OleDb.OleDbDataAdapter(Str & " Order By Item_ID", Cnstr)
-        For I As Integer = 0 To Vals.Count - 1
-            Da.SelectCommand.Parameters.AddWithValue("@P" & I, Vals(I))
-        Next
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        Dim Tbl As DataTable = Ds.Tables("Tbl1")
+        Dim Tbl As DataTable = GridSetParam(Str & " Order By Item_ID", Vals.ToArray)
         Dim Gd As String = ""
         If CmbGodown.Text <> "-Select-" Then Gd = CmbGodown.Text
         Tbl.Columns.Add("Stock", GetType(Double))
