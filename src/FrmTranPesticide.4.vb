@@ -55,6 +55,7 @@ Partial Public Class FrmTranPesticide
         ClearForm(Me)
         ClearForm(TableLayoutPanel2)
         ClearForm(PanelTaxes)
+        ClearForm(PanelGross)
         DGV1.Rows.Clear()
         DGVDis.Rows.Clear()
         DGVTax.Rows.Clear()

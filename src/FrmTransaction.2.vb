@@ -372,6 +372,7 @@ Partial Public Class FrmTransaction
         ClearForm(Me)
         ClearForm(TableLayoutPanel2)
         ClearForm(PanelTaxes)
+        ClearForm(PanelGross)
         SetTransactionColumn()
         SetColumnInTranSactionTaxGrid()
 

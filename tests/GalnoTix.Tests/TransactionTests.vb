@@ -184,6 +184,18 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
+    Public Sub AfterASaveTheNextBillStartsWithEmptyTotals()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        AddLine(F, 1, 10, 50)
+        Save(F, 101)
+        Assert.Equal("2", F.TxtTNo.Text)
+        Assert.Equal("", F.TxtTotalAmount.Text)
+        Assert.Equal("", F.TxtGrossAmount.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub ALineWithNoItemIsRefused()
         LogInWithMasters()
         Dim F = Open("Cash Sale")
