@@ -6,38 +6,11 @@ Imports HPLib.DBHandel
 ''' <summary>Admin and utility jobs: a new company, user rights, year end, backup and restore, the Tally export, the licence key.</summary>
 Public Class AdminTests
 
-    ''' <summary>Runs Act while a timer answers every message box it shows with the button Answer; returns their texts.</summary>
-    Private Shared Function Answering(Answer As String, Act As Action) As List(Of String)
-        Dim Seen As New List(Of String)
-        Dim T As New Timer With {.Interval = 50}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If F.GetType.Name = "DialogForm" Then Descendants(F).OfType(Of Button).First(Function(C) C.Text.Replace("&", "") = "Save").PerformClick()
-                                   If F.GetType.Name.Contains("MessageBox") Then
-                                       Seen.Add(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F).ToString)
-                                       Dim B = F.Controls.OfType(Of Button).FirstOrDefault(Function(C) C.Text.Replace("&", "") = Answer)
-                                       If B IsNot Nothing Then B.PerformClick() Else F.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Act()
-        Finally
-            T.Stop()
-        End Try
-        Return Seen
-    End Function
-
     ''' <summary>The project's default instance of a form, as its own code reaches it by the class name.</summary>
     Private Shared Function DefaultInstance(Name As String) As Form
         Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
         Dim Forms = GetType(FrmMain).Assembly.GetType("GalnoTix.My.MyProject").GetProperty("Forms", Flags).GetValue(Nothing)
         Return Forms.GetType.GetProperty(Name, Flags).GetValue(Forms)
-    End Function
-
-    Private Shared Function Descendants(C As Control) As IEnumerable(Of Control)
-        Return C.Controls.Cast(Of Control).SelectMany(Function(K) {K}.Concat(Descendants(K)))
     End Function
 
     <Fact>
@@ -67,7 +40,7 @@ Public Class AdminTests
         Dim R2 As New FrmRegistration
         R2.Show()
         R2.TxtCmpCode.Text = "acme" : R2.TxtCmpName.Text = "Other" : R2.TxtShortName.Text = "x" : R2.TxtPwd.Text = "x" : R2.TxtRePwd.Text = "x"
-        Assert.Equal({"This Company Code is alredy exists!"}, Answering("OK", Sub() R2.BtnSave.PerformClick()))
+        Assert.Equal({"This Company Code is alredy exists!"}, DismissingMessages(Sub() R2.BtnSave.PerformClick(), "OK"))
         Login.Close() : R2.Close()
     End Sub
 
@@ -99,7 +72,7 @@ Public Class AdminTests
         ReportTests.SeedEntries()
         Dim F As New FrmYearEnd
         F.Show()
-        Dim Said = Answering("Yes", Sub() F.BtnYearEnd.PerformClick())
+        Dim Said = DismissingMessages(Sub() F.BtnYearEnd.PerformClick(), "Yes")
         Assert.Contains("Year end Process Sucessfully Completed!", String.Join("|", Said))
         Dim St As Integer = CInt(Left(GlobalData.CurrentYear, 4)) + 1
         Dim NewYear As String = St & "-" & Format((St + 1) Mod 100, "00")
@@ -122,7 +95,7 @@ Public Class AdminTests
         ' A second run finds the year made and changes nothing.
         Dim G As New FrmYearEnd
         G.Show()
-        Assert.Contains("Year End Process Is Alredy Completed!", String.Join("|", Answering("Yes", Sub() G.BtnYearEnd.PerformClick())))
+        Assert.Contains("Year End Process Is Alredy Completed!", String.Join("|", DismissingMessages(Sub() G.BtnYearEnd.PerformClick(), "Yes")))
         F.Close() : G.Close()
     End Sub
 
@@ -140,7 +113,7 @@ Public Class AdminTests
         Assert.StartsWith("DEMO_" & GlobalData.CurrentYear & "_", Path.GetFileName(Bk))
         ExecuteCmd("Update GenralSetting set Terms='After' where ID=1")
         F.TxtBackupFile.Text = Bk
-        Dim Said = Answering("Yes", Sub() F.BtnRestore.PerformClick())
+        Dim Said = DismissingMessages(Sub() F.BtnRestore.PerformClick(), "Yes")
         Assert.Equal({"Restore Process Sucessfully Completed!"}, Said)
         Assert.Equal("Before", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
         F.Close()
@@ -156,7 +129,7 @@ Public Class AdminTests
         Dim F As New FrmBackUp
         F.Show()
         F.TxtBackupFile.Text = Bk
-        Dim Said = Answering("No", Sub() F.BtnRestore.PerformClick())
+        Dim Said = DismissingMessages(Sub() F.BtnRestore.PerformClick(), "No")
         Assert.Contains("Missmatch", String.Join("|", Said))
         Assert.Equal("Kept", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
         F.Close()
@@ -170,7 +143,7 @@ Public Class AdminTests
         F.Show()
         Dim Xml As String = Path.Combine(Path.GetTempPath(), "tally-" & Guid.NewGuid.ToString("N") & ".xml")
         F.SaveFileDialog1.FileName = Xml
-        Answering("OK", Sub() F.BtnTrExport.PerformClick())
+        DismissingMessages(Sub() F.BtnTrExport.PerformClick(), "OK")
         Dim Doc = XDocument.Load(Xml)
         Dim V = Doc.Descendants("VOUCHER").ToList
         Assert.Equal({"Sales", "Purchase", "Receipt"}, V.Select(Function(E) E.Attribute("VCHTYPE").Value).ToArray)
@@ -190,7 +163,7 @@ Public Class AdminTests
         Dim F As New FrmSerialKey
         F.Show()
         F.TxtSerialKey.Text = "ABCDE-FGHIJ-KLMNO-PQRST"
-        Assert.Equal({"Invalid Serial Key"}, Answering("OK", Sub() F.BtnSave.PerformClick()))
+        Assert.Equal({"Invalid Serial Key"}, DismissingMessages(Sub() F.BtnSave.PerformClick(), "OK"))
         Assert.Equal("", OtherDBModule.ViewRecordFromOtherDB("Select SerialKey from CompanyInfo where CmpCode='DEMO'", GlobalData.MainDBCnStr)(0).ToString)
         F.Close()
     End Sub

@@ -4,25 +4,6 @@ Imports HPLib.DBHandel
 ''' <summary>The masters: accounts, items with opening stock, lookup lists, groups and assets, saved through their forms.</summary>
 Public Class MasterTests
 
-    ''' <summary>Runs Act while a timer answers Yes to every message box that it shows.</summary>
-    Private Shared Sub AnsweringYes(Act As Action)
-        Dim T As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler T.Tick, Sub()
-                               For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If F.GetType.Name.Contains("MessageBox") Then
-                                       Dim Yes = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
-                                       If Yes IsNot Nothing Then Yes.PerformClick() Else F.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Act()
-        Finally
-            T.Stop()
-        End Try
-    End Sub
-
     Private Shared Sub PressOnRow(G As DataGridView, Col As Integer, Text As String, Key As Keys, Target As Form)
         G.CurrentCell = G.Rows.Cast(Of DataGridViewRow).First(Function(R) If(R.Cells(Col).Value, "").ToString = Text).Cells(0)
         CallPrivate(Target, "DGV1_KeyDown", G, New KeyEventArgs(Key))
@@ -96,7 +77,7 @@ Public Class MasterTests
         G.TxtCGST.Text = "9" : G.TxtSGST.Text = "9" : G.TxtIGST.Text = "18"
         DismissingMessages(Sub() G.BtnSave.PerformClick())
         Assert.Equal("18", ViewSingleRecord("Select IGSTRate from ItemTypeMast where ItemType='Fertilizer'"))
-        AnsweringYes(Sub() PressOnRow(G.DGV1, 0, "Fertilizer", Keys.Delete, G))
+        DismissingMessages(Sub() PressOnRow(G.DGV1, 0, "Fertilizer", Keys.Delete, G), "Yes")
         Assert.False(RowStatus("Select * from ItemTypeMast where ItemType='Fertilizer'"))
         G.Close()
 
@@ -111,10 +92,10 @@ Public Class MasterTests
         R.Show()
         R.CmbSettingFor.Text = "Balance Sheet"
         R.DGVDr.CurrentCell = R.DGVDr.Rows.Cast(Of DataGridViewRow).First(Function(W) W.Cells(0).Value = "Branch Accounts").Cells(0)
-        AnsweringYes(Sub() CallPrivate(R, "DGVDr_KeyDown", R.DGVDr, New KeyEventArgs(Keys.Delete)))
+        DismissingMessages(Sub() CallPrivate(R, "DGVDr_KeyDown", R.DGVDr, New KeyEventArgs(Keys.Delete)), "Yes")
         DismissingMessages(Sub() R.BtnSave.PerformClick())
         R.Close()
-        AnsweringYes(Sub() PressOnRow(M.DGV1, 0, "Branch Accounts", Keys.Delete, M))
+        DismissingMessages(Sub() PressOnRow(M.DGV1, 0, "Branch Accounts", Keys.Delete, M), "Yes")
         Assert.False(RowStatus("Select * from AcGroupMaster where Group_Name='Branch Accounts'"))
         M.Close()
     End Sub

@@ -48,18 +48,23 @@ Public Module TestDb
         GalnoTix.GlobalData.CurrentYear = Year
         GalnoTix.GlobalData.LoginUser = "admin"
         GalnoTix.GlobalData.IsDemo = Not Licensed
+        GalnoTix.GlobalData.ReturnValue = ""
         GalnoTix.GlobalData.GetSystemAc()
     End Sub
 
-    ''' <summary>Runs Act while a timer closes every message box that it shows; returns their texts.</summary>
-    Public Function DismissingMessages(Act As Action) As List(Of String)
+    ''' <summary>Runs Act while a timer answers every message box that it shows with the button
+    ''' Answer (or closes it, when Answer is empty or absent) and saves through any file dialog;
+    ''' returns the messages' texts.</summary>
+    Public Function DismissingMessages(Act As Action, Optional Answer As String = "") As List(Of String)
         Dim Seen As New List(Of String)
         Dim T As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If F.GetType.Name = "DialogForm" Then Descendants(F).OfType(Of Button).First(Function(C) C.Text.Replace("&", "") = "Save").PerformClick()
                                    If F.GetType.Name.Contains("MessageBox") Then
-                                       Seen.Add(String.Join(" ", F.Controls.Cast(Of Control).Select(Function(C) C.Text)))
-                                       F.Close()
+                                       Seen.Add(F.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F).ToString)
+                                       Dim B = F.Controls.OfType(Of Button).FirstOrDefault(Function(C) C.Text.Replace("&", "") = Answer)
+                                       If B IsNot Nothing Then B.PerformClick() Else F.Close()
                                    End If
                                Next
                            End Sub
@@ -70,6 +75,10 @@ Public Module TestDb
             T.Stop()
         End Try
         Return Seen
+    End Function
+
+    Private Function Descendants(C As Control) As IEnumerable(Of Control)
+        Return C.Controls.Cast(Of Control).SelectMany(Function(K) {K}.Concat(Descendants(K)))
     End Function
 
     ''' <summary>Calls a form's private handler or method by name, as its event would.</summary>
