@@ -18,13 +18,7 @@ Public Class FrmLedgerEntryNew
     End Function
 
     Private Sub DeleteEntry(ByVal LNo As Integer)
-        Dim Cn As New OleDb.OleDbConnection(Cnstr)
-        Dim Cmd As New OleDb.OleDbCommand("Delete from Ledger where EntryNo=? and EntryType=?", Cn)
-        Cmd.Parameters.AddWithValue("@EntryNo", LNo)
-        Cmd.Parameters.AddWithValue("@EntryType", LblVouType.Text)
-        Cn.Open()
-        Cmd.ExecuteNonQuery()
-        Cn.Close()
+        ExecuteCmdParam("Delete from Ledger where EntryNo=? and EntryType=?", LNo, LblVouType.Text)
     End Sub
 
     ''' <summary>

@@ -20,19 +20,12 @@ Public Class FrmList
     End Sub
 
     Private Sub DisplayInGrid()
-        Dim Da As OleDb.OleDbDataAdapter
-        ' Both bounds are inclusive; the parameters are taken in the order of the ? marks.
+        ' Both bounds are inclusive.
         If SearchType = "STOCK_TRANSFER" Then
-            Da = New OleDb.OleDbDataAdapter("Select EntryNo, TransferDate, FromGodown, ToGodown, Remark from ItemTransfer where TransferDate>=? and TransferDate<=? Order By EntryNo", Cnstr)
+            DGV1.DataSource = GridSetParam("Select EntryNo, TransferDate, FromGodown, ToGodown, Remark from ItemTransfer where TransferDate>=? and TransferDate<=? Order By EntryNo", DTPDate1.Value.Date, DTPDate2.Value.Date)
         Else
-            Da = New OleDb.OleDbDataAdapter("Select UTNO, TNO, RefNo, TrDate, Ac_Name, Party_Name, GrossAmount from TransactionMast where TrDate>=? and TrDate<=? and Tr_Type=? Order By UTNO", Cnstr)
+            DGV1.DataSource = GridSetParam("Select UTNO, TNO, RefNo, TrDate, Ac_Name, Party_Name, GrossAmount from TransactionMast where TrDate>=? and TrDate<=? and Tr_Type=? Order By UTNO", DTPDate1.Value.Date, DTPDate2.Value.Date, SearchType)
         End If
-        Da.SelectCommand.Parameters.AddWithValue("@Date1", DTPDate1.Value.Date)
-        Da.SelectCommand.Parameters.AddWithValue("@Date2", DTPDate2.Value.Date)
-        If SearchType <> "STOCK_TRANSFER" Then Da.SelectCommand.Parameters.AddWithValue("@Tr_Type", SearchType)
-        Dim Ds As New DataSet
-        Da.Fill(Ds, "Tbl1")
-        DGV1.DataSource = Ds.Tables("Tbl1")
     End Sub
 
     Private Sub BtnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnShow.Click

@@ -27,16 +27,9 @@ Public Class FrmModuleSelection
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
-        Dim Cn As New OleDb.OleDbConnection(Cnstr)
-        Dim Cmd As OleDb.OleDbCommand
-        Cn.Open()
         For J As Integer = 0 To DGV1.Rows.Count - 1
-            Cmd = New OleDb.OleDbCommand("Update ModuleSelection set IsRequired=? where ModuleName=?", Cn)
-            Cmd.Parameters.AddWithValue("@IsRequired", DGV1.Rows(J).Cells(1).Value.ToString)
-            Cmd.Parameters.AddWithValue("@ModuleName", DGV1.Rows(J).Cells(0).Value.ToString)
-            Cmd.ExecuteNonQuery()
+            ExecuteCmdParam("Update ModuleSelection set IsRequired=? where ModuleName=?", DGV1.Rows(J).Cells(1).Value.ToString, DGV1.Rows(J).Cells(0).Value.ToString)
         Next
-        Cn.Close()
         UpdateLog("UPDATE", "Module Selection", 0)
         MsgBox("Record Sucessfully Updated", MsgBoxStyle.Information, Me.Text)
     End Sub
