@@ -167,4 +167,17 @@ Public Class AdminTests
         Assert.Equal("", OtherDBModule.ViewRecordFromOtherDB("Select SerialKey from CompanyInfo where CmpCode='DEMO'", GlobalData.MainDBCnStr)(0).ToString)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub ModuleSelectionSavesWhatIsRequired()
+        LogInDemo()
+        Dim F As New FrmModuleSelection
+        F.Show()
+        Dim Row = F.DGV1.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(0).Value = "Sale Order")
+        Row.Cells(1).Value = "NO"
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Assert.Equal("NO", ViewSingleRecord("Select IsRequired from ModuleSelection where ModuleName='Sale Order'"))
+        Assert.Equal("YES", ViewSingleRecord("Select IsRequired from ModuleSelection where ModuleName='Sale Delivery Challan'"))
+        F.Close()
+    End Sub
 End Class

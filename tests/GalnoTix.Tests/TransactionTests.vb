@@ -137,13 +137,17 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub ASavedBillReopensChangesAndSavesOverItself()
+    Public Sub ASavedBillFoundThroughFrmListReopensChangesAndSavesOverItself()
         LogInWithMasters()
         Dim F = Open("Credit Purchase")
         AddLine(F, 1, 10, 50)
         Dim UTNO = Save(F, 101)
         F.Close()
-        GlobalData.ReturnValue = UTNO
+        GlobalData.SearchType = "Credit Purchase"
+        Dim L As New FrmList
+        L.Show()
+        CallPrivate(L, "DGV1_KeyDown", L.DGV1, New KeyEventArgs(Keys.Enter))
+        Assert.Equal(CStr(UTNO), GlobalData.ReturnValue)
         F = Open("Credit Purchase")
         Assert.Equal(1, F.DGV1.Rows.Count)
         F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells(1)
