@@ -1,5 +1,3 @@
-Imports HPLib.DBHandel
-
 Public Class FrmAcMaster
     Dim UPD As Boolean = False
     ' The account type is kept from load, since AcMastType is set again by the next menu click.

@@ -1,5 +1,3 @@
-Imports HPLib.DBHandel
-
 Public Class FrmItemMast
     Dim UPD As Boolean = False
     ' FrmItemMastPestisize sets these three in its constructor; everything else is shared.

@@ -1,4 +1,3 @@
-Imports HPLib.DBHandel
 ''' <summary>
 ''' Item lookup; Enter on a grid row sets ReturnValue to that row's ITEM_ID and closes, Esc
 ''' closes with ReturnValue empty. GlobalData.ItemType, when set, limits the list to that

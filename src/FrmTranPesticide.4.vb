@@ -1,5 +1,3 @@
-Imports HPLib.DBHandel
-
 ''' <summary>
 ''' Load, keys, display and save of the pesticide sale, on the pattern of FrmTransaction. DGV1's
 ''' columns come from ItemSettingPesticide: 0 SrNo, 1 ITEM_ID ... 25 Exp, 26 Total, 27 UENO,
