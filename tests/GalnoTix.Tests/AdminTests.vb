@@ -180,4 +180,30 @@ Public Class AdminTests
         Assert.Equal("YES", ViewSingleRecord("Select IsRequired from ModuleSelection where ModuleName='Sale Delivery Challan'"))
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub TheCreditSaleWhatsAppSettingIsWhatTheBillsSaveReads()
+        LogInDemo()
+        Dim Field = Function(Tr As FrmTransaction, N As String) GetType(FrmTransaction).GetField(N, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Tr)
+        Dim F As New FrmSMS_WH
+        F.Show()
+        F.CmbObjName.SelectedItem = "Credit Sale"
+        F.TxtMessage.Text = "[customer]: bill [TB] of Rs [TM]"
+        F.ChkIsReq.Checked = True
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        GlobalData.TransactionType = "Credit Sale"
+        Dim T As FrmTransaction = GalnoTix.My.MyProject.Forms.FrmTransaction
+        T.Show()
+        T.TxtAccountName.Text = "Ravi" : T.TxtGrossAmount.Text = "100.00"
+        Assert.Equal(1, Field(T, "WHReq"))
+        Assert.Equal("Ravi: bill 1 of Rs 100.00", CallPrivate(T, "MessageText", Field(T, "WHMessage")))
+        T.Close()
+        ' Saved again with Send unticked, the same row says send nothing.
+        F.ChkIsReq.Checked = False
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        T = GalnoTix.My.MyProject.Forms.FrmTransaction
+        T.Show()
+        Assert.Equal(0, Field(T, "WHReq"))
+        T.Close() : F.Close()
+    End Sub
 End Class
