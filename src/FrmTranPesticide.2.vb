@@ -30,9 +30,8 @@ Partial Public Class FrmTranPesticide
         ' CalAcValue runs before DGVAc is read below.
         CalAcValue()
 
-        'Delete of Ledger Table
-        CmdString = "Delete from Ledger where RefNo=" & Val(TxtUniqTNO.Text)
-        ExecuteCmd(CmdString)
+        'Delete of Ledger Table: only this document's rows, as other documents and vouchers share RefNo numbers
+        ExecuteCmdParam("Delete from Ledger where RefNo=? and EntryType=?", Val(TxtUniqTNO.Text), LblTransactionType.Text)
 
         'End of Deleting Ledger Table
 
@@ -145,19 +144,8 @@ Partial Public Class FrmTranPesticide
         ' the item boxes keep their old values, but the stock and barcode steps below still run.
         dr = ViewRecord("Select * from ItemMast where EntryType = 'Pesticide' and ITEM_ID=" & Val(ReturnValue))
         If Not IsNothing(dr) Then
+            ' TxtITemID_TextChanged fills the item's own boxes for this id.
             TxtITemID.Text = ReturnValue
-            TxtItemCode.Text = dr("Item_Code").ToString
-            TxtBrandName.Text = dr("Brand_Name").ToString
-            TxtItemName.Text = dr("Item_Name").ToString
-            TxtItemDesc.Text = dr("Item_Description").ToString
-            TxtItemType.Text = dr("Item_Type").ToString
-            TxtCompany.Text = dr("Company_Name").ToString
-            txtMRK.Text = dr("MRK_BY").ToString
-            TxtPackingSize.Text = dr("Packing_Size").ToString
-            TxtColour.Text = dr("Colour").ToString
-            TxtItemSize.Text = dr("ItemSize").ToString
-            TxtModel.Text = dr("ModelNo").ToString
-            TxtUnit.Text = dr("Unit").ToString
 
             TxtMRP.Text = dr("MRP").ToString
             ' For other types not handled below, TxtRate keeps whatever it already held.
@@ -270,6 +258,25 @@ Partial Public Class FrmTranPesticide
 
     End Sub
 
+
+    ''' <summary>The item's own boxes (code, name, MRK, unit...) for the pesticide item whose id is put
+    ''' in the box; a cleared box or another id leaves them.</summary>
+    Private Sub TxtITemID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtITemID.TextChanged
+        Dim dr As DataRow = ViewRecord("Select * from ItemMast where EntryType = 'Pesticide' and ITEM_ID=" & Val(TxtITemID.Text))
+        If IsNothing(dr) Then Exit Sub
+        TxtItemCode.Text = dr("Item_Code").ToString
+        TxtBrandName.Text = dr("Brand_Name").ToString
+        TxtItemName.Text = dr("Item_Name").ToString
+        TxtItemDesc.Text = dr("Item_Description").ToString
+        TxtItemType.Text = dr("Item_Type").ToString
+        TxtCompany.Text = dr("Company_Name").ToString
+        txtMRK.Text = dr("MRK_BY").ToString
+        TxtPackingSize.Text = dr("Packing_Size").ToString
+        TxtColour.Text = dr("Colour").ToString
+        TxtItemSize.Text = dr("ItemSize").ToString
+        TxtModel.Text = dr("ModelNo").ToString
+        TxtUnit.Text = dr("Unit").ToString
+    End Sub
 
     Private Sub TxtITemID_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtITemID.KeyDown
         If ChkBarcode.Checked = True Then

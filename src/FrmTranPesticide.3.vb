@@ -35,7 +35,8 @@ Partial Public Class FrmTranPesticide
             Gross = CDbl(Val(TxtRate.Text) * Val(TxtQty.Text))
             ' Back-calculates the pre-tax amount from a GST-inclusive price. For example, rate
             ' 118, qty 1, VAT 9% and Exp 9% give 100 / 118 * 118 = 100, and the 18 removed is
-            ' split equally between the VAT and Exp fields below (9 each).
+            ' split equally between the VAT and Exp fields below (9 each); Exp takes the remainder
+            ' after the rounded amount and VAT, so the three parts add up to the line total.
             GrossAmt = 100 / (100 + Val(TxtExpPer.Text) + Val(TxtVATPer.Text)) * Gross
             TAx = (Gross - GrossAmt) / 2
             Dim Exp As Double = (Gross - GrossAmt) / 2
@@ -48,7 +49,7 @@ Partial Public Class FrmTranPesticide
 
             TxtAmount.Text = Format(GrossAmt, "0.00")
             TxtVAT.Text = Format(TAx, "0.00")
-            TxtExp.Text = Format(Exp, "0.00")
+            TxtExp.Text = Format(Gross - Val(TxtAmount.Text) - Val(TxtVAT.Text), "0.00")
 
 
             Dim Dis As Double
@@ -476,8 +477,8 @@ Partial Public Class FrmTranPesticide
         TxtNetAmount.Text = Format(Val(TxtTotalAmount.Text) + FrmTransaction.SignedTotal(DGVDis), "0.00")
         Dim Gross As Double = Val(TxtNetAmount.Text) + FrmTransaction.SignedTotal(DGVTax)
         If Not ChkManualRoundOff.Checked Then TxtRoundOf.Text = Format(Math.Round(Gross, MidpointRounding.AwayFromZero) - Gross, "0.00")
+        ' TxtGrossAmount_TextChanged writes the amount in words.
         TxtGrossAmount.Text = Format(Gross + Val(TxtRoundOf.Text), "0.00")
-        TxtAmtInText.Text = AmountInWords(Val(TxtGrossAmount.Text), Country.India, True, True)
     End Sub
 
 End Class

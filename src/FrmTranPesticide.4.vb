@@ -11,6 +11,7 @@ Partial Public Class FrmTranPesticide
     Dim UPD As Boolean
     Dim RwNo As Integer
     Dim TaxDis As String
+    Dim LastMRP As String = ""
 
     Private Sub FrmTranPesticide_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The date must lie in the financial year CurrentYear, e.g. "2026-27".
@@ -111,11 +112,12 @@ Partial Public Class FrmTranPesticide
             TxtTNo.Text = DR("TNO").ToString
             TxtRefNo.Text = DR("RefNo").ToString
             DTPDate.Value = DR("TrDate")
+            ' The account comes first: its TextChanged fills the order and challan lists again.
+            TxtAcID.Text = DR("Ac_ID").ToString
             If DR("OrderNo").ToString <> "0" Then CmbOrderNo.Text = DR("OrderNo").ToString
             TxtOrderDate.Text = DR("OrderDate").ToString
             If DR("DCNo").ToString <> "0" Then CmbDCNo.Text = DR("DCNo").ToString
             TxtDCDate.Text = DR("DCDate").ToString
-            TxtAcID.Text = DR("Ac_ID").ToString
             TxtAccountName.Text = DR("Ac_Name").ToString
             TxtPartyCode.Text = DR("PartyCode").ToString
             TxtPartyName.Text = DR("Party_Name").ToString
@@ -339,6 +341,9 @@ Partial Public Class FrmTranPesticide
             For C As Integer = 1 To Boxes.Length - 1
                 Boxes(C).Text = DGV1.CurrentRow.Cells(C).Value.ToString
             Next
+            ' With Inclusive GST the rate box takes the rate with tax (total / qty), as it was typed,
+            ' so BtnAdd gives the line its total again.
+            If ChkInclusiveGST.Checked Then TxtRate.Text = Val(TxtTotal.Text) / Val(TxtQty.Text)
             TxtRwNo.Text = DGV1.CurrentRow.Index
             TxtQty.Focus()
         End If
@@ -430,8 +435,102 @@ Partial Public Class FrmTranPesticide
         LblProfitPer.Text = If(Val(LblPRate.Text) > 0, Format((Val(LblSRate.Text) - Val(LblPRate.Text)) * 100 / Val(LblPRate.Text), "0.00"), "")
     End Sub
 
-    ''' <summary>The party's balance up to the bill date.</summary>
+    ''' <summary>The party's balance up to the bill date, and its orders and challans to take in.</summary>
     Private Sub TxtAcID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAcID.TextChanged
         LblAcBal.Text = Format(GetAcClBal(Val(TxtAcID.Text), DTPDate.Value.Date.AddDays(1)), "0.00")
+        For Each C As ComboBox In {CmbOrderNo, CmbDCNo}
+            C.Items.Clear()
+            For Each R As DataRow In GridSetParam("Select TNO from TransactionMast where Tr_Type=? and Ac_ID=? Order By TNO", DocType(C), Val(TxtAcID.Text)).Rows
+                C.Items.Add(R(0).ToString)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>The document type CmbOrderNo or CmbDCNo lists: a sale or purchase order or challan.</summary>
+    Private Function DocType(ByVal C As ComboBox) As String
+        Return IIf(AcUpdateFor = "P", "Purchase", "Sale") & IIf(C Is CmbOrderNo, " Order", " Delivery Challan")
+    End Function
+
+    ''' <summary>An order or challan chosen is taken into this bill as new lines, charges and taxes,
+    ''' as in FrmTransaction; the bill keeps its own number, date and reference.</summary>
+    Private Sub CmbOrderNo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbOrderNo.SelectedIndexChanged, CmbDCNo.SelectedIndexChanged
+        If sender.Text = "" Or UPD = True Then Exit Sub
+        Dim T As DataTable = GridSetParam("Select UTNO, TrDate from TransactionMast where Tr_Type=? and TNO=?", DocType(sender), Val(sender.Text))
+        If T.Rows.Count = 0 Then Exit Sub
+        Dim No As String = sender.Text
+        Dim TrDate As Date = DTPDate.Value
+        ReturnValue = T.Rows(0)("UTNO").ToString
+        DisplayRecord()
+        sender.Text = No
+        DTPDate.Value = TrDate
+        If sender Is CmbOrderNo Then TxtOrderDate.Text = Format(T.Rows(0)("TrDate"), "dd/MM/yyyy") Else TxtDCDate.Text = Format(T.Rows(0)("TrDate"), "dd/MM/yyyy")
+        BtnPrint.Visible = False
+        UPD = False
+        TxtRefNo.Text = ""
+        ' The lines and charges are new to this bill, so they take new UENOs when it is saved.
+        For i As Integer = 0 To DGV1.Rows.Count - 1
+            DGV1.Rows(i).Cells(27).Value = ""
+        Next
+        For Each G As DataGridView In {DGVDis, DGVTax}
+            For i As Integer = 0 To G.Rows.Count - 1
+                G.Rows(i).Cells(6).Value = ""
+            Next
+        Next
+        GenrateNextNo()
+    End Sub
+
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        ReturnValue = TxtUniqTNO.Text
+        TransactionType = LblTransactionType.Text
+        FrmTRPrintTo.ShowDialog()
+    End Sub
+
+    ''' <summary>The salesman tip shows while the combo has focus.</summary>
+    Private Sub CmbSalesMan_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbSalesMan.Enter
+        LblAddTip.Visible = True
+    End Sub
+
+    Private Sub CmbSalesMan_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbSalesMan.Leave
+        LblAddTip.Visible = False
+    End Sub
+
+    ''' <summary>Ctrl+A adds a salesman through the employee account master; the list is filled
+    ''' again as SetAsPerTrTypePesticide fills it, with the new salesman selected.</summary>
+    Private Sub CmbSalesMan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbSalesMan.KeyDown
+        If e.Control And e.KeyCode = Keys.A Then
+            Dim Last As Integer = Val(ViewSingleRecord("Select Max(Ac_ID) from AcMaster"))
+            If FrmAcMaster.IsMdiChild Then FrmAcMaster.Close()
+            AcMastType = "Employee"
+            FrmAcMaster.ShowDialog()
+            AcMastType = ""
+            AddCombo("Select Account_Name from AcMaster Where Department='SALE'", CmbSalesMan, " ")
+            Dim T As DataTable = GridSetParam("Select Account_Name from AcMaster where Department='SALE' and Ac_ID>? Order By Ac_ID Desc", Last)
+            If T.Rows.Count > 0 Then CmbSalesMan.Text = T.Rows(0)(0).ToString
+        End If
+    End Sub
+
+    ''' <summary>The line total follows the quantity as it is typed, as on leaving the box.</summary>
+    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
+        If TxtQty.Focused Then TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    ''' <summary>The amount in words follows the gross amount.</summary>
+    Private Sub TxtGrossAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtGrossAmount.TextChanged
+        TxtAmtInText.Text = AmountInWords(Val(TxtGrossAmount.Text), Country.India, True, True)
+    End Sub
+
+    ''' <summary>While the rate is the MRP (GetItemInfo's rate for an item with no sale rate), an MRP
+    ''' typed over it carries into the rate.</summary>
+    Private Sub TxtMRP_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtMRP.TextChanged
+        If TxtMRP.Focused AndAlso TxtRate.Text = LastMRP Then TxtRate.Text = TxtMRP.Text
+        LastMRP = TxtMRP.Text
+    End Sub
+
+    ''' <summary>Opens the saved bill of this type whose number is in TxtTNo, unless it is the one shown.</summary>
+    Private Sub TxtTNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTNo.Leave
+        Dim T As DataTable = GridSetParam("Select UTNO from TransactionMast where Tr_Type=? and TNO=?", LblTransactionType.Text, Val(TxtTNo.Text))
+        If T.Rows.Count = 0 OrElse T.Rows(0)(0).ToString = TxtUniqTNO.Text Then Exit Sub
+        ReturnValue = T.Rows(0)(0).ToString
+        DisplayRecord()
     End Sub
 End Class

@@ -31,7 +31,8 @@ Partial Class FrmTranPesticide
         ' as 0.
         With DGV1
             For I = 0 To .RowCount - 1
-                TotalDis += Val(DGV1.Rows(I).Cells(18).Value.ToString)
+                ' The line's amount (18) is net of its discount (21), which is posted on its own.
+                TotalDis += Val(DGV1.Rows(I).Cells(18).Value.ToString) + Val(DGV1.Rows(I).Cells(21).Value.ToString)
                 TotalTax += Val(DGV1.Rows(I).Cells(21).Value.ToString)
                 VatAmount += Val(DGV1.Rows(I).Cells(23).Value.ToString)
                 TotalExp += Val(DGV1.Rows(I).Cells(25).Value.ToString)
@@ -279,23 +280,22 @@ Partial Class FrmTranPesticide
                         .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         .Rows(.Rows.Count - 1).Cells(3).Value = Format(TotalExp, "0.00")
                     End If
-                    ' Return bills read the tax amount from DGVTax column 4, while the non-return
-                    ' branches read column 5. Changing the DGVTax layout affects both.
+                    ' Return bills read the tax amount from DGVTax column 5, as the other branches do.
                     For I = 0 To DGVTax.Rows.Count - 1
                         If DGVTax.Rows(I).Cells(0).Value.ToString = "VAT" Then
                             If DGVTax.Rows(I).Cells(2).Value.ToString = "+" Then
-                                VatAmount += Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                VatAmount += Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             Else
-                                VatAmount -= Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                VatAmount -= Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             End If
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = HPLib.DBHandel.ViewSingleRecord("Select Ac_ID from AcMaster where Account_Name='" & DGVTax.Rows(I).Cells(0).Value.ToString.Replace("'", "''") & "'")
                             .Rows(.Rows.Count - 1).Cells(1).Value = DGVTax.Rows(I).Cells(0).Value.ToString
                             If DGVTax.Rows(I).Cells(2).Value.ToString = "+" Then
-                                .Rows(.Rows.Count - 1).Cells(3).Value = Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                .Rows(.Rows.Count - 1).Cells(3).Value = Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             Else
-                                .Rows(.Rows.Count - 1).Cells(3).Value = "-" & Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                .Rows(.Rows.Count - 1).Cells(3).Value = "-" & Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             End If
                             ' The DR cell is filled after the CR cell here; the order of the two
                             ' writes has no effect on the result.
@@ -377,13 +377,13 @@ Partial Class FrmTranPesticide
                         .Rows(.Rows.Count - 1).Cells(2).Value = Format(TotalExp, "0.00")
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""
                     End If
-                    ' Sale-return tax rows go on the debit side and also read column 4.
+                    ' Sale-return tax rows go on the debit side.
                     For I = 0 To DGVTax.Rows.Count - 1
                         If DGVTax.Rows(I).Cells(0).Value.ToString = "VAT" Then
                             If DGVTax.Rows(I).Cells(2).Value.ToString = "+" Then
-                                VatAmount += Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                VatAmount += Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             Else
-                                VatAmount -= Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                VatAmount -= Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             End If
                         Else
                             .Rows.Add()
@@ -391,9 +391,9 @@ Partial Class FrmTranPesticide
                             .Rows(.Rows.Count - 1).Cells(1).Value = DGVTax.Rows(I).Cells(0).Value.ToString
                             .Rows(.Rows.Count - 1).Cells(3).Value = ""
                             If DGVTax.Rows(I).Cells(2).Value.ToString = "+" Then
-                                .Rows(.Rows.Count - 1).Cells(2).Value = Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                .Rows(.Rows.Count - 1).Cells(2).Value = Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             Else
-                                .Rows(.Rows.Count - 1).Cells(2).Value = "-" & Val(DGVTax.Rows(I).Cells(4).Value.ToString)
+                                .Rows(.Rows.Count - 1).Cells(2).Value = "-" & Val(DGVTax.Rows(I).Cells(5).Value.ToString)
                             End If
                         End If
                     Next

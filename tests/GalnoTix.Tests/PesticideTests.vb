@@ -68,7 +68,8 @@ Public Class PesticideTests
             Assert.Equal("Agro Dust B", F.DGV1.Rows(1).Cells(29).Value.ToString)
             F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells(2)
             CallPrivate(F, "DGV1_KeyDown", F.DGV1, New KeyEventArgs(Keys.F2))
-            F.ChkInclusiveGST.Checked = False
+            ' Inclusive GST stays ticked, so the rate box takes back the rate with tax.
+            Assert.Equal("118", F.TxtRate.Text)
             F.TxtQty.Text = "5"
             CallPrivate(F, "TxtQty_Leave", F.TxtQty, EventArgs.Empty)
             F.BtnAdd.PerformClick()
@@ -80,9 +81,54 @@ Public Class PesticideTests
         Assert.Equal("2", ViewSingleRecord("Select Count(*) from TransactionDetail where UTNO=1"))
         Assert.Equal(5.0, Stock(1))
         Assert.Equal(9.0, Stock(2))
-        ' 5 x 100 + 18% and 118 give 708.
+        ' 5 x 118 with GST inside and 118 give 708.
         Assert.Equal("708", ViewSingleRecord("Select GrossAmount from TransactionMast where UTNO=1"))
         Assert.Equal("708", ViewSingleRecord("Select Sum(DR) from Ledger where RefNo=1 and Ac_ID=14"))
+    End Sub
+
+    <Fact>
+    Public Sub SavingABillLeavesAVoucherOfTheSameNumber()
+        LogInDemo(Licensed:=True)
+        SeedItems()
+        GlobalData.LedgerType = "RECEIPT"
+        Dim V As New FrmLedgerEntry
+        V.Show()
+        V.TxtAcCode1.Text = "14" : V.TxtAmount1.Text = "100"
+        DismissingMessages(Sub() CallPrivate(V, "BtnSave_Click", V, EventArgs.Empty))
+        V.Close()
+        Dim F As FrmTranPesticide = OpenSale()
+        Try
+            F.TxtAcID.Text = "14" : F.TxtAccountName.Text = "Kisan Kendra"
+            AddLine(F, 1, "1", "", "")
+            DismissingMessages(Sub() F.BtnSave1.PerformClick())
+        Finally
+            F.Close()
+        End Try
+        Assert.Equal("2", ViewSingleRecord("Select Count(*) from Ledger where RefNo=1 and EntryType='RECEIPT'"))
+        Assert.NotEqual("0", ViewSingleRecord("Select Count(*) from Ledger where RefNo=1 and EntryType='Pesticide Sale'"))
+    End Sub
+
+    <Fact>
+    Public Sub InclusiveBillWithALineDiscountBalances()
+        LogInDemo(Licensed:=True)
+        SeedItems()
+        Dim F As FrmTranPesticide = OpenSale()
+        Try
+            F.TxtAcID.Text = "14" : F.TxtAccountName.Text = "Kisan Kendra"
+            ' 3 at 1293 with GST inside and 10% off: 3879 in all, split 3287.29 + 295.86 + 295.85.
+            ReturnValue = 1
+            CallPrivate(F, "GetItemInfo")
+            CallPrivate(F, "DGVStock_KeyDown", F.DGVStock, New KeyEventArgs(Keys.Enter))
+            F.TxtQty.Text = "3" : F.TxtRate.Text = "1293" : F.TxtDisPer.Text = "10"
+            F.BtnAdd.PerformClick()
+            Assert.Equal({"3287.29", "365.24", "295.86", "295.85"}, {18, 21, 23, 25}.Select(Function(C) F.DGV1.Rows(0).Cells(C).Value.ToString))
+            DismissingMessages(Sub() F.BtnSave1.PerformClick())
+        Finally
+            F.Close()
+        End Try
+        Dim T As DataRow = ViewRecord("Select Sum(DR), Sum(CR) from Ledger where RefNo=1")
+        Assert.Equal(Math.Round(CDbl(T(0)), 2), Math.Round(CDbl(T(1)), 2))
+        Assert.Equal("3879", ViewSingleRecord("Select Sum(DR) from Ledger where RefNo=1 and Ac_ID=14"))
     End Sub
 
     <Fact>
