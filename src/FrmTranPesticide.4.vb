@@ -112,18 +112,19 @@ Partial Public Class FrmTranPesticide
             TxtTNo.Text = DR("TNO").ToString
             TxtRefNo.Text = DR("RefNo").ToString
             DTPDate.Value = DR("TrDate")
-            ' The account comes first: its TextChanged fills the order and challan lists again.
+            ' The account comes first: its TextChanged fills the order and challan lists again. A
+            ' number not in a list (none, or "0") leaves nothing selected, not the last bill's.
             TxtAcID.Text = DR("Ac_ID").ToString
-            If DR("OrderNo").ToString <> "0" Then CmbOrderNo.Text = DR("OrderNo").ToString
+            CmbOrderNo.SelectedIndex = CmbOrderNo.FindStringExact(DR("OrderNo").ToString)
             TxtOrderDate.Text = DR("OrderDate").ToString
-            If DR("DCNo").ToString <> "0" Then CmbDCNo.Text = DR("DCNo").ToString
+            CmbDCNo.SelectedIndex = CmbDCNo.FindStringExact(DR("DCNo").ToString)
             TxtDCDate.Text = DR("DCDate").ToString
             TxtAccountName.Text = DR("Ac_Name").ToString
             TxtPartyCode.Text = DR("PartyCode").ToString
             TxtPartyName.Text = DR("Party_Name").ToString
             CmbGodown.Text = DR("Godown").ToString
             CmbItemType.Text = DR("ItemType").ToString
-            CmbSalesMan.Text = DR("SalesMan").ToString
+            CmbSalesMan.SelectedIndex = CmbSalesMan.FindStringExact(DR("SalesMan").ToString)
             TxtTotalAmount.Text = DR("TotalAmount").ToString
             TxtNetAmount.Text = DR("NetAmount").ToString
             TxtRoundOf.Text = DR("RoundOff").ToString
