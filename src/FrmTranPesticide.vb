@@ -57,7 +57,7 @@ Partial Class FrmTranPesticide
             If LblTransactionType.Text = "Purchase Return" Then IsReturn = True
             If IsReturn = False Then
                 If AcUpdateFor = "P" Then
-                    ' The item column-18 total plus the net bill-level adjustment. For example,
+                    ' The items' amounts before their discounts plus the net bill-level adjustment. For example,
                     ' 900 from the items and +30 from DGVDis posts 930 to Purchase Account.
                     DisPer = TotalDis + DisAmount
                     If DisPer <> 0 Then
