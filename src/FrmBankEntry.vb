@@ -122,7 +122,7 @@ Public Class FrmBankEntry
         ' Clearing empties account 2, so the combo reset below fills it again.
         ClearForm(Me)
         ClearForm(GBToBy)
-        DTPDate.Value = Now.Date
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
         UPD = False
         ChkClere.Checked = True
         ' Numbers are counted per voucher type from Ledger. Saving a new voucher takes the number

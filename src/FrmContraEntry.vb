@@ -12,7 +12,7 @@ Public Class FrmContraEntry
         If GlobalData.ReturnValue <> "" Then
             ' The source account is the voucher's credit row and the target is its debit row. A
             ' transfer saved with amount 0 has CR and DR both 0, so neither query finds it.
-            Str = "Select * from Ledger where EntryNo=" & Val(ReturnValue) & " and CR>0"
+            Str = "Select * from Ledger where EntryNo=" & Val(ReturnValue) & " and CR>0 and EntryType='" & LblVouType.Text & "'"
             DRow = ViewRecord(Str)
             If Not IsNothing(DRow) Then
                 Me.TxtVouNo.Text = ReturnValue : UPD = True
@@ -23,7 +23,7 @@ Public Class FrmContraEntry
                 Me.TxtAmount1.Text = Val(DRow("CR").ToString)
             End If
             'To display the To account
-            Str = "Select * from Ledger where EntryNo=" & Val(ReturnValue) & " and DR>0"
+            Str = "Select * from Ledger where EntryNo=" & Val(ReturnValue) & " and DR>0 and EntryType='" & LblVouType.Text & "'"
             DRow = ViewRecord(Str)
             If Not IsNothing(DRow) Then
                 Me.TxtAcCode2.Text = DRow("AC_ID").ToString
@@ -172,7 +172,7 @@ Public Class FrmContraEntry
 
     Private Sub NewEntry()
         ClearForm(Me)
-        Me.DTPDate.Value = Now.Date
+        Me.DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
         UPD = False
         Me.TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")
     End Sub

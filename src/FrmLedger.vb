@@ -33,7 +33,7 @@ Public Class FrmLedger
     Private Sub DisplayRecord()
         If GlobalData.ReturnValue <> "" Then
             AddColumnsInGrid()
-            Dim QRY As String = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and DR>0"
+            Dim QRY As String = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and DR>0 and EntryType='" & LblVouType.Text & "'"
             Dim DT As DataTable = HPLib.DBHandel.GridSet(QRY)
             If DT.Columns.Count > 0 Then
                 TxtVouNo.Text = GlobalData.ReturnValue
@@ -67,7 +67,7 @@ Public Class FrmLedger
                     End If
                 End If
             End If
-            QRY = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and CR>0"
+            QRY = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and CR>0 and EntryType='" & LblVouType.Text & "'"
             DT = HPLib.DBHandel.GridSet(QRY)
             If DT.Columns.Count > 0 Then
                 TxtCRTotal.Text = ""
@@ -453,7 +453,7 @@ Public Class FrmLedger
         HPLib.DBHandel.ClearForm(GBTo)
         HPLib.DBHandel.ClearForm(GBBy)
         HPLib.DBHandel.ClearForm(Me)
-        DTPDate.Value = Now.Date : UPD = False : TxtVouNo.Text = HPLib.DBHandel.NextNo("Select Max(EntryNo) from Ledger")
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date)) : UPD = False : TxtVouNo.Text = HPLib.DBHandel.NextNo("Select Max(EntryNo) from Ledger")
         ' Going through -1 forces SelectedIndexChanged even when index 0 is already selected. That
         ' rebuilds the CASH layout and the cash account row.
         CmbCashBank.SelectedIndex = -1 : CmbCashBank.SelectedIndex = 0

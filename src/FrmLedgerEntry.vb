@@ -27,13 +27,13 @@ Public Class FrmLedgerEntry
                 ' For a receipt the debit row is the cash/bank side; for a payment it is the party
                 ' side. The credit-row query below uses the opposite mapping. TableName holds the
                 ' entry type, not a table name.
-                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and DR>0 "
+                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and DR>0 and EntryType = '" & Replace(gblEntryType, "'", "''") & "'"
             Else
-                TableName = DBHandel.ViewSingleRecord("Select EntryType from Ledger where EntryNo=" & ReturnValue)
-                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and DR>0"
+                TableName = LblVouType.Text
+                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and DR>0 and EntryType = '" & TableName & "'"
             End If
             dt = DBHandel.GridSet(sql)
-            If dt.Columns.Count > 0 Then
+            If dt.Rows.Count > 0 Then
                 TxtVouNo.Text = ReturnValue
                 TxtManualNo.Text = dt.Rows(0).Item("ManualNo").ToString
                 UPD = True
@@ -63,10 +63,10 @@ Public Class FrmLedgerEntry
             If gblEntryType <> "" Then
                 sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and CR>0 and EntryType = '" & Replace(gblEntryType, "'", "''") & "'"
             Else
-                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and CR>0"
+                sql = "Select * from Ledger where EntryNo=" & ReturnValue & " and CR>0 and EntryType = '" & TableName & "'"
             End If
             dt = DBHandel.GridSet(sql)
-            If dt.Columns.Count > 0 Then
+            If dt.Rows.Count > 0 Then
                 TxtManualNo.Text = dt.Rows(0).Item("ManualNo").ToString
                 TxtAmount1.Text = Val(dt.Rows(0).Item("CR").ToString)
                 If TableName = "PAYMENT" Then
@@ -82,9 +82,10 @@ Public Class FrmLedgerEntry
                     TxtAcName1.Text = DBHandel.ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & dt.Rows(0).Item("AC_ID").ToString)
                 End If
             End If
-            ' ReturnValue is shared with the other forms, so it is cleared once the record is
-            ' loaded.
+            ' ReturnValue and gblEntryType are shared with the other forms, so they are cleared
+            ' once the record is loaded.
             ReturnValue = ""
+            gblEntryType = ""
         End If
     End Sub
     Private Sub FrmLedgerEntry_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -198,7 +199,7 @@ Public Class FrmLedgerEntry
         LblAcBal2.Text = "0"
         ClearForm(Me)
         ClearForm(GBToBy)
-        DTPDate.Value = Now.Date
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
         UPD = False
         ChkClere.Checked = True
         TxtVouNo.Text = NextNo("Select Max(EntryNo) from Ledger")

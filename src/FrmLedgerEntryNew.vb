@@ -85,7 +85,7 @@ Public Class FrmLedgerEntryNew
         LedgerType = ""
         ClearForm(Me)
         ClearForm(GBToBy)
-        DTPDate.Value = Now.Date
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
         UPD = False
         TxtVouNo.Text = NextVouNo()
         TxtManualNo.Focus()

@@ -222,18 +222,18 @@ Partial Public Class FrmMain
     Private Sub MnuCashBook_Click(sender As Object, e As EventArgs) Handles MnuCashBook.Click
         ' The ledger report is shared by the cash book and the bank book. The account is passed as
         ' text through ReturnValue, together with the daily flag and the book title, all set
-        ' before Show.
+        ' before Show. An open ledger report is closed first, as its closing clears IsDaily.
+        If FrmRptLedger.IsMdiChild Then FrmRptLedger.Close()
         ReturnValue = CStr(CashAc)
         IsDaily = True
         CashBankBook = "CASH BOOK"
-        ' There is no Close here. If the ledger report is already open, Show only brings that
-        ' instance forward.
         FrmRptLedger.MdiParent = Me
         FrmRptLedger.Show()
     End Sub
 
     Private Sub MnuBankBook_Click(sender As Object, e As EventArgs) Handles MnuBankBook.Click
         ' Same as the cash book, but with the bank account and the BANK BOOK title.
+        If FrmRptLedger.IsMdiChild Then FrmRptLedger.Close()
         ReturnValue = CStr(BankAc)
         IsDaily = True
         CashBankBook = "BANK BOOK"

@@ -196,21 +196,29 @@ Public Class FrmRptBankReco
                 If .CurrentRow.Cells(1).Value.ToString = "RECEIPT" Or .CurrentRow.Cells(1).Value.ToString = "PAYMENT" Then
                     GlobalData.ReturnValue = .CurrentRow.Cells(2).Value.ToString
                     GlobalData.LedgerType = .CurrentRow.Cells(1).Value.ToString
+                    GlobalData.gblEntryType = .CurrentRow.Cells(1).Value.ToString
+                    If FrmLedgerEntry.IsMdiChild Then FrmLedgerEntry.Close()
                     FrmLedgerEntry.ShowDialog()
                     ShowLedger()
+                    ' ShowLedger has bound the grid again, so CurrentRow is no longer there.
+                    Exit Sub
                 End If
 
                 If .CurrentRow.Cells(1).Value.ToString = "JOURNAL" Then
                     GlobalData.ReturnValue = .CurrentRow.Cells(2).Value.ToString
                     GlobalData.LedgerType = .CurrentRow.Cells(1).Value.ToString
+                    If FrmLedger.IsMdiChild Then FrmLedger.Close()
                     FrmLedger.ShowDialog()
                     ShowLedger()
+                    Exit Sub
                 End If
 
                 If .CurrentRow.Cells(1).Value.ToString = "PETTY CASH" Then
                     GlobalData.ReturnValue = .CurrentRow.Cells(2).Value.ToString
+                    If FrmPettyCash.IsMdiChild Then FrmPettyCash.Close()
                     FrmPettyCash.ShowDialog()
                     ShowLedger()
+                    Exit Sub
                 End If
 
                 If .CurrentRow.Cells(1).Value.ToString = "Credit Purchase" Or .CurrentRow.Cells(1).Value.ToString = "Cash Purchase" Or .CurrentRow.Cells(1).Value.ToString = "Purchase Return" _
@@ -219,6 +227,7 @@ Public Class FrmRptBankReco
                     If Not .CurrentRow.Cells(2).Value.ToString = "" Then
                         GlobalData.ReturnValue = .CurrentRow.Cells(2).Value.ToString
                         GlobalData.TransactionType = .CurrentRow.Cells(1).Value.ToString
+                        If FrmTransaction.IsMdiChild Then FrmTransaction.Close()
                         FrmTransaction.ShowDialog()
                         ShowLedger()
                     End If
@@ -265,10 +274,11 @@ Public Class FrmRptBankReco
         If e.Control And e.KeyCode = Keys.L Then
             If DGV1.CurrentRow.Cells(1).Value.ToString = "PAYMENT" Or DGV1.CurrentRow.Cells(1).Value.ToString = "RECEIPT" Or DGV1.CurrentRow.Cells(1).Value.ToString = "JOURNAL" Then
                 Dim answer As Integer
+                ' Taken before the message box, by when Paint has bound the grid again. Val returns
+                ' 0 for non-numeric text.
+                Dim rno As Integer = Val(DGV1.CurrentRow.Cells(2).Value.ToString)
                 answer = MsgBox("Are you sure to Change Status of this Entry?", MsgBoxStyle.YesNo, Me.Text)
                 If answer = vbYes Then
-                    ' Val returns 0 for non-numeric text.
-                    Dim rno As Integer = Val(DGV1.CurrentRow.Cells(2).Value.ToString)
                     TxtVouNo.Text = rno
                     Dim StrSql As String
                     Dim DtTemp As DataTable

@@ -173,6 +173,7 @@ Public Class FrmRptDayBook
                             My.Forms.FrmLedgerEntry.Close()
                         End If
                         LedgerType = TransactionType
+                        gblEntryType = TransactionType
                         My.Forms.FrmLedgerEntry.ShowDialog()
                         ReturnValue = ""
                         TransactionType = ""

@@ -148,7 +148,7 @@ Public Class FrmRptLedger
                 .Rows(.Rows.Count - 1).Cells(5).Style.ForeColor = Color.Red
                 .Rows(.Rows.Count - 1).Cells(5).Style.Font = New Font("Arial", 12, FontStyle.Bold)
                 For i As Integer = 0 To .RowCount - 1
-                    Dim Qry1 As String = "Select IsClere from Ledger where EntryNo=" & Val(.Rows(i).Cells(2).Value.ToString) & ""
+                    Dim Qry1 As String = "Select IsClere from Ledger where EntryNo=" & Val(.Rows(i).Cells(2).Value.ToString) & " and EntryType='" & .Rows(i).Cells(1).Value.ToString & "'"
                     If HPLib.DBHandel.ViewSingleRecord(Qry1) = "NO" Then
                         .Rows(i).DefaultCellStyle.ForeColor = Color.Red
                     End If
@@ -238,6 +238,7 @@ Public Class FrmRptLedger
                     gblEntryType = .CurrentRow.Cells(1).Value.ToString
                     ReturnValue = .CurrentRow.Cells(2).Value.ToString
                     LedgerType = .CurrentRow.Cells(1).Value.ToString
+                    If FrmLedgerEntry.IsMdiChild Then FrmLedgerEntry.Close()
                     FrmLedgerEntry.ShowDialog()
                     ShowLedger()
                 End If
@@ -245,12 +246,14 @@ Public Class FrmRptLedger
                     gblEntryType = .CurrentRow.Cells(1).Value.ToString
                     ReturnValue = .CurrentRow.Cells(2).Value.ToString
                     LedgerType = .CurrentRow.Cells(1).Value.ToString
+                    If FrmLedger.IsMdiChild Then FrmLedger.Close()
                     FrmLedger.ShowDialog()
                     ShowLedger()
                 End If
                 If .CurrentRow.Cells(1).Value.ToString = "PETTY CASH" Then
                     gblEntryType = .CurrentRow.Cells(1).Value.ToString
                     ReturnValue = .CurrentRow.Cells(2).Value.ToString
+                    If FrmPettyCash.IsMdiChild Then FrmPettyCash.Close()
                     FrmPettyCash.ShowDialog()
                     ShowLedger()
                 End If
@@ -259,6 +262,7 @@ Public Class FrmRptLedger
                         gblEntryType = .CurrentRow.Cells(1).Value.ToString
                         ReturnValue = .CurrentRow.Cells(2).Value.ToString
                         TransactionType = .CurrentRow.Cells(1).Value.ToString
+                        If FrmTransaction.IsMdiChild Then FrmTransaction.Close()
                         FrmTransaction.ShowDialog()
                         ShowLedger()
                     End If
@@ -268,6 +272,7 @@ Public Class FrmRptLedger
                         gblEntryType = .CurrentRow.Cells(1).Value.ToString
                         ReturnValue = .CurrentRow.Cells(2).Value.ToString
                         TransactionType = .CurrentRow.Cells(1).Value.ToString
+                        If FrmTranPesticide.IsMdiChild Then FrmTranPesticide.Close()
                         FrmTranPesticide.ShowDialog()
                         ShowLedger()
                     End If
@@ -300,6 +305,7 @@ Public Class FrmRptLedger
                 End If
             End If
         End If
+        gblEntryType = ""
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click

@@ -71,15 +71,15 @@ Public Class FrmRptPrintLedger
             If GlobalData.LedgerType = "PAYMENT" Then
                 ' A payment voucher lists only its debit rows and a receipt only its credit rows,
                 ' so the total below covers one side of the entry.
-                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and DR>0  Order by DR"
+                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and EntryType = '" & GlobalData.LedgerType & "' and DR>0  Order by DR"
             ElseIf GlobalData.LedgerType = "RECEIPT" Then
-                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and CR>0  Order by CR"
+                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and EntryType = '" & GlobalData.LedgerType & "' and CR>0  Order by CR"
             ElseIf GlobalData.LedgerType = "DebitNote" Or GlobalData.LedgerType = "CreditNote" Or GlobalData.LedgerType = "BankEntry" Then
                 ' Notes and bank entries, numbered per type, keep only the rows whose EntryType
                 ' equals the ledger type string itself.
                 sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and EntryType = '" & GlobalData.LedgerType & "' Order by DR"
             Else
-                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " Order by DR"
+                sql = "Select * from Ledger where EntryNo=" & Val(GlobalData.ReturnValue) & " and EntryType = '" & GlobalData.LedgerType & "' Order by DR"
             End If
 
             crdoc.Load(RptFileName)

@@ -57,7 +57,7 @@ Partial Public Class FrmTranPesticide
         DGV1.Rows.Clear()
         DGVDis.Rows.Clear()
         DGVTax.Rows.Clear()
-        DTPDate.Value = Now.Date
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
         CmbCashBank.Text = "CASH"
         cmbPaytype.Text = "CASH"
         GenrateNextNo()

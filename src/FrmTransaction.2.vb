@@ -331,9 +331,9 @@ Partial Public Class FrmTransaction
         DTPDate.MinDate = New Date(ST, 4, 1)
         DTPDate.MaxDate = New Date(ED, 3, 31)
         ' The value must lie between MinDate and MaxDate, or DateTimePicker throws
-        ' ArgumentOutOfRangeException. So opening the form outside the selected financial year
-        ' fails here.
-        DTPDate.Value = Now.Date
+        ' ArgumentOutOfRangeException. So outside the selected financial year the nearer end of
+        ' the year is taken.
+        DTPDate.Value = If(Now.Date < DTPDate.MinDate, DTPDate.MinDate, If(Now.Date > DTPDate.MaxDate, DTPDate.MaxDate, Now.Date))
 
         If IsDemo = True Then BtnSave1.Enabled = False
 

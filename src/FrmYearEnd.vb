@@ -36,9 +36,11 @@ Public Class FrmYearEnd
 
             Dim CmdStr As String = ""
 
-            'Delete Ledger Table
+            'Delete Ledger, Bank Entry and Petty Cash Tables
             CmdStr = "Delete from Ledger"
             OtherDBModule.ExecuteCMDfromOtherDB(CmdStr, NewCnStr)
+            OtherDBModule.ExecuteCMDfromOtherDB("Delete from BankEntry", NewCnStr)
+            OtherDBModule.ExecuteCMDfromOtherDB("Delete from PettyCash", NewCnStr)
             PB1.Value = PB1.Value + 1
 
             'Delete Item Stock
