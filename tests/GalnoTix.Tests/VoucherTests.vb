@@ -46,6 +46,72 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
+    Public Sub APaymentAndADebitNoteOfTheSameNumberEachReopenAndPrintTheirOwnRows()
+        LogInDemo(Licensed:=True)
+        Parties()
+        GlobalData.LedgerType = "PAYMENT"
+        Dim F As New FrmLedgerEntry
+        F.Show()
+        F.TxtAcCode1.Text = "20" : F.TxtAmount1.Text = "500"
+        Save(F)
+        GlobalData.LedgerType = "DebitNote"
+        Dim N As New FrmLedgerEntryNew
+        N.Show()
+        N.TxtAcCode1.Text = "20" : N.TxtAcCode2.Text = "1" : N.TxtAmount1.Text = "75"
+        Save(N)
+        N.Close()
+        ' An edit saves the payment's rows again, after the note's.
+        GlobalData.ReturnValue = "1"
+        CallPrivate(F, "DisplayRecord")
+        F.TxtAmount1.Text = "600"
+        Save(F)
+        GlobalData.ReturnValue = "1"
+        CallPrivate(F, "DisplayRecord")
+        Assert.Equal({"20", "600", "3"}, {F.TxtAcCode1.Text, F.TxtAmount1.Text, F.TxtAcCode2.Text})
+        GlobalData.ReturnValue = "1" : GlobalData.LedgerType = "PAYMENT"
+        Dim P As New FrmRptPrintLedger
+        P.Show()
+        Dim Doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = P.CRV1.ReportSource
+        Assert.Equal(1, Doc.DataSource.Rows.Count)
+        Assert.Equal(600.0, CDbl(Doc.ParameterValues("TxtLedgerAmount")))
+        P.Close() : F.Close()
+        GlobalData.ReturnValue = "" : GlobalData.LedgerType = ""
+    End Sub
+
+    <Fact>
+    Public Sub AReceiptOpenedFromTheLedgerReportLeavesThePaymentFinderWorking()
+        LogInDemo(Licensed:=True)
+        Parties()
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,1,'RECEIPT',#01-May-2026#,1,21,0,300,'YES')")
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(1,2,'RECEIPT',#01-May-2026#,1,3,300,0,'YES')")
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(2,1,'PAYMENT',#02-May-2026#,2,20,600,0,'YES')")
+        ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,IsClere) values(2,2,'PAYMENT',#02-May-2026#,2,3,0,600,'YES')")
+        GlobalData.ReturnValue = "21"
+        Dim L As New FrmRptLedger
+        L.Show()
+        L.DGV1.CurrentCell = L.DGV1(0, 1)
+        Dim Opened As String = ""
+        Dim T As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               For Each D In Application.OpenForms.OfType(Of FrmLedgerEntry).ToList
+                                   Opened = D.LblVouType.Text & " " & D.TxtAmount1.Text : D.Close()
+                               Next
+                           End Sub
+        T.Start()
+        CallPrivate(L, "DGV1_KeyDown", L.DGV1, New KeyEventArgs(Keys.Enter))
+        T.Stop()
+        Assert.Equal("RECEIPT 300", Opened)
+        L.Close()
+        GlobalData.LedgerType = "PAYMENT"
+        Dim F As New FrmLedgerEntry
+        F.Show()
+        GlobalData.ReturnValue = "2"
+        CallPrivate(F, "DisplayRecord")
+        Assert.Equal({"20", "600", "3"}, {F.TxtAcCode1.Text, F.TxtAmount1.Text, F.TxtAcCode2.Text})
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub EditingAPaymentLeavesABankEntryOfTheSameNumber()
         LogInDemo(Licensed:=True)
         Parties()
