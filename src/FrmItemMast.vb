@@ -145,7 +145,8 @@ Public Class FrmItemMast
         If ItemEntryType <> "" Then RW("EntryType") = ItemEntryType
     End Sub
 
-    ' The opening stock, in the shape the year end writes it.
+    ' The opening stock, in the shape the year end writes it, dated at the start of the
+    ' financial year so the reports count it as stock before their from-date.
     Public Sub SaveTable2(RW As DataRow)
         RW("SrNo") = NextNo("Select Max(SrNo) from ItemStock")
         RW("TrEntryNo") = Val(TxtItemID.Text)
@@ -153,7 +154,7 @@ Public Class FrmItemMast
         RW("SubTrNo") = 1
         RW("SysBatchNo") = SysBatchNo
         RW("ITEM_ID") = Val(TxtItemID.Text)
-        RW("TDate") = Now.Date
+        RW("TDate") = New Date(CInt(Strings.Left(CurrentYear, 4)), 4, 1)
         RW("InWard") = Val(TxtInWard.Text)
         RW("OutWard") = 0
         RW("Rate") = Val(TxtRate.Text)

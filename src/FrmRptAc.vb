@@ -61,12 +61,12 @@ Public Class FrmRptAc
         ' skips the filter below.
         If CmbAcType.Text = "Customer Accounts" Then Sql = "Sundry Debtors"
         If CmbAcType.Text = "Supplier Accounts" Then Sql = "Sundry Creditors"
-        If CmbAcType.Text = "Bank Accounts" Then Sql = "Bank Account"
+        If CmbAcType.Text = "Bank Accounts" Then Sql = "Bank Accounts"
         If CmbAcType.Text = "Bank Loan Accounts" Then Sql = "Bank Loan Account"
         If CmbAcType.Text = "Unsecured Loan Accounts" Then Sql = "Unsecured Loan"
         If CmbAcType.Text = "Expences Accounts" Then Sql = "Direct Expenses"
         If CmbAcType.Text = "Employee Accounts" Then Sql = "Employee Account"
-        If CmbAcType.Text = "Cash Accounts" Then Sql = "Cash Account"
+        If CmbAcType.Text = "Cash Accounts" Then Sql = "Cash-in-hand"
         Dim V1 As String = "Select * from AcMaster where Ac_ID>0"
         If CmbAcType.Text <> "All Accounts" Then V1 = V1 & " and Under='" & Sql & "'"
         ' Quotes in the area name are doubled so the SQL literal stays intact.

@@ -142,7 +142,7 @@ Public Class FrmRptAcBS
 
             GetDR = GetGroupNames("Balance Sheet", "CR")
             For t = 0 To UBound(GetDR)
-                If j > i Then
+                If j >= i Then
                     .Rows.Add()
                     .Rows(j).Cells(0).Value = j + 1
                 End If
@@ -156,7 +156,7 @@ Public Class FrmRptAcBS
                         AcDRBal = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcDRBal > 0 Then
                             GroupTot = GroupTot + AcDRBal
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If
@@ -178,7 +178,7 @@ Public Class FrmRptAcBS
                     If dtAc.Rows(r)("Under") = GetCR(t) Then
                         Dim AcCRBal As Double = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcCRBal > 0 Then
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If
@@ -346,7 +346,7 @@ Public Class FrmRptAcBS
 
             GetDR = GetGroupNames("Trading Account", "CR")
             For t = 0 To UBound(GetDR)
-                If j > i Then
+                If j >= i Then
                     .Rows.Add()
                     .Rows(j).Cells(0).Value = j + 1
                 End If
@@ -360,7 +360,7 @@ Public Class FrmRptAcBS
                         AcDRBal = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcDRBal > 0 Then
                             GroupTot = GroupTot + AcDRBal
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If
@@ -380,7 +380,7 @@ Public Class FrmRptAcBS
                     If dtAc.Rows(r)("Under") = GetCR(t) Then
                         Dim AcCRBal As Double = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcCRBal > 0 Then
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If
@@ -404,8 +404,8 @@ Public Class FrmRptAcBS
             For r = 0 To dtStock.Rows.Count - 1
                 Stock = Stock + Val(dtStock.Rows(r)("Qty").ToString) * dtStock.Rows(r)("Rate").ToString
             Next
-            ' Unlike the group rows, this uses ">=", so a row is added when the credit half has
-            ' caught up with the debit half.
+            ' As for the group rows, a row is added when the credit half has caught up with the
+            ' debit half.
             If j >= i Then
                 .Rows.Add()
                 .Rows(j).Cells(0).Value = j + 1
@@ -530,7 +530,7 @@ Public Class FrmRptAcBS
 
             GetDR = GetGroupNames("Profit and Loss Account", "CR")
             For t = 0 To UBound(GetDR)
-                If j > i Then
+                If j >= i Then
                     .Rows.Add()
                     .Rows(j).Cells(0).Value = j + 1
                 End If
@@ -544,7 +544,7 @@ Public Class FrmRptAcBS
                         AcDRBal = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcDRBal > 0 Then
                             GroupTot = GroupTot + AcDRBal
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If
@@ -564,7 +564,7 @@ Public Class FrmRptAcBS
                     If dtAc.Rows(r)("Under") = GetCR(t) Then
                         Dim AcCRBal As Double = Val(dtAc.Rows(r)("CR_Balance").ToString)
                         If AcCRBal > 0 Then
-                            If j > i Then
+                            If j >= i Then
                                 .Rows.Add()
                                 .Rows(j).Cells(0).Value = j + 1
                             End If

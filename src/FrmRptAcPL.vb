@@ -372,14 +372,16 @@ Public Class FrmRptAcPL
                     End If
                 Next
             Next
-            ' A gross profit is carried on the credit side in column 9. It falls inside the rows
-            ' summed from cnt2, so it enters CrTotal.
+            ' A gross profit is carried on the credit side in column 9, on the credit row counter
+            ' cnt1. It falls inside the rows summed from cnt2, so it enters CrTotal.
             If GrossProfit < 0 Then
-                .Rows.Add()
-                .Rows(cnt).Cells(0).Value = cnt + 1
-                .Rows(cnt).Cells(7).Value = "Gross Profit"
-                .Rows(cnt).Cells(9).Value = Format(Math.Abs(GrossProfit), "0.00")
-                cnt = cnt + 1
+                If cnt1 >= cnt Then
+                    .Rows.Add()
+                    .Rows(cnt1).Cells(0).Value = cnt1 + 1
+                End If
+                .Rows(cnt1).Cells(7).Value = "Gross Profit"
+                .Rows(cnt1).Cells(9).Value = Format(Math.Abs(GrossProfit), "0.00")
+                cnt1 = cnt1 + 1
             End If
             '-----------------------------------------------------------------------PROFIT FROM ACMASTER IN CREDIT---------------------------------------------------------------------
             GrName = GetGroupNames("Profit and Loss Account", "CR")

@@ -37,11 +37,11 @@ Public Class FrmRptDue
             Dim Total As Double = 0.0
             Str = "Select Sum(CR) as CR_Amt from Ledger where AC_ID=" & CInt(TxtAcCode.Text) & "" & _
                     " and EntryDate between #" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and #" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "#"
-            ' Total is the receipt pool applied to the debits below: the balance from GetAcClBal
-            ' at the start date plus all credits in the range. For example, 500 + 1000 = 1500
-            ' applied to debits of 1000 and 800 leaves the first fully paid and 300 due on the
-            ' second.
-            Total = CLBal + Val(ViewSingleRecord(Str))
+            ' Total is the receipt pool applied to the debits below: all credits in the range
+            ' less the balance from GetAcClBal at the start date (a debit, which they pay first).
+            ' For example, 1500 - 1000 = 500 applied to debits of 1800 and 50 leaves 1300 due on
+            ' the first and 50 on the second.
+            Total = Val(ViewSingleRecord(Str)) - CLBal
 
             Str = "Select * from Ledger where AC_ID=" & CInt(TxtAcCode.Text) & "" & _
                     " and EntryDate between #" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and #" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and DR>0"

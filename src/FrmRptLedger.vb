@@ -3,7 +3,7 @@ Public Class FrmRptLedger
     Dim AcUnder_tm As String = ""
     Private Sub BtnAc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAc.Click
         If LblCashBank.Text = "CASH BOOK" Then
-            AcUnder.Add("Cash Account", Nothing, Nothing, Nothing)
+            AcUnder.Add("Cash-in-hand", Nothing, Nothing, Nothing)
             AcGroupSelect = False
         ElseIf LblCashBank.Text = "BANK BOOK" Then
             AcUnder.Add("Bank Accounts", Nothing, Nothing, Nothing)

@@ -89,9 +89,9 @@ Public Class FrmRptMonthlySP
                 .Rows(.Rows.Count - 1).Cells(3).Value = DtItem.Rows(I)("Company_Name")
                 .Rows(.Rows.Count - 1).Cells(4).Value = Format(OpStock, "0.00")
 
-                ' Only rows with InWard>0 get their own grid rows; outward movement appears only
-                ' as the monthly total.
-                StrQuery = "Select * from StockQueryForMonthlySP where Item_ID=" & DtItem.Rows(I)("ITEM_ID") & " and TDate>=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and TDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and InWard>0"
+                ' Only receipts (rows with InWard>0, not the opening stock) get their own grid rows;
+                ' outward movement appears only as the monthly total.
+                StrQuery = "Select * from StockQueryForMonthlySP where Item_ID=" & DtItem.Rows(I)("ITEM_ID") & " and TDate>=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and TDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and InWard>0 and TrEntryType<>'ITEM_MASTER'"
                 Dim DtMonthly As DataTable = DBHandel.GridSet(StrQuery)
                 For J As Integer = 0 To DtMonthly.Rows.Count - 1
                     ' Receipt rows leave columns 0-4 blank, so each one sits under its item's row.

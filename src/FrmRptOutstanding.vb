@@ -157,6 +157,7 @@ Public Class FrmRptOutstanding
         dr("DR") = Val(TxtInterestAmount.Text)
         dr("CR") = 0
         dr("Narration") = "Interest Added"
+        dr("IsClere") = "YES"
         ds.Tables("Tbl1").Rows.Add(dr)
         '---------------------------------
         dr = ds.Tables("Tbl1").NewRow
@@ -169,6 +170,7 @@ Public Class FrmRptOutstanding
         dr("DR") = 0
         dr("CR") = Val(TxtInterestAmount.Text)
         dr("Narration") = "Interest Added"
+        dr("IsClere") = "YES"
         ds.Tables("Tbl1").Rows.Add(dr)
         '---------------------------------
         da.Update(ds, "Tbl1")

@@ -5,12 +5,13 @@ Public Class FrmRptProfit
     End Sub
 
     ''' <summary>
-    ''' One row per sale line between the dates. The purchase rate is the Rate of the inward
-    ''' ItemStock row of the line's SysBatchNo, the rate the sale screen shows from
-    ''' SysBatchWiseStock. Profit = (sale rate - purchase rate) x Qty, blank for a line with no batch.
+    ''' One row per sale line between the dates. The purchase rate is, like the sale rate, without
+    ''' GST: the Rate of the purchase line that brought in the line's SysBatchNo, or for opening
+    ''' stock the Rate of its inward ItemStock row (a purchase's stock rate carries its GST).
+    ''' Profit = (sale rate - purchase rate) x Qty, blank for a line with no batch.
     ''' </summary>
     Private Sub DisplayRecords()
-        Dim PRate As String = "(Select Max(Rate) from ItemStock where SysBatchNo=D.SysBatchNo and InWard>0)"
+        Dim PRate As String = "(Select Max(iif(isnull(T.Rate),S.Rate,T.Rate)) from ItemStock S left join TransactionDetail T on T.UTNO=S.TrEntryNo and T.SysBatchNo=S.SysBatchNo and S.TrEntryType<>'ITEM_MASTER' where S.SysBatchNo=D.SysBatchNo and S.InWard>0)"
         Dim Str As String = "Select M.TrDate, M.Tr_Type, M.TNO, M.Party_Name, I.Item_Name, D.Qty, D.Rate as Sale_Rate, " & _
                             PRate & " as Purc_Rate, (D.Rate-" & PRate & ")*D.Qty as Profit" & _
                             " from TransactionMast M, TransactionDetail D, ItemMast I where M.UTNO=D.UTNO and D.ITEM_ID=I.ITEM_ID" & _
@@ -20,6 +21,7 @@ Public Class FrmRptProfit
         DGV1.Columns(0).DefaultCellStyle.Format = "dd-MMM-yyyy"
         For I As Integer = 5 To 8
             DGV1.Columns(I).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            If I > 5 Then DGV1.Columns(I).DefaultCellStyle.Format = "0.00"
         Next
         LblTotal.Text = "Total Profit: " & Format(HPLib.DBHandel.GetColumnTotal(DGV1, 8), "0.00")
     End Sub

@@ -38,6 +38,9 @@ Public Class FrmRptStkReOrderLevel
         End If
     End Sub
     Private Sub FrmRptStkReOrderLevel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        HPLib.DBHandel.AddCombo("Select BrandName from BrandMast Order By BrandName", CmbBrandName, "")
+        HPLib.DBHandel.AddCombo("Select CompanyName from CompanyNameMast Order By CompanyName", CmbCompanyName, "")
+        HPLib.DBHandel.AddCombo("Select ItemType from ItemTypeMast Order By ItemType", CmbItemType, "")
         ' Runs before any filter is chosen, so the form opens listing every item at or below
         ' reorder level.
         DisplayRecords()

@@ -132,7 +132,30 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        ' Mono.Data.Sqlite types a computed column (no declared type) from its first row, so a
+        ' column whose first value is 0 turns 60.75 into 61. Such a column is Double when any of
+        ' its values is not whole: the table is made again with that type and filled again.
         Public Function Fill(ByVal dataSet As DataSet, ByVal srcTable As String) As Integer
+            Fill = Inner.Fill(dataSet, srcTable)
+            Dim T As DataTable = dataSet.Tables(srcTable)
+            If Not T.Columns.Cast(Of DataColumn).Any(Function(C) C.DataType Is GetType(Long)) Then Return Fill
+            Dim Cols As New List(Of Integer)
+            SelectCmd.Connection.Open()
+            Using R As SqliteDataReader = SelectCmd.Inner.ExecuteReader()
+                While R.Read()
+                    For I As Integer = 0 To R.FieldCount - 1
+                        If T.Columns(I).DataType Is GetType(Long) AndAlso TypeOf R(I) Is Double AndAlso R(I) <> Math.Floor(R(I)) AndAlso Not Cols.Contains(I) Then Cols.Add(I)
+                    Next
+                End While
+            End Using
+            SelectCmd.Connection.Close()
+            If Cols.Count = 0 Then Return Fill
+            dataSet.Tables.Remove(T)
+            T = T.Clone()
+            For Each I As Integer In Cols
+                T.Columns(I).DataType = GetType(Double)
+            Next
+            dataSet.Tables.Add(T)
             Return Inner.Fill(dataSet, srcTable)
         End Function
 

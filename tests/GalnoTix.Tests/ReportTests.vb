@@ -48,6 +48,15 @@ Public Class ReportTests
     End Function
 
     <Fact>
+    Public Sub ComputedColumnKeepsItsPaiseWhenItsFirstValueIsWhole()
+        LogInDemo()
+        SeedEntries()
+        Ledger(5, "JOURNAL", "#" & Format(Now.Date, "dd-MMM-yyyy") & "#", 5, {14, 0, 60.75})
+        Dim T As DataTable = GridSet("Select iif(CR>0,CR,0) as Cr_Amt from Ledger Order By EntryNo, SrNo")
+        Assert.Equal(60.75, CDbl(T.Rows(T.Rows.Count - 1)(0)))
+    End Sub
+
+    <Fact>
     Public Sub TrialBalanceDebitAndCreditTotalsAgree()
         LogInDemo()
         SeedEntries()
@@ -90,6 +99,22 @@ Public Class ReportTests
         Assert.Equal("0.00", Row(B.DGV1, 6, "Didfference In Opening Balance").Cells(9).Value.ToString)
         Assert.Equal("Owner Capital", B.DGV1.Rows(Column(B.DGV1, 6).IndexOf("Capital") + 1).Cells(7).Value.ToString)
         Assert.Equal("Ram Traders", B.DGV1.Rows(Column(B.DGV1, 1).IndexOf("Sundry Debtors") + 1).Cells(2).Value.ToString)
+        B.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BalanceSheetWithMoreRowsOnTheCreditSide()
+        LogInDemo()
+        SeedEntries()
+        ' A net loss (expenses 500), so the credit half starts with no row of its own.
+        ExecuteCmd("Update AcMaster set Opening_Balance=500 where Ac_ID=11")
+        For Id As Integer = 20 To 29
+            ExecuteCmd("Insert into AcMaster(Ac_ID,Account_Name,Under,Opening_Balance,CRDR) values(" & Id & ",'Partner " & Id & "','Capital',1,'CR')")
+        Next
+        Dim B As New FrmRptAcBS
+        B.Show()
+        B.BtnShow.PerformClick()
+        Assert.Contains("Partner 29", Column(B.DGV1, 7))
         B.Close()
     End Sub
 
@@ -185,6 +210,22 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub DaywiseDuesTakeTheOpeningDebitFromTheReceipts()
+        LogInDemo()
+        Dim D As String = "#" & Format(Now.Date, "dd-MMM-yyyy") & "#"
+        ExecuteCmd("Insert into AcMaster(Ac_ID,Account_Name,Under,Opening_Balance,CRDR,Credit_Limit_Days,Credit_Limit_Amount) values(14,'Ram Traders','Sundry Debtors',1000,'DR',0,0)")
+        Ledger(1, "Credit Sale", D, 1, {14, 1800, 0})
+        Ledger(2, "RECEIPT", D, 2, {14, 0, 1500})
+        Ledger(3, "JOURNAL", D, 3, {14, 50, 0})
+        Dim F As New FrmRptDue
+        F.Show()
+        F.TxtAcCode.Text = "14"
+        F.BtnShow.PerformClick()
+        Assert.Equal(1350.0, Total(F.DGV1, 5))
+        F.Close()
+    End Sub
+
+    <Fact>
     Public Sub ProfitReportPricesTheSaleAgainstItsBatch()
         LogInDemo()
         SeedEntries()
@@ -192,6 +233,11 @@ Public Class ReportTests
         P.Show()
         Assert.Equal(20.0, CDbl(P.DGV1.Rows(0).Cells(7).Value))
         Assert.Equal("Total Profit: 90.00", P.LblTotal.Text)
+        ' Sold from the purchased batch, whose stock rate carries 18% GST: 20 x 1.18 = 23.60.
+        ExecuteCmd("Update ItemStock set Rate=23.6 where SysBatchNo=2")
+        ExecuteCmd("Update TransactionDetail set SysBatchNo=2 where UTNO=2")
+        P.BtnShow.PerformClick()
+        Assert.Equal("90.00", P.DGV1.Rows(0).Cells(8).FormattedValue)
         P.Close()
     End Sub
 
