@@ -88,7 +88,15 @@ Public Class FrmRptTransaction
         If e.KeyCode = Keys.Enter Then
             TransactionType = LblTransactionType.Text
             ReturnValue = DGV1.CurrentRow.Cells(0).Value.ToString
-            FrmTransaction.ShowDialog()
+            ' An open document screen is closed first, as FrmMain's menu handlers do; a pesticide
+            ' sale opens on its own screen.
+            If LblTransactionType.Text = "Pesticide Sale" Then
+                If FrmTranPesticide.IsMdiChild Then FrmTranPesticide.Close()
+                FrmTranPesticide.ShowDialog()
+            Else
+                If FrmTransaction.IsMdiChild Then FrmTransaction.Close()
+                FrmTransaction.ShowDialog()
+            End If
         End If
 
         ' Ledger and stock rows are matched on the transaction type as well as the number; the

@@ -37,6 +37,8 @@ Partial Public Class FrmTransaction
             TxtTNo.Text = DR.Item("TNO")
             TxtRefNo.Text = DR.Item("RefNo").ToString()
             DTPDate.Value = DR.Item("TrDate")
+            ' The account goes first: its TextChanged refills the order and DC lists, which blanks them.
+            TxtAcID.Text = DR.Item("Ac_ID").ToString
             ' An OrderNo or DCNo of "0" means none, and the combo is left blank. A blank DC number
             ' is what CheckUpdateStock reads as "this bill moves stock".
             If DR.Item("OrderNo").ToString <> "0" Then CmbOrderNo.Text = DR.Item("OrderNo").ToString
@@ -44,7 +46,6 @@ Partial Public Class FrmTransaction
             If DR.Item("DCNo").ToString <> "0" Then CmbDCNo.Text = DR.Item("DCNo").ToString
             TxtDCDate.Text = DR.Item("DCDate").ToString
 
-            TxtAcID.Text = DR.Item("Ac_ID").ToString
             TxtAccountName.Text = DR.Item("Ac_Name").ToString
             TxtPartyCode.Text = DR.Item("PartyCode").ToString
             TxtPartyName.Text = DR.Item("Party_Name").ToString
@@ -75,8 +76,8 @@ Partial Public Class FrmTransaction
         Sql = "Select * from TransactionDetail where UTNo=" & Val(ReturnValue) & " Order By SrNo"
         Dt = GridSet(Sql)
         Dim Rc As Integer
-        ' Rows are written by index Rc, so DGV1 must hold no rows when this starts. Unlike DGVDis
-        ' and DGVTax, it is not cleared here.
+        ' Rows are written by index Rc, so DGV1 is cleared first, like DGVDis and DGVTax.
+        DGV1.Rows.Clear()
         For Rc = 0 To Dt.Rows.Count - 1 Step 1
             DR = Dt.Rows.Item(Rc)
             With DGV1

@@ -27,11 +27,11 @@ Partial Public Class FrmTransaction
         Dim Gross As Double
         Gross = Disc = VAT = ExpOnInwards = Cash = 0
         IGST = 0
-        ' Item grid columns: 18 gross, 21 discount, 23 VAT, 25 expense on inwards, 27 IGST. Every
-        ' row needs a value in each of these cells, because calling ToString on an empty cell
-        ' fails. Val reads only leading numeric text, so "12abc" gives 12 and "" gives 0.
+        ' Item grid columns: 18 amount after discount, 21 discount (the two make the gross), 23 VAT,
+        ' 25 expense on inwards, 27 IGST. Every row needs a value in each of these cells, because
+        ' calling ToString on an empty cell fails. Val reads only leading numeric text, so "12abc" gives 12 and "" gives 0.
         For i As Integer = 0 To DGV1.RowCount - 1
-            Gross += Val(DGV1.Rows(i).Cells(18).Value.ToString())
+            Gross += Val(DGV1.Rows(i).Cells(18).Value.ToString()) + Val(DGV1.Rows(i).Cells(21).Value.ToString())
             Disc += Val(DGV1.Rows(i).Cells(21).Value.ToString())
             VAT += Val(DGV1.Rows(i).Cells(23).Value.ToString())
             ExpOnInwards += Val(DGV1.Rows(i).Cells(25).Value.ToString())
@@ -216,14 +216,20 @@ Partial Public Class FrmTransaction
                         End If
 
                     Next
-                    ' The IGST summed from the item grid is not posted in this branch; only VAT
-                    ' is.
                     If VAT <> 0 Then
                         .Rows.Add()
                         .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.OutwardVatAc
                         .Rows(.Rows.Count - 1).Cells(1).Value = "VAT"
                         .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         .Rows(.Rows.Count - 1).Cells(3).Value = Format(VAT, "0.00")
+                    End If
+                    ' IGST is credited to the same outward VAT account as VAT, as a separate line.
+                    If IGST <> 0 Then
+                        .Rows.Add()
+                        .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.OutwardVatAc
+                        .Rows(.Rows.Count - 1).Cells(1).Value = "IGST"
+                        .Rows(.Rows.Count - 1).Cells(2).Value = ""
+                        .Rows(.Rows.Count - 1).Cells(3).Value = Format(IGST, "0.00")
                     End If
                     If Val(TxtRoundOf.Text) <> 0 Then
                         .Rows.Add()
@@ -298,21 +304,19 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         .Rows(.Rows.Count - 1).Cells(3).Value = Format(ExpOnInwards, "0.00")
                     End If
-                    ' Return branches read the tax amount from cell 4 of the tax grid, where the
-                    ' non-return branches read cell 5.
                     For i As Integer = 0 To DGVTax.Rows.Count - 1
                         If DGVTax.Rows(i).Cells(0).Value.ToString() = "VAT" Then
                             If DGVTax.Rows(i).Cells(2).Value.ToString = "+" Then
-                                VAT += Val(DGVTax.Rows(i).Cells(4).Value.ToString())
-                            Else : VAT -= Val(DGVTax.Rows(i).Cells(4).Value.ToString())
+                                VAT += Val(DGVTax.Rows(i).Cells(5).Value.ToString())
+                            Else : VAT -= Val(DGVTax.Rows(i).Cells(5).Value.ToString())
                             End If
                         Else
                             .Rows.Add()
                             .Rows(.Rows.Count - 1).Cells(0).Value = ViewSingleRecord("Select Ac_ID from AcMaster where Account_Name='" & DGVTax.Rows(i).Cells(0).Value.ToString().Replace("'", "''") & "'")
                             .Rows(.Rows.Count - 1).Cells(1).Value = DGVTax.Rows(i).Cells(0).Value.ToString()
                             If DGVTax.Rows(i).Cells(2).Value.ToString = "+" Then
-                                .Rows(.Rows.Count - 1).Cells(3).Value = Val(DGVTax.Rows(i).Cells(4).Value.ToString())
-                            Else : .Rows(.Rows.Count - 1).Cells(3).Value = "-" & Val(DGVTax.Rows(i).Cells(4).Value.ToString())
+                                .Rows(.Rows.Count - 1).Cells(3).Value = Val(DGVTax.Rows(i).Cells(5).Value.ToString())
+                            Else : .Rows(.Rows.Count - 1).Cells(3).Value = "-" & Val(DGVTax.Rows(i).Cells(5).Value.ToString())
                             End If
                             ' Setting the debit cell after the credit cell has no effect on the
                             ' result; each cell is written once.
@@ -404,12 +408,11 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = Format(ExpOnInwards, "0.00")
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""
                     End If
-                    ' As in purchase return, the amounts come from cell 4.
                     For i As Integer = 0 To DGVTax.Rows.Count - 1
                         If DGVTax.Rows(i).Cells(0).Value.ToString() = "VAT" Then
                             If DGVTax.Rows(i).Cells(2).Value.ToString = "+" Then
-                                VAT += Val(DGVTax.Rows(i).Cells(4).Value.ToString())
-                            Else : VAT -= Val(DGVTax.Rows(i).Cells(4).Value.ToString())
+                                VAT += Val(DGVTax.Rows(i).Cells(5).Value.ToString())
+                            Else : VAT -= Val(DGVTax.Rows(i).Cells(5).Value.ToString())
                             End If
                         Else
                             .Rows.Add()
@@ -417,8 +420,8 @@ Partial Public Class FrmTransaction
                             .Rows(.Rows.Count - 1).Cells(1).Value = DGVTax.Rows(i).Cells(0).Value.ToString()
                             .Rows(.Rows.Count - 1).Cells(3).Value = ""
                             If DGVTax.Rows(i).Cells(2).Value.ToString = "+" Then
-                                .Rows(.Rows.Count - 1).Cells(2).Value = Val(DGVTax.Rows(i).Cells(4).Value.ToString())
-                            Else : .Rows(.Rows.Count - 1).Cells(2).Value = "-" & Val(DGVTax.Rows(i).Cells(4).Value.ToString())
+                                .Rows(.Rows.Count - 1).Cells(2).Value = Val(DGVTax.Rows(i).Cells(5).Value.ToString())
+                            Else : .Rows(.Rows.Count - 1).Cells(2).Value = "-" & Val(DGVTax.Rows(i).Cells(5).Value.ToString())
                             End If
                         End If
                     Next

@@ -34,18 +34,20 @@ Partial Public Class FrmTransaction
             Qty = Val(TxtQty.Text)
             Dim TotalInclusiveAmount As Double = Val(TxtRate.Text) * Val(TxtQty.Text)
             ' Prices here already include tax, so the tax is taken back out using VAT% plus Exp%
-            ' as the combined rate; IGST% is not part of this split. For example, rate 118, qty 1,
-            ' VAT 9 and Exp 9 gives 100 / 118 * 118 = 100 before tax.
-            Dim InclusiveAmount As Double = 100 / (100 + Val(TxtExpPer.Text) + Val(TxtVATPer.Text)) * TotalInclusiveAmount
-            ' The tax portion is split evenly between the VAT and Exp fields whatever their
-            ' separate percentages are. In the example above, 18 splits into 9 and 9.
-            Dim OtherAmount1 As Double = (TotalInclusiveAmount - InclusiveAmount) / 2
-            Dim OtherAmnouta1 As Double = (TotalInclusiveAmount - InclusiveAmount) / 2
+            ' plus IGST% as the combined rate. For example, rate 118, qty 1, VAT 9 and Exp 9 gives
+            ' 100 / 118 * 118 = 100 before tax.
+            Dim InclusiveAmount As Double = 100 / (100 + Val(TxtExpPer.Text) + Val(TxtVATPer.Text) + Val(txtIGSTPer.Text)) * TotalInclusiveAmount
+            Dim IGSTAmount As Double = InclusiveAmount * Val(txtIGSTPer.Text) / 100
+            ' The rest of the tax portion is split evenly between the VAT and Exp fields whatever
+            ' their separate percentages are. In the example above, 18 splits into 9 and 9.
+            Dim OtherAmount1 As Double = (TotalInclusiveAmount - InclusiveAmount - IGSTAmount) / 2
             Dim NewRate As Double = (Val(100 / (100 - DisPer) * InclusiveAmount)) / Qty
             TxtRate.Text = Format(NewRate, "0.00")
             TxtAmount.Text = Format(InclusiveAmount, "0.00")
+            txtIGST.Text = Format(IGSTAmount, "0.00")
             TxtVAT.Text = Format(OtherAmount1, "0.00")
-            TxtExp.Text = Format(OtherAmnouta1, "0.00")
+            ' Exp takes the remainder, so the rounded parts add up to the line total.
+            TxtExp.Text = Format(TotalInclusiveAmount - Val(TxtAmount.Text) - Val(txtIGST.Text) - Val(TxtVAT.Text), "0.00")
 
             If Val(TxtDisPer.Text) > 0 Then
                 nAmount = Val(Val(TxtRate.Text) * Val(TxtQty.Text)) - Val(TxtAmount.Text)
@@ -103,41 +105,41 @@ Partial Public Class FrmTransaction
                 With DGV1
                     ' These cell indexes must stay in step with the ones written below, column for
                     ' column.
-                    TxtITemID.Text = .CurrentRow.Cells(1).Value.ToString
-                    TxtItemCode.Text = .CurrentRow.Cells(2).Value.ToString
-                    TxtBrandName.Text = .CurrentRow.Cells(3).Value.ToString
-                    TxtItemName.Text = .CurrentRow.Cells(4).Value.ToString
-                    TxtItemDesc.Text = .CurrentRow.Cells(5).Value.ToString
-                    TxtItemType.Text = .CurrentRow.Cells(6).Value.ToString
-                    TxtCompany.Text = .CurrentRow.Cells(7).Value.ToString
-                    TxtPackingSize.Text = .CurrentRow.Cells(8).Value.ToString
-                    TxtColour.Text = .CurrentRow.Cells(9).Value.ToString
-                    TxtItemSize.Text = .CurrentRow.Cells(10).Value.ToString
-                    TxtModel.Text = .CurrentRow.Cells(11).Value.ToString
-                    TxtBatchNo.Text = .CurrentRow.Cells(12).Value.ToString
-                    If .CurrentRow.Cells(13).Value.ToString <> "" Then
-                        TxtExpDate.Text = Format(.CurrentRow.Cells(13).Value, "dd/MM/yyyy")
+                    TxtITemID.Text = .Rows(nIndex).Cells(1).Value.ToString
+                    TxtItemCode.Text = .Rows(nIndex).Cells(2).Value.ToString
+                    TxtBrandName.Text = .Rows(nIndex).Cells(3).Value.ToString
+                    TxtItemName.Text = .Rows(nIndex).Cells(4).Value.ToString
+                    TxtItemDesc.Text = .Rows(nIndex).Cells(5).Value.ToString
+                    TxtItemType.Text = .Rows(nIndex).Cells(6).Value.ToString
+                    TxtCompany.Text = .Rows(nIndex).Cells(7).Value.ToString
+                    TxtPackingSize.Text = .Rows(nIndex).Cells(8).Value.ToString
+                    TxtColour.Text = .Rows(nIndex).Cells(9).Value.ToString
+                    TxtItemSize.Text = .Rows(nIndex).Cells(10).Value.ToString
+                    TxtModel.Text = .Rows(nIndex).Cells(11).Value.ToString
+                    TxtBatchNo.Text = .Rows(nIndex).Cells(12).Value.ToString
+                    If .Rows(nIndex).Cells(13).Value.ToString <> "" Then
+                        TxtExpDate.Text = Format(.Rows(nIndex).Cells(13).Value, "dd/MM/yyyy")
                     Else
                         TxtExpDate.Text = "  /  /"
                     End If
-                    TxtQty.Text = .CurrentRow.Cells(14).Value.ToString
-                    TxtUnit.Text = .CurrentRow.Cells(15).Value.ToString
-                    TxtRate.Text = .CurrentRow.Cells(16).Value.ToString
-                    TxtMRP.Text = .CurrentRow.Cells(17).Value.ToString
-                    TxtAmount.Text = .CurrentRow.Cells(18).Value.ToString
-                    TxtFreeQty.Text = .CurrentRow.Cells(19).Value.ToString
-                    TxtDisPer.Text = .CurrentRow.Cells(20).Value.ToString
-                    TxtDiscount.Text = .CurrentRow.Cells(21).Value.ToString
-                    TxtVATPer.Text = .CurrentRow.Cells(22).Value.ToString
-                    TxtVAT.Text = .CurrentRow.Cells(23).Value.ToString
-                    TxtExpPer.Text = .CurrentRow.Cells(24).Value.ToString
-                    TxtExp.Text = .CurrentRow.Cells(25).Value.ToString
-                    txtIGSTPer.Text = .CurrentRow.Cells(26).Value.ToString
-                    txtIGST.Text = .CurrentRow.Cells(27).Value.ToString
-                    TxtTotal.Text = .CurrentRow.Cells(28).Value.ToString
-                    TxtUNO.Text = .CurrentRow.Cells(29).Value.ToString
-                    TxtSysBatchNo.Text = .CurrentRow.Cells(30).Value.ToString
-                    TxtRwNo.Text = DGV1.CurrentRow.Index
+                    TxtQty.Text = .Rows(nIndex).Cells(14).Value.ToString
+                    TxtUnit.Text = .Rows(nIndex).Cells(15).Value.ToString
+                    TxtRate.Text = .Rows(nIndex).Cells(16).Value.ToString
+                    TxtMRP.Text = .Rows(nIndex).Cells(17).Value.ToString
+                    TxtAmount.Text = .Rows(nIndex).Cells(18).Value.ToString
+                    TxtFreeQty.Text = .Rows(nIndex).Cells(19).Value.ToString
+                    TxtDisPer.Text = .Rows(nIndex).Cells(20).Value.ToString
+                    TxtDiscount.Text = .Rows(nIndex).Cells(21).Value.ToString
+                    TxtVATPer.Text = .Rows(nIndex).Cells(22).Value.ToString
+                    TxtVAT.Text = .Rows(nIndex).Cells(23).Value.ToString
+                    TxtExpPer.Text = .Rows(nIndex).Cells(24).Value.ToString
+                    TxtExp.Text = .Rows(nIndex).Cells(25).Value.ToString
+                    txtIGSTPer.Text = .Rows(nIndex).Cells(26).Value.ToString
+                    txtIGST.Text = .Rows(nIndex).Cells(27).Value.ToString
+                    TxtTotal.Text = .Rows(nIndex).Cells(28).Value.ToString
+                    TxtUNO.Text = .Rows(nIndex).Cells(29).Value.ToString
+                    TxtSysBatchNo.Text = .Rows(nIndex).Cells(30).Value.ToString
+                    TxtRwNo.Text = nIndex
                 End With
                 TxtQty.Text = Val(TxtQty.Text) + 1
                 TxtTotal.Text = Format(CalculateTotal, "0.00")
@@ -686,10 +688,13 @@ Partial Public Class FrmTransaction
         ReturnValue = TxtUniqTNO.Text
         TransactionType = LblTransactionType.Text
         FrmTRPrintTo.ShowDialog()
+        ' FrmTRPrintTo clears TransactionType on closing; a save after printing reloads the form from it.
+        TransactionType = LblTransactionType.Text
     End Sub
 
     Private Sub LnkAnotherDetails_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkAnotherDetails.LinkClicked
         PanelOtherDetail.Visible = True
+        PanelOtherDetail.BringToFront()
         TxtPartyAddress.Focus()
     End Sub
 
@@ -700,6 +705,7 @@ Partial Public Class FrmTransaction
     Private Sub LastBill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastBill.Click
         dg1.DataSource = GridSet("Select TNO, TrDate, Ac_Name, GrossAmount from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "' and UTNO=(Select Max(UTNO) from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "')")
         PanelLastBill.Visible = True
+        PanelLastBill.BringToFront()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -225,4 +225,85 @@ Public Class TransactionTests
         Assert.Equal("1068.00", F.TxtGrossAmount.Text)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub ALineDiscountIsPostedWithTheGrossSoTheBillBalances()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        F.TxtDisPer.Text = "10"
+        AddLine(F, 1, 10, 100)
+        Dim UTNO = Save(F, 101)
+        F.Close()
+        Assert.Equal(-900.0, Posted(UTNO, 101))
+        Assert.Equal(1000.0, Posted(UTNO, GlobalData.PurcAc))
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
+    Public Sub AWholesaleBillPostsItsIgst()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        AddLine(F, 1, 10, 50)
+        Save(F, 101)
+        F.Close()
+        F = Open("WholeSale")
+        F.txtIGSTPer.Text = "12"
+        AddLine(F, 1, 2, 100)
+        Dim UTNO = Save(F, 102)
+        F.Close()
+        Assert.Equal(224.0, Posted(UTNO, 102))
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
+    Public Sub ASaleReturnPostsTheAmountOfItsChargeLine()
+        LogInWithMasters()
+        Dim F = Open("Sale Return")
+        AddLine(F, 1, 1, 60)
+        AddCharge(F, F.BtnTaxAdd, "Freight", "+", "100", "18")
+        Dim UTNO = Save(F, 102)
+        F.Close()
+        Assert.Equal(118.0, Posted(UTNO, 103))
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
+    Public Sub InclusiveGstPartsAddUpToTheLineTotal()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        F.ChkInclusiveGST.Checked = True
+        AddLine(F, 1, 1, 100, 9)
+        F.txtIGSTPer.Text = "12"
+        AddLine(F, 2, 1, 480)
+        Assert.Equal({"84.75", "7.63", "7.62", "100"}, {18, 23, 25, 28}.Select(Function(c) F.DGV1.Rows(0).Cells(c).Value.ToString))
+        Assert.Equal({"428.57", "51.43", "480"}, {18, 27, 28}.Select(Function(c) F.DGV1.Rows(1).Cells(c).Value.ToString))
+        Dim UTNO = Save(F, 101)
+        F.Close()
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
+    Public Sub ABillTakenFromADcKeepsItsDcNumberWhenReopenedAndSavedAndMovesStockOnce()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        AddLine(F, 1, 10, 50)
+        Save(F, 101)
+        F.Close()
+        F = Open("Sale Delivery Challan")
+        AddLine(F, 1, 3, 60)
+        Save(F, 102)
+        F.Close()
+        F = Open("Credit Sale")
+        F.TxtAcID.Text = 102
+        F.CmbDCNo.SelectedIndex = 0
+        Dim Sale = Save(F, 102)
+        F.Close()
+        GlobalData.ReturnValue = Sale
+        F = Open("Credit Sale")
+        Assert.Equal("1", F.CmbDCNo.Text)
+        Save(F, 102)
+        F.Close()
+        Assert.Equal("1", ViewSingleRecord("Select DCNo from TransactionMast where UTNO=" & Sale))
+        Assert.Equal(7.0, Stock(1))
+    End Sub
 End Class
