@@ -331,14 +331,13 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = ""
                         .Rows(.Rows.Count - 1).Cells(3).Value = Format(VAT, "0.00")
                     End If
-                    ' IGST stays on the debit side here, the same as in purchase, while VAT moves
-                    ' to credit.
+                    ' IGST moves to credit with VAT.
                     If IGST <> 0 Then
                         .Rows.Add()
                         .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.InputVatAc
                         .Rows(.Rows.Count - 1).Cells(1).Value = "IGST"
-                        .Rows(.Rows.Count - 1).Cells(2).Value = Format(IGST, "0.00")
-                        .Rows(.Rows.Count - 1).Cells(3).Value = ""
+                        .Rows(.Rows.Count - 1).Cells(2).Value = ""
+                        .Rows(.Rows.Count - 1).Cells(3).Value = Format(IGST, "0.00")
                     End If
                     If Val(TxtRoundOf.Text) <> 0 Then
                         .Rows.Add()

@@ -256,6 +256,22 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
+    Public Sub APurchaseReturnCreditsItsIgst()
+        LogInWithMasters()
+        Dim F = Open("Credit Purchase")
+        AddLine(F, 1, 10, 50)
+        Save(F, 101)
+        F.Close()
+        F = Open("Purchase Return")
+        F.txtIGSTPer.Text = "12"
+        AddLine(F, 1, 2, 50)
+        Dim UTNO = Save(F, 101)
+        F.Close()
+        Assert.Equal(112.0, Posted(UTNO, 101))
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
     Public Sub ASaleReturnPostsTheAmountOfItsChargeLine()
         LogInWithMasters()
         Dim F = Open("Sale Return")
