@@ -1,5 +1,5 @@
 Public Class FrmTRPrintTo
-    Private Sub BtnFullPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFullPage.Click
+    Friend Sub BtnFullPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFullPage.Click
         ' The button stays disabled while the modal dialog is open, so a second click cannot open
         ' another one.
         BtnFullPage.Enabled = False
@@ -11,7 +11,7 @@ Public Class FrmTRPrintTo
         BtnFullPage.Enabled = True
     End Sub
 
-    Private Sub BtnHalfPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHalfPage.Click
+    Friend Sub BtnHalfPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHalfPage.Click
         BtnHalfPage.Enabled = False
         ReturnValue = LblTrNo.Text
         TransactionType = LblTransactionType.Text

@@ -213,6 +213,7 @@ Partial Public Class FrmTransaction
                             Exit Sub
                         End If
                     End If
+                    GlobalData.ItemType = CmbItemType.Text
                     FrmItemSearch.ShowDialog()
                     GlobalData.ItemType = ""
                     If GlobalData.ReturnValue <> "" Then
@@ -240,6 +241,7 @@ Partial Public Class FrmTransaction
                             Exit Sub
                         End If
                     End If
+                    GlobalData.ItemType = CmbItemType.Text
                     FrmItemSearch.ShowDialog()
                     GlobalData.ItemType = ""
                     If GlobalData.ReturnValue <> "" Then

@@ -438,10 +438,22 @@ Partial Public Class FrmTransaction
         End If
     End Sub
 
+    ''' <summary>
+    ''' A fixed tax or discount (no taxable, FrmFixTaxes) is taken on the base its On names: the
+    ''' total, the net so far (for a tax, the net after all discounts), the gross so far, or the
+    ''' amount of an earlier row of that name.
+    ''' </summary>
     Private Sub CalculatePer()
         For Each G As DataGridView In {DGVDis, DGVTax}
+            Dim SoFar As Double = Val(TxtTotalAmount.Text) + If(G Is DGVTax, SignedTotal(DGVDis), 0)
             For i As Integer = 0 To G.Rows.Count - 1
-                CalculatePerRow(G, i)
+                Dim TaxOn As String = G.Rows(i).Cells(1).Value.ToString
+                Dim Base As Double = If(TaxOn = "Total Amount", Val(TxtTotalAmount.Text), If(TaxOn = "Net Amount" And G Is DGVTax, Val(TxtTotalAmount.Text) + SignedTotal(DGVDis), SoFar))
+                For j As Integer = 0 To i - 1
+                    If G.Rows(j).Cells(0).Value.ToString = TaxOn Then Base = Val(G.Rows(j).Cells(5).Value.ToString)
+                Next
+                CalculatePerRow(G, i, Base)
+                SoFar += If(G.Rows(i).Cells(2).Value.ToString = "+", 1, -1) * Val(G.Rows(i).Cells(5).Value.ToString)
             Next
         Next
     End Sub
@@ -451,6 +463,7 @@ Partial Public Class FrmTransaction
     ''' rounds to whole rupees unless it is typed by hand.
     ''' </summary>
     Private Sub CalculateGrossAmount()
+        CalculatePer()
         TxtNetAmount.Text = Format(Val(TxtTotalAmount.Text) + SignedTotal(DGVDis), "0.00")
         Dim Gross As Double = Val(TxtNetAmount.Text) + SignedTotal(DGVTax)
         If Not ChkManualRoundOff.Checked Then TxtRoundOf.Text = Format(Math.Round(Gross, MidpointRounding.AwayFromZero) - Gross, "0.00")
@@ -461,11 +474,13 @@ Partial Public Class FrmTransaction
     ''' <summary>
     ''' For the DGVDis and DGVTax of this form and FrmTranPesticide: 0 name, 1 On, 2 +/-, 3 taxable,
     ''' 4 GST %, 5 amount, 6 UENO. As in the tax panel (TxtPer_Leave), the amount is the taxable plus
-    ''' its percentage; SaveTable1 books column 3 as taxable and 5 less 3 as GST.
+    ''' its percentage; SaveTable1 books column 3 as taxable and 5 less 3 as GST. A row with no
+    ''' taxable (a fixed tax or discount) is its percentage of Base.
     ''' </summary>
-    Friend Shared Sub CalculatePerRow(ByVal G As DataGridView, ByVal i As Integer)
+    Friend Shared Sub CalculatePerRow(ByVal G As DataGridView, ByVal i As Integer, Optional ByVal Base As Double = 0)
         With G.Rows(i)
             If Val(.Cells(4).Value.ToString) <= 0 Then Exit Sub
+            If Val(.Cells(3).Value.ToString) = 0 Then .Cells(5).Value = Format(Base * Val(.Cells(4).Value.ToString) / 100, "0.00") : Exit Sub
             .Cells(5).Value = Format(Val(.Cells(3).Value.ToString) * (1 + Val(.Cells(4).Value.ToString) / 100), "0.00")
         End With
     End Sub
@@ -526,6 +541,7 @@ Partial Public Class FrmTransaction
         If SMSReq = 1 Then SendSMS(Val(TxtAcID.Text), MessageText(SMSMessage), DTPDate.Value)
         If WHReq = 1 Then SendWhatsapp(TxtAcID.Text, MessageText(WHMessage))
         MsgBox("Record Sucessfully Updated!", MsgBoxStyle.Information, Me.Text)
+        PrintAfterSave()
         ReturnValue = ""
         DGV1.Rows.Clear()
         FrmTransaction_Load(Nothing, Nothing)
@@ -714,8 +730,18 @@ Partial Public Class FrmTransaction
         TxtTotal.Text = Format(CalculateTotal(), "0.00")
     End Sub
 
+    ''' <summary>
+    ''' The bill's item type brings the fixed discounts and taxes set for this document type and
+    ''' that item type (Admin > Fix Taxes Setting). A saved bill's own rows are loaded after it.
+    ''' </summary>
     Private Sub CmbItemType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbItemType.SelectedIndexChanged
-        GlobalData.ItemType = CmbItemType.Text
+        DGVDis.Rows.Clear()
+        DGVTax.Rows.Clear()
+        For Each R As DataRow In GridSetParam("Select * from FixTaxes where TaxDisFor=? and ItemType=? Order By SrNo", LblTransactionType.Text, CmbItemType.Text).Rows
+            Dim G As DataGridView = If(R("TaxDIs").ToString = "DIS", DGVDis, DGVTax)
+            G.Rows.Add(R("Particular").ToString, R("ParticularOn").ToString, R("PM").ToString, "0.00", Format(Val(R("Per").ToString), "0.00"), Format(Val(R("Amount").ToString), "0.00"), "")
+        Next
+        CalculateGrossAmount()
     End Sub
 
     Private Sub TxtPurcRate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtPurcRate.TextChanged, TxtRate.TextChanged
@@ -741,6 +767,99 @@ Partial Public Class FrmTransaction
 
     Private Sub CmbSalesMan_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbSalesMan.Leave
         LblAddTip.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Ctrl+A, as the tips say: a new area through the general master, a new salesman through the
+    ''' employee account master; the list is filled again and the new entry chosen.
+    ''' </summary>
+    Private Sub CmbArea_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbArea.KeyDown, CmbSalesMan.KeyDown
+        If Not (e.Control And e.KeyCode = Keys.A) Then Exit Sub
+        e.SuppressKeyPress = True
+        Dim Sql As String = IIf(sender Is CmbArea, "Select Area from AreaMast Order By Area", "Select Account_Name from AcMaster where Under='Employee Account' Order By Account_Name")
+        AddCombo(Sql, sender, "")
+        Dim Before As New List(Of Object)(CType(sender, ComboBox).Items.Cast(Of Object))
+        If sender Is CmbArea Then
+            GlobalData.GenMaster = "Area"
+            FrmGenMast.ShowDialog()
+        Else
+            If FrmAcMaster.IsMdiChild = True Then FrmAcMaster.Close()
+            GlobalData.AcMastType = "Employee"
+            FrmAcMaster.ShowDialog()
+        End If
+        AddCombo(Sql, sender, "")
+        For Each It As Object In sender.Items
+            If Not Before.Contains(It) Then sender.SelectedItem = It
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' With Barcode ticked the item box takes a scanned item code (GetItemInfo then adds the item);
+    ''' without it the box is read-only and Enter opens the item search.
+    ''' </summary>
+    Private Sub ChkBarcode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkBarcode.CheckedChanged
+        TxtITemID.ReadOnly = Not ChkBarcode.Checked
+        TxtITemID.Text = ""
+        TxtITemID.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' A scanned item code (what BarCodePrint prints) brings its item. The search's id comes with
+    ''' GetItemInfo, which sets this box to the ReturnValue it reads.
+    ''' </summary>
+    Private Sub TxtITemID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtITemID.TextChanged
+        If ChkBarcode.Checked = False Or TxtITemID.Text = "" Or TxtITemID.Text = GlobalData.ReturnValue Then Exit Sub
+        Dim Dt As DataTable = GridSetParam("Select ITEM_ID from ItemMast where Item_Code=?", TxtITemID.Text)
+        If Dt.Rows.Count = 0 Then Exit Sub
+        GlobalData.ReturnValue = Dt.Rows(0)(0).ToString
+        GetItemInfo()
+    End Sub
+
+    Private Sub TxtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.TextChanged
+        If TxtQty.Focused Then TxtTotal.Text = Format(CalculateTotal(), "0.00")
+    End Sub
+
+    ''' <summary>
+    ''' An amount typed with no GST % is all taxable.
+    ''' </summary>
+    Private Sub TxtAmt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAmt.TextChanged
+        If TxtAmt.Focused And Val(TxtPer.Text) = 0 Then txttaxAmt.Text = TxtAmt.Text
+    End Sub
+
+    Private Sub TxtRoundOf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtRoundOf.TextChanged
+        If TxtRoundOf.Focused Then TxtGrossAmount.Text = Format(Val(TxtNetAmount.Text) + SignedTotal(DGVTax) + Val(TxtRoundOf.Text), "0.00")
+    End Sub
+
+    Private Sub TxtGrossAmount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtGrossAmount.TextChanged
+        TxtAmtInText.Text = AmountInWords(Val(TxtGrossAmount.Text), Country.India, True, True)
+    End Sub
+
+    ''' <summary>
+    ''' The saved bill of this type with the number in TxtTNo is opened.
+    ''' </summary>
+    Private Sub TxtTNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTNo.Leave
+        If UPD = True Then Exit Sub
+        Dim Dt As DataTable = GridSetParam("Select UTNO from TransactionMast where Tr_Type=? and TNO=?", LblTransactionType.Text, Val(TxtTNo.Text))
+        If Dt.Rows.Count = 0 Then Exit Sub
+        DGV1.Rows.Clear()
+        ReturnValue = Dt.Rows(0)(0).ToString
+        DisplayRecord()
+    End Sub
+
+    ''' <summary>
+    ''' Prints the saved bill as its type's Full Page Setting says (ReportPrintingSettingNew), through
+    ''' FrmTRPrintTo's print paths; None or no setting prints nothing.
+    ''' </summary>
+    Private Sub PrintAfterSave()
+        Dim Dt As DataTable = GridSetParam("Select * from ReportPrintingSettingNew where ObjName=?", LblTransactionType.Text)
+        If Dt.Rows.Count = 0 Then Exit Sub
+        FrmTRPrintTo.LblTrNo.Text = TxtUniqTNO.Text
+        FrmTRPrintTo.LblTransactionType.Text = LblTransactionType.Text
+        If Val(Dt.Rows(0)("PrintA4").ToString) = 1 Then FrmTRPrintTo.BtnFullPage_Click(Nothing, Nothing)
+        If Val(Dt.Rows(0)("PrintA4Half").ToString) = 1 Then FrmTRPrintTo.BtnHalfPage_Click(Nothing, Nothing)
+        If Val(Dt.Rows(0)("ReceiptSize").ToString) = 1 Then FrmTRPrintTo.recPrint()
+        FrmTRPrintTo.Dispose()
+        TransactionType = LblTransactionType.Text
     End Sub
 
 End Class

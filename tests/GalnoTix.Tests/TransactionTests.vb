@@ -225,4 +225,28 @@ Public Class TransactionTests
         Assert.Equal("1068.00", F.TxtGrossAmount.Text)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub FixedTaxesOfTheTypeAndItemTypeApplyToANewBill()
+        LogInWithMasters()
+        ExecuteCmd("Insert into ItemTypeMast(ItemType) values('General')")
+        ExecuteCmd("Insert into FixTaxes(SrNo,Particular,ParticularOn,PM,Per,Amount,TaxDIs,TaxDisFor,ItemType) values(1,'Festival Disc','Total Amount','-',2,0,'DIS','Cash Purchase','General')")
+        ExecuteCmd("Insert into FixTaxes(SrNo,Particular,ParticularOn,PM,Per,Amount,TaxDIs,TaxDisFor,ItemType) values(2,'GST Received','Net Amount','+',5,0,'TAX','Cash Purchase','General')")
+        Dim F = Open("Cash Purchase")
+        AddLine(F, 1, 1, 150)
+        Assert.Equal("3.00", F.DGVDis.Rows(0).Cells(5).Value)
+        Assert.Equal("7.35", F.DGVTax.Rows(0).Cells(5).Value)
+        Assert.Equal(154.35, Val(F.TxtGrossAmount.Text) - Val(F.TxtRoundOf.Text), 2)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ABillLeavesNoItemTypeForAnotherSearch()
+        LogInWithMasters()
+        ExecuteCmd("Insert into ItemTypeMast(ItemType) values('General')")
+        Dim F = Open("Credit Sale")
+        F.CmbItemType.SelectedIndex = 0
+        F.Close()
+        Assert.Equal("", GlobalData.ItemType)
+    End Sub
 End Class
