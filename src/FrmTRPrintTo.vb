@@ -49,8 +49,8 @@ Public Class FrmTRPrintTo
         Dim printDocument1 As New System.Drawing.Printing.PrintDocument
         AddHandler printDocument1.PrintPage, AddressOf doc_Print
         ' The job goes to this named receipt printer, so a printer with exactly this name must be
-        ' installed.
-        printDocument1.PrinterSettings.PrinterName = "EPSON TM-T81 Receipt"
+        ' installed; otherwise the default printer stays (Mono throws on a name not installed).
+        If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("EPSON TM-T81 Receipt") Then printDocument1.PrinterSettings.PrinterName = "EPSON TM-T81 Receipt"
         PrintSetup.Document = printDocument1
         ' Zero margins are set before the dialog opens, so the receipt starts at the paper edge
         ' unless the user changes them.
