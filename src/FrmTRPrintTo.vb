@@ -1,5 +1,5 @@
 Public Class FrmTRPrintTo
-    Private Sub BtnFullPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFullPage.Click
+    Friend Sub BtnFullPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnFullPage.Click
         ' The button stays disabled while the modal dialog is open, so a second click cannot open
         ' another one.
         BtnFullPage.Enabled = False
@@ -11,7 +11,7 @@ Public Class FrmTRPrintTo
         BtnFullPage.Enabled = True
     End Sub
 
-    Private Sub BtnHalfPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHalfPage.Click
+    Friend Sub BtnHalfPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHalfPage.Click
         BtnHalfPage.Enabled = False
         ReturnValue = LblTrNo.Text
         TransactionType = LblTransactionType.Text
@@ -49,8 +49,8 @@ Public Class FrmTRPrintTo
         Dim printDocument1 As New System.Drawing.Printing.PrintDocument
         AddHandler printDocument1.PrintPage, AddressOf doc_Print
         ' The job goes to this named receipt printer, so a printer with exactly this name must be
-        ' installed.
-        printDocument1.PrinterSettings.PrinterName = "EPSON TM-T81 Receipt"
+        ' installed; otherwise the default printer stays (Mono throws on a name not installed).
+        If System.Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String).Contains("EPSON TM-T81 Receipt") Then printDocument1.PrinterSettings.PrinterName = "EPSON TM-T81 Receipt"
         PrintSetup.Document = printDocument1
         ' Zero margins are set before the dialog opens, so the receipt starts at the paper edge
         ' unless the user changes them.
