@@ -58,6 +58,8 @@ Public Class FrmBOM
             If Not IsNothing(RsData) Then
                 TxtItemID1.Text = ReturnValue
                 TxtItemName1.Text = RsData.Item("Item_Name").ToString
+                DGV1.Rows.Clear()
+                DGVC.Rows.Clear()
                 Dim Qry As String = "Select * from BOM where ForItemID=" & ReturnValue & " Order by SrNo"
                 Dim Tbl As DataTable = GridSet(Qry)
                 For I As Integer = 0 To Tbl.Rows.Count - 1

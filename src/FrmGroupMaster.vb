@@ -40,10 +40,10 @@ Public Class FrmGroupMaster
         ErrorProvider1.Clear()
         If DBHandel.CheckError(ErrorProvider1, Me) = True Then Return
         ' TxtSearch is hidden and holds the name as loaded by F2, so an edit still finds its row
-        ' after TxtGroupName is renamed.
+        ' after TxtGroupName is renamed; a new group is looked up under TxtGroupName.
         cmd = "Select * from AcGroupMaster where Group_Name='" & Me.TxtSearch.Text.Replace("'", "''") & "'"
         If UPD <> True Then
-            If DBHandel.RowStatus(cmd) = True Then
+            If GridSetParam("Select * from AcGroupMaster where Group_Name=?", Me.TxtGroupName.Text).Rows.Count > 0 Then
                 MsgBox("This Group Name is alredy exists!", MsgBoxStyle.Critical, Me.Text)
                 TxtGroupName.Focus()
                 Exit Sub

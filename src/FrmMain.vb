@@ -47,6 +47,7 @@ Partial Public Class FrmMain
         FrmSecurity.ShowDialog()
         GlobalData.GetSystemAc()
         FunModule.GetSMSInfo()
+        GlobalData.ProfitAnalisysFromDB = (ViewSingleRecord("Select UseProfitAnalysis from GenralSetting") = "YES")
         GetRights()
         StatusLblUser.Text = "User : " & GlobalData.LoginUser
         StatusLblDate.Text = "Date : " & Format(Today, "dd/MM/yyyy")

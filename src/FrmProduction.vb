@@ -105,6 +105,7 @@ Public Class FrmProduction
                     .Rows(.Rows.Count - 1).Cells(4).Value = DTii.Rows(i)("Amount").ToString
                 End With
             Next
+            ReturnValue = ""
         End If
     End Sub
 
@@ -210,11 +211,10 @@ Public Class FrmProduction
                 .Rows.Add()
                 .Rows(.Rows.Count - 1).Cells(0).Value = (i + 1)
                 .Rows(.Rows.Count - 1).Cells(1).Value = DT.Rows(i)("Material").ToString
-                ' The quantity is scaled by the produce quantity. Rate and Amount are copied from
-                ' the BOM row as they stand.
+                ' Quantity and Amount are scaled by the produce quantity; Rate is copied from the BOM row.
                 .Rows(.Rows.Count - 1).Cells(2).Value = Val(DT.Rows(i)("Qty").ToString) * Val(TxtProduceQty.Text)
                 .Rows(.Rows.Count - 1).Cells(3).Value = Val(DT.Rows(i)("Rate").ToString)
-                .Rows(.Rows.Count - 1).Cells(4).Value = Val(DT.Rows(i)("Amount").ToString)
+                .Rows(.Rows.Count - 1).Cells(4).Value = Val(DT.Rows(i)("Amount").ToString) * Val(TxtProduceQty.Text)
                 TotalConsumAmt = TotalConsumAmt + Val(.Rows(.Rows.Count - 1).Cells(4).Value.ToString)
             Next
             TxtConsumAmt.Text = Format(TotalConsumAmt, "0.00")

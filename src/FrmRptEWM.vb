@@ -36,6 +36,7 @@ Public Class FrmRptEWM
     End Sub
 
     Private Sub LnkAddNewEntry_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkAddNewEntry.LinkClicked
+        ReturnValue = ""
         FrmEWM.ShowDialog()
         DisplayRecords()
     End Sub

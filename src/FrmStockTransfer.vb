@@ -59,7 +59,7 @@ Public Class FrmStockTransfer
                         End If
                         .Rows(i).Cells(12).Value = RW1("BatchNo")
                         If Not IsDBNull(RW1("ExpDate")) Then
-                            .Rows(i).Cells(13).Value = RW1("ExpDate")
+                            .Rows(i).Cells(13).Value = Format(RW1("ExpDate"), "dd/MM/yyyy")
                         Else
                             .Rows(i).Cells(13).Value = ""
                         End If
@@ -668,6 +668,7 @@ Public Class FrmStockTransfer
                 Dim Q As String = "Select Transaction_Date,Qty,Rate,Narration,Batch_No,ExpiryDate,Godown,SysBatchNo from SysBatchWiseStock where Item_ID=" & Val(ReturnValue) & " and Godown='" & Replace(CmbFromGodown.Text, "'", "''") & "' Order By SrNo"
                 DGVStock.DataSource = DBHandel.GridSet(Q)
                 PanelStock.Visible = True
+                LblCrStock.Text = 0
                 If DGVStock.RowCount > 0 Then
                     DGVStock.Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                     DGVStock.Columns(2).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

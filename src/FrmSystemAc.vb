@@ -164,6 +164,7 @@ Public Class FrmSystemAc
             If IsNumeric(C.Text) Then ExecuteCmd(S)
             C = Nothing
         Next
+        GetSystemAc()
         ' Shown even when no box held a number and nothing was updated.
         MsgBox("Record Sucessfully Updated!", vbInformation, Text)
     End Sub

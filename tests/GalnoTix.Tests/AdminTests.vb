@@ -180,4 +180,15 @@ Public Class AdminTests
         Assert.Equal("YES", ViewSingleRecord("Select IsRequired from ModuleSelection where ModuleName='Sale Delivery Challan'"))
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub AChangedSystemAccountIsUsedAtOnce()
+        LogInDemo()
+        Dim F As New FrmSystemAc
+        F.Show()
+        F.TxtAc6.Text = "7"
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Assert.Equal(7, GlobalData.SaleAc)
+        F.Close()
+    End Sub
 End Class

@@ -9,6 +9,28 @@ Public Class MasterTests
         CallPrivate(Target, "DGV1_KeyDown", G, New KeyEventArgs(Key))
     End Sub
 
+    ''' <summary>Runs Act while a timer picks, in any open lookup of type T, the row whose column Col reads Text.</summary>
+    Private Shared Sub Picking(Of T As Form)(Act As Action, Col As Integer, Text As String)
+        Dim Tm As New Timer With {.Interval = 50}
+        AddHandler Tm.Tick, Sub()
+                                For Each L As Form In Application.OpenForms.OfType(Of T).ToList
+                                    PressOnRow(L.Controls.Find("DGV1", True)(0), Col, Text, Keys.Enter, L)
+                                Next
+                            End Sub
+        Tm.Start()
+        Act()
+        Tm.Stop()
+    End Sub
+
+    ''' <summary>Items 1 and 2, with 100 of item 1 in MAIN (system batch 1), and a godown SHOP.</summary>
+    Private Shared Sub Items()
+        ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(1,'A1','Sugar Bag','NOS')")
+        ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(2,'A2','Sugar','KG')")
+        ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SubTrNo,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown) values(1,1,'ITEM_MASTER',0,1,1,#01-Apr-2026#,100,0,50,'MAIN')")
+        ExecuteCmd("Update SeriesMast set SysBatchNo=1")
+        ExecuteCmd("Insert into GodownMast(Godown) values('SHOP')")
+    End Sub
+
     <Fact>
     Public Sub AccountsOfTwoTypesAreSavedWithOpeningBalancesAndOneIsEdited()
         LogInDemo()
@@ -136,5 +158,64 @@ Public Class MasterTests
         Assert.Equal("Mobile can not be empty", C.ErrorProvider1.GetError(C.TxtMobile))
         Assert.False(RowStatus("Select * from AcMaster where Account_Name='Ram Traders'"))
         C.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ANewGroupUnderAnExistingNameIsRefused()
+        LogInDemo()
+        Dim M As New FrmGroupMaster
+        M.Show()
+        M.TxtGroupName.Text = "Sundry Debtors"
+        M.CmbUnder.Text = "Current Assets"
+        Assert.Contains("This Group Name is alredy exists!", DismissingMessages(Sub() M.BtnSave.PerformClick()))
+        Assert.Equal("1", ViewSingleRecord("Select Count(*) from AcGroupMaster where Group_Name='Sundry Debtors'"))
+        M.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ABillOfMaterialChosenTwiceIsSavedOnce()
+        LogInDemo(Licensed:=True)
+        Items()
+        ExecuteCmd("Insert into BOM(ForItemID,SrNo,ItemID,Qty) values(2,1,1,3)")
+        ExecuteCmd("Insert into BOM_Material(ForItemID,SrNo,Material,Qty,Rate,Amount) values(2,1,'Thread',1,5,5)")
+        Dim F As New FrmBOM
+        F.Show()
+        Picking(Of FrmItemSearch)(Sub() F.BtnItemCode1.PerformClick(), 2, "Sugar")
+        Picking(Of FrmItemSearch)(Sub() F.BtnItemCode1.PerformClick(), 2, "Sugar")
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Assert.Equal("1", ViewSingleRecord("Select Count(*) from BOM where ForItemID=2"))
+        Assert.Equal("1", ViewSingleRecord("Select Count(*) from BOM_Material where ForItemID=2"))
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProductionScalesTheConsumablesByTheQuantityProduced()
+        LogInDemo(Licensed:=True)
+        Items()
+        ExecuteCmd("Insert into BOM_Material(ForItemID,SrNo,Material,Qty,Rate,Amount) values(2,1,'Thread',1,5,5)")
+        Dim F As New FrmProduction
+        F.Show()
+        F.TxtItemID1.Text = "2" : F.TxtProduceQty.Text = "10"
+        CallPrivate(F, "LnkGenrate_LinkClicked", F, Nothing)
+        Assert.Equal(10.0, CDbl(F.DGVC.Rows(0).Cells(2).Value))
+        Assert.Equal("50.00", F.TxtConsumAmt.Text)
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AReopenedTransferKeepsItsExpiryDate()
+        LogInDemo(Licensed:=True)
+        Items()
+        Dim F As New FrmStockTransfer
+        F.Show()
+        F.CmbFromGodown.Text = "MAIN" : F.CmbToGodown.Text = "SHOP"
+        F.TxtITemID.Text = "1" : F.TxtQty.Text = "30" : F.LblCrStock.Text = "100" : F.TxtRate.Text = "50" : F.TxtSysBatchNo.Text = "1"
+        F.TxtExpDate.Text = "31/12/2027"
+        DismissingMessages(Sub() CallPrivate(F, "BtnAdd_Click", F, EventArgs.Empty))
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Picking(Of FrmList)(Sub() CallPrivate(F, "FrmStockTransfer_KeyDown", F, New KeyEventArgs(Keys.Control Or Keys.F)), 0, "1")
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Assert.Equal(New Date(2027, 12, 31), CDate(ViewSingleRecord("Select ExpDate from ItemTranferDetail where EntryNo=1")))
+        F.Close()
     End Sub
 End Class

@@ -74,7 +74,7 @@ Public Class ReportTests
         T.BtnShow.PerformClick()
         ' Sales 150 + closing stock 12 x 20 - opening stock 200 - purchases 100.
         Assert.Equal("90.00", Row(T.DGV1, 1, "Gross Profit").Cells(4).Value.ToString)
-        Assert.Equal("Purchase Account", T.DGV1.Rows(Column(T.DGV1, 1).IndexOf("Purchase Accounts") + 1).Cells(2).Value.ToString)
+        Assert.Equal("Purchases Account", T.DGV1.Rows(Column(T.DGV1, 1).IndexOf("Purchase Accounts") + 1).Cells(2).Value.ToString)
         T.Close()
         GlobalData.TransactionType = "PL"
         Dim P As New FrmRptAcPL
