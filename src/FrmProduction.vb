@@ -211,7 +211,8 @@ Public Class FrmProduction
                 .Rows.Add()
                 .Rows(.Rows.Count - 1).Cells(0).Value = (i + 1)
                 .Rows(.Rows.Count - 1).Cells(1).Value = DT.Rows(i)("Material").ToString
-                ' Quantity and Amount are scaled by the produce quantity; Rate is copied from the BOM row.
+                ' Quantity and Amount are scaled by the produce quantity; Rate is copied from the
+                ' BOM row.
                 .Rows(.Rows.Count - 1).Cells(2).Value = Val(DT.Rows(i)("Qty").ToString) * Val(TxtProduceQty.Text)
                 .Rows(.Rows.Count - 1).Cells(3).Value = Val(DT.Rows(i)("Rate").ToString)
                 .Rows(.Rows.Count - 1).Cells(4).Value = Val(DT.Rows(i)("Amount").ToString) * Val(TxtProduceQty.Text)
