@@ -206,4 +206,15 @@ Public Class AdminTests
         Assert.Equal(0, Field(T, "WHReq"))
         T.Close() : F.Close()
     End Sub
+
+    <Fact>
+    Public Sub AChangedSystemAccountIsUsedAtOnce()
+        LogInDemo()
+        Dim F As New FrmSystemAc
+        F.Show()
+        F.TxtAc6.Text = "7"
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        Assert.Equal(7, GlobalData.SaleAc)
+        F.Close()
+    End Sub
 End Class
