@@ -634,6 +634,9 @@ Partial Public Class FrmTransaction
             For c As Integer = 1 To 30
                 Boxes(c).Text = DGV1.CurrentRow.Cells(c).Value.ToString
             Next
+            ' With Inclusive GST the rate box takes the rate with tax (total / qty), as it was typed,
+            ' so BtnAdd gives the line its total again.
+            If ChkInclusiveGST.Checked Then TxtRate.Text = Val(TxtTotal.Text) / Val(TxtQty.Text)
             TxtRwNo.Text = DGV1.CurrentRow.Index
             TxtQty.Focus()
         End If
