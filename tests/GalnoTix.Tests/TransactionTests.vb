@@ -293,6 +293,12 @@ Public Class TransactionTests
         AddLine(F, 2, 1, 480)
         Assert.Equal({"84.75", "7.63", "7.62", "100"}, {18, 23, 25, 28}.Select(Function(c) F.DGV1.Rows(0).Cells(c).Value.ToString))
         Assert.Equal({"428.57", "51.43", "480"}, {18, 27, 28}.Select(Function(c) F.DGV1.Rows(1).Cells(c).Value.ToString))
+        ' A line taken back with F2 and added again keeps its total.
+        F.DGV1.CurrentCell = F.DGV1.Rows(0).Cells(1)
+        CallPrivate(F, "DGV1_KeyDown", F.DGV1, New KeyEventArgs(Keys.F2))
+        F.TxtTotal.Text = Format(CallPrivate(F, "CalculateTotal"), "0.00")
+        DismissingMessages(Sub() F.BtnAdd.PerformClick())
+        Assert.Equal("100", F.DGV1.Rows(0).Cells(28).Value.ToString)
         Dim UTNO = Save(F, 101)
         F.Close()
         AssertBalanced(UTNO)
