@@ -683,7 +683,6 @@ Partial Public Class FrmTransaction
         ' the bill keeps its own number, date and reference.
         Dim No As String = sender.Text
         Dim TrDate As Date = DTPDate.Value
-        DGV1.Rows.Clear()
         ReturnValue = DR("UTNO").ToString
         DisplayRecord()
         sender.Text = No
@@ -850,7 +849,6 @@ Partial Public Class FrmTransaction
         If UPD = True Then Exit Sub
         Dim Dt As DataTable = GridSetParam("Select UTNO from TransactionMast where Tr_Type=? and TNO=?", LblTransactionType.Text, Val(TxtTNo.Text))
         If Dt.Rows.Count = 0 Then Exit Sub
-        DGV1.Rows.Clear()
         ReturnValue = Dt.Rows(0)(0).ToString
         DisplayRecord()
     End Sub
