@@ -22,15 +22,6 @@ Public Class MasterTests
         Tm.Stop()
     End Sub
 
-    ''' <summary>Items 1 and 2, with 100 of item 1 in MAIN (system batch 1), and a godown SHOP.</summary>
-    Private Shared Sub Items()
-        ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(1,'A1','Sugar Bag','NOS')")
-        ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(2,'A2','Sugar','KG')")
-        ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SubTrNo,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown) values(1,1,'ITEM_MASTER',0,1,1,#01-Apr-2026#,100,0,50,'MAIN')")
-        ExecuteCmd("Update SeriesMast set SysBatchNo=1")
-        ExecuteCmd("Insert into GodownMast(Godown) values('SHOP')")
-    End Sub
-
     <Fact>
     Public Sub AccountsOfTwoTypesAreSavedWithOpeningBalancesAndOneIsEdited()
         LogInDemo()
@@ -175,7 +166,7 @@ Public Class MasterTests
     <Fact>
     Public Sub ABillOfMaterialChosenTwiceIsSavedOnce()
         LogInDemo(Licensed:=True)
-        Items()
+        VoucherTests.Items()
         ExecuteCmd("Insert into BOM(ForItemID,SrNo,ItemID,Qty) values(2,1,1,3)")
         ExecuteCmd("Insert into BOM_Material(ForItemID,SrNo,Material,Qty,Rate,Amount) values(2,1,'Thread',1,5,5)")
         Dim F As New FrmBOM
@@ -191,7 +182,7 @@ Public Class MasterTests
     <Fact>
     Public Sub ProductionScalesTheConsumablesByTheQuantityProduced()
         LogInDemo(Licensed:=True)
-        Items()
+        VoucherTests.Items()
         ExecuteCmd("Insert into BOM_Material(ForItemID,SrNo,Material,Qty,Rate,Amount) values(2,1,'Thread',1,5,5)")
         Dim F As New FrmProduction
         F.Show()
@@ -205,7 +196,7 @@ Public Class MasterTests
     <Fact>
     Public Sub AReopenedTransferKeepsItsExpiryDate()
         LogInDemo(Licensed:=True)
-        Items()
+        VoucherTests.Items()
         Dim F As New FrmStockTransfer
         F.Show()
         F.CmbFromGodown.Text = "MAIN" : F.CmbToGodown.Text = "SHOP"

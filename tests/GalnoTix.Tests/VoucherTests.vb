@@ -19,7 +19,7 @@ Public Class VoucherTests
     End Sub
 
     ''' <summary>Items 1 and 2, with an opening stock of 100 of item 1 in MAIN (system batch 1).</summary>
-    Private Shared Sub Items()
+    Friend Shared Sub Items()
         ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(1,'A1','Sugar Bag','NOS')")
         ExecuteCmd("Insert into ItemMast(ITEM_ID,Item_Code,Item_Name,Unit) values(2,'A2','Sugar','KG')")
         ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SubTrNo,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown) values(1,1,'ITEM_MASTER',0,1,1,#01-Apr-2026#,100,0,50,'MAIN')")
