@@ -22,14 +22,14 @@ Namespace Global.HPLib
         End Sub
 
         ' Every page repeats the headings and the column headers; visible columns are scaled to
-        ' the page width. NoClip: Mono drops printed text laid out in a box, but for that flag.
+        ' the page width.
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             Dim Cols = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList
             Dim Area As Rectangle = e.MarginBounds
             Dim Scale As Single = CSng(Area.Width / Math.Max(1, Cols.Sum(Function(c) c.Width)))
             Dim Y As Single = Area.Top
             Using HeadFont As New Font(Grid.Font.FontFamily, 12, FontStyle.Bold), BoldFont As New Font(Grid.Font, FontStyle.Bold)
-                Dim Centre As New StringFormat(StringFormatFlags.NoClip) With {.Alignment = StringAlignment.Center}
+                Dim Centre As New StringFormat With {.Alignment = StringAlignment.Center}
                 For Each Line As String In Headings
                     If Line <> "" Then
                         e.Graphics.DrawString(Line, HeadFont, Brushes.Black, New RectangleF(Area.Left, Y, Area.Width, HeadFont.Height), Centre)
@@ -58,7 +58,7 @@ Namespace Global.HPLib
         Private Sub DrawLine(ByVal G As Graphics, ByVal Cols As List(Of DataGridViewColumn), ByVal Texts As List(Of String), ByVal Fnt As Font, ByVal X As Single, ByVal Y As Single, ByVal Scale As Single, ByVal Height As Single)
             For I As Integer = 0 To Cols.Count - 1
                 Dim Cell As New RectangleF(X, Y, Cols(I).Width * Scale, Height)
-                Dim Fmt As New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip) With {.LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter}
+                Dim Fmt As New StringFormat(StringFormatFlags.NoWrap) With {.LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter}
                 If Cols(I).InheritedStyle.Alignment.ToString.EndsWith("Right") Then Fmt.Alignment = StringAlignment.Far
                 G.DrawRectangle(Pens.Gray, Cell.X, Cell.Y, Cell.Width, Cell.Height)
                 G.DrawString(Texts(I), Fnt, Brushes.Black, Cell, Fmt)

@@ -13,11 +13,24 @@ Namespace Global.GalnoTix
 
         Private Sub PrintClicked(ByVal Sender As Object, ByVal E As ToolBarButtonClickEventArgs)
             If Not Equals(E.Button.Tag, 0) OrElse Document Is Nothing Then Exit Sub
-            ' The preview keeps its own controller on the document: print through the standard one.
+            ' The preview keeps its own controller on the document: print through the one below.
             Dim Preview As Printing.PrintController = Document.PrintController
-            Document.PrintController = New Printing.StandardPrintController
+            Document.PrintController = New PointPrintController
             Document.Print()
             Document.PrintController = Preview
         End Sub
+
+        ' Mono prints text as if the page's units were points, while lines and images follow the page unit
+        ' (1/100 inch): each page is drawn in points, scaled by 0.72, so text and lines land as previewed.
+        Private Class PointPrintController
+            Inherits Printing.StandardPrintController
+
+            Public Overrides Function OnStartPage(ByVal Document As Printing.PrintDocument, ByVal E As Printing.PrintPageEventArgs) As Graphics
+                Dim Page As Graphics = MyBase.OnStartPage(Document, E)
+                Page.PageUnit = GraphicsUnit.Point
+                Page.ScaleTransform(0.72F, 0.72F)
+                Return Page
+            End Function
+        End Class
     End Class
 End Namespace
