@@ -131,7 +131,7 @@ Public Class FrmYearEnd
                     R1 = ds.Tables("Tbl1").NewRow
                     R1("SrNo") = sr
                     R1("Item_ID") = RsAcMast.Rows(i)("Item_ID")
-                    R1("TDate") = Now.Date
+                    R1("TDate") = New Date(intStartYear + 1, 4, 1)
                     R1("InWard") = rs1.Rows(z)("QTY")
                     R1("OutWard") = 0
                     R1("Rate") = rs1.Rows(z)("Rate")

@@ -86,6 +86,8 @@ Public Class AdminTests
         Assert.Equal("0", OtherDBModule.ViewRecordFromOtherDB("Select Count(*) from Ledger", Cn)(0).ToString)
         ' Twelve of item 1 left, in two batches.
         Assert.Equal(12.0, CDbl(OtherDBModule.ViewRecordFromOtherDB("Select Sum(InWard) from ItemStock where ITEM_ID=1", Cn)(0)))
+        ' Dated on the new year's first day, not on the day Year End ran.
+        Assert.Equal(New Date(St, 4, 1), CDate(OtherDBModule.ViewRecordFromOtherDB("Select Max(TDate) from ItemStock", Cn)(0)))
         ' The login screen lists that year for DEMO.
         Dim L As New FrmLogin
         L.Show()
