@@ -431,11 +431,10 @@ Partial Public Class FrmTransaction
                         .Rows(.Rows.Count - 1).Cells(2).Value = Format(VAT, "0.00")
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""
                     End If
-                    ' A sale return posts IGST to the input VAT account as a debit, while VAT goes
-                    ' to the outward VAT account.
+                    ' A sale return debits IGST to the outward VAT account, as it does VAT.
                     If IGST <> 0 Then
                         .Rows.Add()
-                        .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.InputVatAc
+                        .Rows(.Rows.Count - 1).Cells(0).Value = GlobalData.OutwardVatAc
                         .Rows(.Rows.Count - 1).Cells(1).Value = "IGST"
                         .Rows(.Rows.Count - 1).Cells(2).Value = Format(IGST, "0.00")
                         .Rows(.Rows.Count - 1).Cells(3).Value = ""

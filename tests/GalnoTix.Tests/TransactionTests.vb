@@ -272,6 +272,18 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
+    Public Sub ASaleReturnDebitsItsIgstToTheOutwardTaxAccount()
+        LogInWithMasters()
+        Dim F = Open("Sale Return")
+        F.txtIGSTPer.Text = "12"
+        AddLine(F, 1, 2, 50)
+        Dim UTNO = Save(F, 102)
+        F.Close()
+        Assert.Equal(12.0, Posted(UTNO, GlobalData.OutwardVatAc))
+        AssertBalanced(UTNO)
+    End Sub
+
+    <Fact>
     Public Sub ASaleReturnPostsTheAmountOfItsChargeLine()
         LogInWithMasters()
         Dim F = Open("Sale Return")
