@@ -134,13 +134,13 @@ Public Class FrmStockTransfer
                 End If
             Next
             .Columns(14).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            ' RemoveAt(17) ten times drops settings rows 17 to 26, so rows 27 and 28 become grid
-            ' columns 17 and 18. This needs ItemSetting to have at least 29 rows.
-            For i As Integer = 17 To 26
+            ' RemoveAt(17) drops settings rows 17 up to the last two (UNO and SysBatchNo), which
+            ' become grid columns 17 and 18.
+            For i As Integer = 17 To DT.Rows.Count - 3
                 .Columns.RemoveAt(17)
             Next
         End With
-        ' Settings rows 1 to 16, 27 and 28 drive the entry fields. Visible_In_SDC "Y" relabels the
+        ' Settings rows 1 to 16 and the last two drive the entry fields. Visible_In_SDC "Y" relabels the
         ' field with AlliesName, and anything else hides it.
         RW = DT.Rows(1)
         If RW.Item(3) = "Y" Then
@@ -270,17 +270,17 @@ Public Class FrmStockTransfer
             LblRate.Visible = False
             TxtRate.Visible = False
         End If
-        RW = DT.Rows(27)
+        RW = DT.Rows(DT.Rows.Count - 2)
         If RW.Item(3) = "Y" Then
-            LblUno.Text = DT.Rows(27)("AlliesName").ToString
+            LblUno.Text = DT.Rows(DT.Rows.Count - 2)("AlliesName").ToString
         Else
             TableLayoutPanel2.ColumnStyles.Item(17).Width = 0
             LblUno.Visible = False
             TxtUNO.Visible = False
         End If
-        RW = DT.Rows(28)
+        RW = DT.Rows(DT.Rows.Count - 1)
         If RW.Item(3) = "Y" Then
-            LblSysBatchNo.Text = DT.Rows(28)("AlliesName").ToString
+            LblSysBatchNo.Text = DT.Rows(DT.Rows.Count - 1)("AlliesName").ToString
         Else
             TableLayoutPanel2.ColumnStyles.Item(18).Width = 0
             LblSysBatchNo.Visible = False
