@@ -184,15 +184,17 @@ Partial Public Class FrmTranPesticide
         For RwNo = 0 To DGVTax.Rows.Count - 1
             SaveRecord("Select * from TransactionTaxes", False, 3, Me)
         Next
-        ' A sale takes each line's quantity, then its free quantity, out of the line's batch.
+        ' A sale takes each line's quantity, then its free quantity, out of the line's batch first
+        ' and then the item's other batches in the godown, as FrmTransaction does.
         Update_Stock = CheckUpdateStock()
         If Update_Stock = True Then
             For RwNo = 0 To DGV1.Rows.Count - 1
-                SysBatchNo = Val(DGV1.Rows(RwNo).Cells(28).Value.ToString)
-                Qty = Val(DGV1.Rows(RwNo).Cells(14).Value.ToString)
-                SaveRecord("Select * from ItemStock", False, 4, Me)
-                Qty = Val(DGV1.Rows(RwNo).Cells(19).Value.ToString)
-                If Qty > 0 Then SaveRecord("Select * from ItemStock", False, 5, Me)
+                For Each C As Integer In {14, 19}
+                    FrmTransaction.OutWard(DGV1.Rows(RwNo), 28, CmbGodown.Text, Val(DGV1.Rows(RwNo).Cells(C).Value.ToString), Sub(B, Q)
+                        SysBatchNo = B : Qty = Q
+                        SaveRecord("Select * from ItemStock", False, If(C = 14, 4, 5), Me)
+                    End Sub)
+                Next
             Next
         End If
         If Update_Ac = True Then UpdateAccount()

@@ -550,22 +550,32 @@ Partial Public Class FrmTransaction
     End Sub
 
     ''' <summary>
-    ''' Books NewQty of row RwNo out of stock through SaveTable4 or 5, from the batch chosen in cell
-    ''' 30 first, then from the other batches of the item in the godown in entry order.
+    ''' Books NewQty of row RwNo out of stock through SaveTable4 or 5, batch by batch as OutWard gives them.
     ''' </summary>
     Private Sub SaveOutWard(ByVal NewQty As Double, ByVal TableNo As Integer)
+        OutWard(DGV1.Rows(RwNo), 30, CmbGodown.Text, NewQty, Sub(B, Q)
+            SysBatchNo = B : Qty = Q
+            SaveRecord("Select * from ItemStock", False, TableNo, Me)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Hands Book each batch and quantity that NewQty of Row's item takes out of Godown: the batch
+    ''' chosen in cell BatchCell first, then the other batches of the item in the godown in entry
+    ''' order. FrmTranPesticide books its lines this way too.
+    ''' </summary>
+    Friend Shared Sub OutWard(ByVal Row As DataGridViewRow, ByVal BatchCell As Integer, ByVal Godown As String, ByVal NewQty As Double, ByVal Book As Action(Of Integer, Double))
         Dim Da As New OleDb.OleDbDataAdapter("Select Qty, SysBatchNo from SysBatchWiseStock where Item_ID=? and Godown=? Order By SrNo", Cnstr)
-        Da.SelectCommand.Parameters.AddWithValue("@Item_ID", Val(DGV1.Rows(RwNo).Cells(1).Value.ToString))
-        Da.SelectCommand.Parameters.AddWithValue("@Godown", CmbGodown.Text)
+        Da.SelectCommand.Parameters.AddWithValue("@Item_ID", Val(Row.Cells(1).Value.ToString))
+        Da.SelectCommand.Parameters.AddWithValue("@Godown", Godown)
         Dim Ds As New DataSet
         Da.Fill(Ds, "Tbl1")
         For Each Chosen As Boolean In {True, False}
             For Each R As DataRow In Ds.Tables("Tbl1").Rows
                 If NewQty <= 0 Then Exit Sub
-                If (R("SysBatchNo").ToString = DGV1.Rows(RwNo).Cells(30).Value.ToString) = Chosen Then
-                    Qty = Math.Min(NewQty, Val(R("Qty").ToString))
-                    SysBatchNo = Val(R("SysBatchNo").ToString)
-                    SaveRecord("Select * from ItemStock", False, TableNo, Me)
+                If (R("SysBatchNo").ToString = Row.Cells(BatchCell).Value.ToString) = Chosen Then
+                    Dim Qty As Double = Math.Min(NewQty, Val(R("Qty").ToString))
+                    Book(Val(R("SysBatchNo").ToString), Qty)
                     NewQty = NewQty - Qty
                 End If
             Next

@@ -156,4 +156,30 @@ Public Class PesticideTests
             F.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ABillFromASaleOrderTakesItsQuantityOutOfTheBatch()
+        LogInDemo(Licensed:=True)
+        SeedItems()
+        TransactionType = "Sale Order"
+        Dim O As FrmTransaction = GalnoTix.My.MyProject.Forms.FrmTransaction
+        O.Show()
+        O.TxtITemID.Text = "1" : O.TxtQty.Text = "3" : O.TxtRate.Text = "100" : O.TxtTotal.Text = "300"
+        DismissingMessages(Sub() O.BtnAdd.PerformClick())
+        O.TxtAcID.Text = "14" : O.TxtAccountName.Text = "Kisan Kendra"
+        DismissingMessages(Sub() O.BtnSave1.PerformClick())
+        O.Close()
+        Dim F As FrmTranPesticide = OpenSale()
+        Try
+            F.TxtAcID.Text = "14" : F.TxtAccountName.Text = "Kisan Kendra"
+            F.CmbOrderNo.SelectedIndex = 0
+            DismissingMessages(Sub() F.BtnSave1.PerformClick())
+            ' The next bill's stock grid shows the batch 3 lower.
+            ReturnValue = 1
+            CallPrivate(F, "GetItemInfo")
+            Assert.Equal(7.0, Val(F.DGVStock.Rows(0).Cells(1).Value.ToString))
+        Finally
+            F.Close()
+        End Try
+    End Sub
 End Class
