@@ -40,9 +40,9 @@ Public Class FrmGroupMaster
         ErrorProvider1.Clear()
         If DBHandel.CheckError(ErrorProvider1, Me) = True Then Return
         ' TxtSearch is hidden and holds the name as loaded by F2, so an edit still finds its row
-        ' after TxtGroupName is renamed; a new group is looked up under TxtGroupName.
+        ' after TxtGroupName is renamed; a new or renamed group is looked up under TxtGroupName.
         cmd = "Select * from AcGroupMaster where Group_Name='" & Me.TxtSearch.Text.Replace("'", "''") & "'"
-        If UPD <> True Then
+        If UPD <> True Or StrComp(Me.TxtGroupName.Text, Me.TxtSearch.Text, CompareMethod.Text) <> 0 Then
             If GridSetParam("Select * from AcGroupMaster where Group_Name=?", Me.TxtGroupName.Text).Rows.Count > 0 Then
                 MsgBox("This Group Name is alredy exists!", MsgBoxStyle.Critical, Me.Text)
                 TxtGroupName.Focus()

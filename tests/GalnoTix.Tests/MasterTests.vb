@@ -209,4 +209,16 @@ Public Class MasterTests
         Assert.Equal(New Date(2027, 12, 31), CDate(ViewSingleRecord("Select ExpDate from ItemTranferDetail where EntryNo=1")))
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub AGroupRenamedToAnExistingNameIsRefused()
+        LogInDemo()
+        Dim M As New FrmGroupMaster
+        M.Show()
+        PressOnRow(M.DGV1, 0, "Sundry Creditors", Keys.F2, M)
+        M.TxtGroupName.Text = "Sundry Debtors"
+        Assert.Contains("This Group Name is alredy exists!", DismissingMessages(Sub() M.BtnSave.PerformClick()))
+        Assert.Equal("1", ViewSingleRecord("Select Count(*) from AcGroupMaster where Group_Name='Sundry Creditors'"))
+        M.Close()
+    End Sub
 End Class
