@@ -277,13 +277,14 @@ Public Class FrmRptBankReco
                 ' Taken before the message box, by when Paint has bound the grid again. Val returns
                 ' 0 for non-numeric text.
                 Dim rno As Integer = Val(DGV1.CurrentRow.Cells(2).Value.ToString)
+                Dim rtype As String = DGV1.CurrentRow.Cells(1).Value.ToString
                 answer = MsgBox("Are you sure to Change Status of this Entry?", MsgBoxStyle.YesNo, Me.Text)
                 If answer = vbYes Then
                     TxtVouNo.Text = rno
                     Dim StrSql As String
                     Dim DtTemp As DataTable
-                    StrSql = "Select * from Ledger where EntryNo=" & TxtVouNo.Text & " and DR>0"
-                    DtTemp = GridSet(StrSql)
+                    StrSql = "Select * from Ledger where EntryNo=" & TxtVouNo.Text & " and DR>0 and EntryType=?"
+                    DtTemp = GridSetParam(StrSql, rtype)
                     If DtTemp.Rows.Count > 0 Then
                         LblVouType.Text = DtTemp.Rows(0).Item("EntryType").ToString
                         TxtManualNo.Text = DtTemp.Rows(0).Item("ManualNo").ToString
@@ -296,8 +297,8 @@ Public Class FrmRptBankReco
 
                     ' The debit row fills the first account and the credit row the second. When
                     ' both rows exist, the amount and ref. no shown come from the credit row.
-                    StrSql = "Select * from Ledger where EntryNo=" & TxtVouNo.Text & " and CR>0"
-                    DtTemp = GridSet(StrSql)
+                    StrSql = "Select * from Ledger where EntryNo=" & TxtVouNo.Text & " and CR>0 and EntryType=?"
+                    DtTemp = GridSetParam(StrSql, rtype)
                     If DtTemp.Rows.Count > 0 Then
                         TxtManualNo.Text = DtTemp.Rows(0).Item("ManualNo").ToString
                         TxtAcCode2.Text = DtTemp.Rows(0).Item("AC_ID").ToString

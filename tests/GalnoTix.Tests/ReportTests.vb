@@ -265,4 +265,25 @@ Public Class ReportTests
         Assert.Empty(Column(P.DGV1, 0))
         P.Close()
     End Sub
+
+    <Fact>
+    Public Sub BankReconciliationClearsThePaymentAndNotABankEntryOfTheSameNumber()
+        LogInDemo()
+        Dim D As String = "#" & Format(Now.Date, "dd-MMM-yyyy") & "#"
+        ExecuteCmd("Insert into AcMaster(Ac_ID,Account_Name,Under,Opening_Balance,CRDR) values(15,'Shyam Supply','Sundry Creditors',0,'CR')")
+        ' The bank entry's rows come first, as after the payment was reopened and saved again.
+        Ledger(2, "BankEntry", D, 2, {GlobalData.BankAc, 1000, 0}, {3, 0, 1000})
+        Ledger(2, "PAYMENT", D, 2, {15, 400, 0}, {GlobalData.BankAc, 0, 400})
+        ExecuteCmd("Update Ledger set IsClere='NO'")
+        Dim F As New FrmRptBankReco
+        F.Show()
+        F.BtnShow.PerformClick()
+        F.DGV1.CurrentCell = Row(F.DGV1, 1, "PAYMENT").Cells(0)
+        DismissingMessages(Sub() CallPrivate(F, "DGV1_KeyDown", F.DGV1, New KeyEventArgs(Keys.Control Or Keys.L)), "Yes")
+        Assert.Equal({"PAYMENT", "15", "400"}, {F.LblVouType.Text, F.TxtAcCode1.Text, F.TxtAmount1.Text})
+        DismissingMessages(Sub() F.BtnClereEntry.PerformClick())
+        Assert.Equal("YES", ViewSingleRecord("Select IsClere from Ledger where EntryType='PAYMENT'"))
+        Assert.Equal("NO", ViewSingleRecord("Select IsClere from Ledger where EntryType='BankEntry'"))
+        F.Close()
+    End Sub
 End Class
