@@ -579,7 +579,7 @@ Public Class FrmExportTally
 
     ''' <summary>
     ''' Writes one Receipt voucher per credited account found in Ledger for a RECEIPT entry,
-    ''' followed by the debited accounts of the same EntryNo.
+    ''' followed by the debited accounts of the same RECEIPT entry.
     ''' </summary>
     Private Sub ReceiptExport(ByVal OB As StreamWriter)
         Dim T As DataTable, Q As String
@@ -610,7 +610,7 @@ Public Class FrmExportTally
             OB.WriteLine("<AMOUNT>" & T.Rows(i).Item("Amount") & "</AMOUNT>")
             OB.WriteLine("</ALLLEDGERENTRIES.LIST>")
 
-            Q = "Select * from Ledger Where EntryNo=" & T.Rows(i).Item("EntryNo") & " and AC_ID<>" & T.Rows(i).Item("Ac_ID") & " and DR>0"
+            Q = "Select * from Ledger Where EntryNo=" & T.Rows(i).Item("EntryNo") & " and AC_ID<>" & T.Rows(i).Item("Ac_ID") & " and DR>0 and EntryType='RECEIPT'"
             BB = DBHandel.GridSet(Q)
             For j = 0 To BB.Rows.Count - 1
                 Nm = DBHandel.ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & BB.Rows(j).Item("Ac_ID"))
@@ -629,7 +629,7 @@ Public Class FrmExportTally
 
     ''' <summary>
     ''' Writes one Payment voucher per debited account of a PAYMENT entry, followed by the credited
-    ''' accounts of the same EntryNo.
+    ''' accounts of the same PAYMENT entry.
     ''' </summary>
     Private Sub PaymentExport(ByVal OB As StreamWriter)
         Dim T As DataTable, Q As String
@@ -659,7 +659,7 @@ Public Class FrmExportTally
             OB.WriteLine("<AMOUNT>" + CStr(Val(T.Rows(i).Item("Amount").ToString) * (-1)) + "</AMOUNT>")
             OB.WriteLine("</ALLLEDGERENTRIES.LIST>")
 
-            Q = "Select * from Ledger Where EntryNo=" & T.Rows(i).Item("EntryNo") & " and AC_ID<>" & T.Rows(i).Item("Ac_ID") & " and CR>0"
+            Q = "Select * from Ledger Where EntryNo=" & T.Rows(i).Item("EntryNo") & " and AC_ID<>" & T.Rows(i).Item("Ac_ID") & " and CR>0 and EntryType='PAYMENT'"
             BB = DBHandel.GridSet(Q)
             For j = 0 To BB.Rows.Count - 1
                 Nm = DBHandel.ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & BB.Rows(j).Item("Ac_ID"))

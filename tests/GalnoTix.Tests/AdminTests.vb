@@ -217,4 +217,24 @@ Public Class AdminTests
         Assert.Equal(7, GlobalData.SaleAc)
         F.Close()
     End Sub
+
+    <Fact>
+    Public Sub TallyReceiptAndPaymentLeaveOutOtherVouchersOfTheSameNumber()
+        LogInDemo()
+        ReportTests.SeedEntries()
+        ' A bank entry numbered as receipt 3, and payment 5 with a debit note of number 5.
+        For Each L In {"3,1,'BankEntry',12,1000,0", "3,2,'BankEntry',3,0,1000", "5,1,'PAYMENT',15,118,0", "5,2,'PAYMENT',3,0,118", "5,1,'DebitNote',15,40,0", "5,2,'DebitNote',1,0,40"}
+            ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,Ac_ID,DR,CR,EntryDate,RefNo,IsClere) values(" & L & ",#" & Format(Now.Date, "dd-MMM-yyyy") & "#,0,'YES')")
+        Next
+        Dim F As New FrmExportTally
+        F.Show()
+        Dim Xml As String = Path.Combine(Path.GetTempPath(), "tally-" & Guid.NewGuid.ToString("N") & ".xml")
+        F.SaveFileDialog1.FileName = Xml
+        DismissingMessages(Sub() F.BtnTrExport.PerformClick(), "OK")
+        Dim V = XDocument.Load(Xml).Descendants("VOUCHER").ToList
+        Dim Amounts = Function(Typ As String) V.Single(Function(E) E.Attribute("VCHTYPE").Value = Typ).Elements("ALLLEDGERENTRIES.LIST").Select(Function(E) E.Element("AMOUNT").Value).ToArray
+        Assert.Equal({"50", "-50"}, Amounts("Receipt"))
+        Assert.Equal({"-118", "118"}, Amounts("Payment"))
+        F.Close()
+    End Sub
 End Class
