@@ -42,6 +42,7 @@ Public Class FrmLedgerEntry
                 DTPDate.Value = dt.Rows(0).Item("EntryDate")
                 TxtNarration.Text = dt.Rows(0).Item("Narration").ToString
                 TxtAmount1.Text = Val(dt.Rows(0).Item("DR").ToString)
+                ChkClere.Checked = dt.Rows(0).Item("IsClere").ToString <> "NO"
                 If TableName = "RECEIPT" Then
                     If dt.Rows(0).Item("AC_ID").ToString = CashAc Then
                         ' Setting the combo text fires CmbCashBank_SelectedIndexChanged, which
