@@ -192,6 +192,9 @@ Public Class FrmRptDayBook
                         LedgerType = ""
                         e.Handled = True
                     End If
+                    ' Other types open nothing here, so their number is not left for the next form.
+                    ReturnValue = ""
+                    TransactionType = ""
                 End If
             End If
         End If

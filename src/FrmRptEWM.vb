@@ -48,6 +48,7 @@ Public Class FrmRptEWM
             ReturnValue = DGV1.CurrentRow.Cells(0).Value.ToString
             e.Handled = True
             FrmEWM.ShowDialog()
+            ReturnValue = ""
             DisplayRecords()
         End If
 
