@@ -256,7 +256,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub APurchaseReturnCreditsItsIgst()
+    Public Sub ReturnsPostTheirIgst()
         LogInWithMasters()
         Dim F = Open("Credit Purchase")
         AddLine(F, 1, 10, 50)
@@ -269,15 +269,11 @@ Public Class TransactionTests
         F.Close()
         Assert.Equal(112.0, Posted(UTNO, 101))
         AssertBalanced(UTNO)
-    End Sub
-
-    <Fact>
-    Public Sub ASaleReturnDebitsItsIgstToTheOutwardTaxAccount()
-        LogInWithMasters()
-        Dim F = Open("Sale Return")
+        ' A sale return debits it to the outward tax account, as it does VAT.
+        F = Open("Sale Return")
         F.txtIGSTPer.Text = "12"
         AddLine(F, 1, 2, 50)
-        Dim UTNO = Save(F, 102)
+        UTNO = Save(F, 102)
         F.Close()
         Assert.Equal(12.0, Posted(UTNO, GlobalData.OutwardVatAc))
         AssertBalanced(UTNO)
