@@ -225,9 +225,10 @@ Public Class AdminTests
         LogInDemo()
         ReportTests.SeedEntries()
         ' A bank entry numbered as receipt 3, and payment 5 with a debit note of number 5.
-        For Each L In {"3,1,'BankEntry',12,1000,0", "3,2,'BankEntry',3,0,1000", "5,1,'PAYMENT',15,118,0", "5,2,'PAYMENT',3,0,118", "5,1,'DebitNote',15,40,0", "5,2,'DebitNote',1,0,40"}
-            ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,Ac_ID,DR,CR,EntryDate,RefNo,IsClere) values(" & L & ",#" & Format(Now.Date, "dd-MMM-yyyy") & "#,0,'YES')")
-        Next
+        Dim D As String = "#" & Format(Now.Date, "dd-MMM-yyyy") & "#"
+        ReportTests.Ledger(3, "BankEntry", D, 0, {12, 1000, 0}, {3, 0, 1000})
+        ReportTests.Ledger(5, "PAYMENT", D, 0, {15, 118, 0}, {3, 0, 118})
+        ReportTests.Ledger(5, "DebitNote", D, 0, {15, 40, 0}, {1, 0, 40})
         Dim F As New FrmExportTally
         F.Show()
         Dim Xml As String = Path.Combine(Path.GetTempPath(), "tally-" & Guid.NewGuid.ToString("N") & ".xml")

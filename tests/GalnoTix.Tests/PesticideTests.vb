@@ -161,13 +161,9 @@ Public Class PesticideTests
     Public Sub ABillFromASaleOrderTakesItsQuantityOutOfTheBatch()
         LogInDemo(Licensed:=True)
         SeedItems()
-        TransactionType = "Sale Order"
-        Dim O As FrmTransaction = GalnoTix.My.MyProject.Forms.FrmTransaction
-        O.Show()
-        O.TxtITemID.Text = "1" : O.TxtQty.Text = "3" : O.TxtRate.Text = "100" : O.TxtTotal.Text = "300"
-        DismissingMessages(Sub() O.BtnAdd.PerformClick())
-        O.TxtAcID.Text = "14" : O.TxtAccountName.Text = "Kisan Kendra"
-        DismissingMessages(Sub() O.BtnSave1.PerformClick())
+        Dim O As FrmTransaction = TransactionTests.Open("Sale Order")
+        TransactionTests.AddLine(O, 1, 3, 100)
+        TransactionTests.Save(O, 14)
         O.Close()
         Dim F As FrmTranPesticide = OpenSale()
         Try

@@ -29,7 +29,7 @@ Public Class ReportTests
         ExecuteCmd("Insert into PettyCash(EntryNo,EntryDate,Particular,Amount) values(1," & D & ",'Tea',25)")
     End Sub
 
-    Private Shared Sub Ledger(EntryNo As Integer, EntryType As String, D As String, RefNo As Integer, ParamArray Lines()() As Double)
+    Friend Shared Sub Ledger(EntryNo As Integer, EntryType As String, D As String, RefNo As Integer, ParamArray Lines()() As Double)
         For I As Integer = 0 To Lines.Length - 1
             ExecuteCmd("Insert into Ledger(EntryNo,SrNo,EntryType,EntryDate,RefNo,Ac_ID,DR,CR,Narration,IsClere) values(" & EntryNo & "," & (I + 1) & ",'" & EntryType & "'," & D & "," & RefNo & "," & Lines(I)(0) & "," & Lines(I)(1) & "," & Lines(I)(2) & ",'" & EntryType & " No:" & EntryNo & "','YES')")
         Next

@@ -4,7 +4,7 @@ Imports HPLib.DBHandel
 ''' <summary>Purchase and sale documents through FrmTransaction's own save.</summary>
 Public Class TransactionTests
 
-    Private Function Open(TrType As String) As FrmTransaction
+    Friend Shared Function Open(TrType As String) As FrmTransaction
         GlobalData.TransactionType = TrType
         Dim F As FrmTransaction = GalnoTix.My.MyProject.Forms.FrmTransaction
         F.Show()
@@ -23,7 +23,7 @@ Public Class TransactionTests
         ExecuteCmd("Insert into AcMaster(Ac_ID,Account_Name,Under,Opening_Balance,CRDR) values(103,'Freight','Indirect Expenses',0,'DR')")
     End Sub
 
-    Private Sub AddLine(F As FrmTransaction, Item As Integer, Qty As Double, Rate As Double, Optional GstHalf As Double = 0)
+    Friend Shared Sub AddLine(F As FrmTransaction, Item As Integer, Qty As Double, Rate As Double, Optional GstHalf As Double = 0)
         F.TxtITemID.Text = Item
         F.TxtQty.Text = Qty
         F.TxtRate.Text = Rate
@@ -45,7 +45,7 @@ Public Class TransactionTests
         CallPrivate(F, "TxtAmt_KeyPress", F.TxtAmt, New KeyPressEventArgs(Chr(13)))
     End Sub
 
-    Private Function Save(F As FrmTransaction, AcID As Integer) As Integer
+    Friend Shared Function Save(F As FrmTransaction, AcID As Integer) As Integer
         F.TxtAcID.Text = AcID
         F.TxtAccountName.Text = ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & AcID)
         DismissingMessages(Sub() F.BtnSave1.PerformClick())
@@ -240,7 +240,7 @@ Public Class TransactionTests
     End Sub
 
     <Fact>
-    Public Sub AWholesaleBillPostsItsIgst()
+    Public Sub AWholesaleBillAndReturnsPostTheirIgst()
         LogInWithMasters()
         Dim F = Open("Credit Purchase")
         AddLine(F, 1, 10, 50)
@@ -253,19 +253,10 @@ Public Class TransactionTests
         F.Close()
         Assert.Equal(224.0, Posted(UTNO, 102))
         AssertBalanced(UTNO)
-    End Sub
-
-    <Fact>
-    Public Sub ReturnsPostTheirIgst()
-        LogInWithMasters()
-        Dim F = Open("Credit Purchase")
-        AddLine(F, 1, 10, 50)
-        Save(F, 101)
-        F.Close()
         F = Open("Purchase Return")
         F.txtIGSTPer.Text = "12"
         AddLine(F, 1, 2, 50)
-        Dim UTNO = Save(F, 101)
+        UTNO = Save(F, 101)
         F.Close()
         Assert.Equal(112.0, Posted(UTNO, 101))
         AssertBalanced(UTNO)
