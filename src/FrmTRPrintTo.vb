@@ -304,8 +304,9 @@ Public Class FrmTRPrintTo
         Dim line As String = ""
         Dim fnt As Font = RT1.Font
         Dim pb As New SolidBrush(Color.Black)
-        ' Calculate the number of lines per page.
-        linesPerPage = e.MarginBounds.Height / fnt.GetHeight(e.Graphics)
+        ' Calculate the number of lines per page. Line heights are taken in the page's hundredths of an
+        ' inch (100 dpi), the unit of the margins, whatever unit the printer's Graphics measures in.
+        linesPerPage = e.MarginBounds.Height / fnt.GetHeight(100)
         ' For example, a margin height of 1000 with a font height of 10 gives 100 lines per page.
         While count < linesPerPage
             line = streamToPrint.ReadLine()
@@ -316,7 +317,7 @@ Public Class FrmTRPrintTo
             End If
             Dim yPos As Double = 0
             yPos = topMargin + (count * _
-               fnt.GetHeight(e.Graphics))
+               fnt.GetHeight(100))
             e.Graphics.DrawString(line, fnt, pb, leftMargin, yPos, New StringFormat())
             count += 1 ' increment the number of new lines
         End While

@@ -37,7 +37,8 @@ Namespace Global.HPLib
                     End If
                 Next
                 Y += 6
-                Dim RowHeight As Single = Grid.Font.GetHeight(e.Graphics) + 4
+                ' In the page's hundredths of an inch: the Graphics' own unit is points when the stand-in prints.
+                Dim RowHeight As Single = Grid.Font.GetHeight(100) + 4
                 DrawLine(e.Graphics, Cols, Cols.Select(Function(c) c.HeaderText).ToList, BoldFont, Area.Left, Y, Scale, RowHeight)
                 Y += RowHeight
                 While NextRow < Grid.Rows.Count
