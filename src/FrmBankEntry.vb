@@ -45,6 +45,7 @@ Public Class FrmBankEntry
                 TxtManualNo.Text = dt.Rows(0)("ManualNo").ToString
                 TxtAcCode2.Text = dt.Rows(0)("AC_ID").ToString
                 TxtAcName2.Text = ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & dt.Rows(0)("AC_ID").ToString)
+                ChkClere.Checked = dt.Rows(0)("IsClere").ToString <> "NO"
             End If
             ReturnValue = ""
         End If

@@ -561,25 +561,31 @@ Partial Public Class FrmTransaction
 
     ''' <summary>
     ''' Hands Book each batch and quantity that NewQty of Row's item takes out of Godown: the batch
-    ''' chosen in cell BatchCell first, then the other batches of the item in the godown in entry
-    ''' order. FrmTranPesticide books its lines this way too.
+    ''' chosen in cell BatchCell (or else the godown's batch named as the line's batch in cell 12)
+    ''' first, then the other batches of the item in the godown in entry order, and what is left
+    ''' to the chosen batch. FrmTranPesticide books its lines this way too.
     ''' </summary>
     Friend Shared Sub OutWard(ByVal Row As DataGridViewRow, ByVal BatchCell As Integer, ByVal Godown As String, ByVal NewQty As Double, ByVal Book As Action(Of Integer, Double))
-        Dim Da As New OleDb.OleDbDataAdapter("Select Qty, SysBatchNo from SysBatchWiseStock where Item_ID=? and Godown=? Order By SrNo", Cnstr)
+        Dim Da As New OleDb.OleDbDataAdapter("Select Qty, SysBatchNo, Batch_No from SysBatchWiseStock where Item_ID=? and Godown=? Order By SrNo", Cnstr)
         Da.SelectCommand.Parameters.AddWithValue("@Item_ID", Val(Row.Cells(1).Value.ToString))
         Da.SelectCommand.Parameters.AddWithValue("@Godown", Godown)
         Dim Ds As New DataSet
         Da.Fill(Ds, "Tbl1")
+        Dim Batch As Integer = Val(Row.Cells(BatchCell).Value.ToString)
+        For Each R As DataRow In Ds.Tables("Tbl1").Rows
+            If Batch = 0 AndAlso R("Batch_No").ToString = Row.Cells(12).Value.ToString Then Batch = Val(R("SysBatchNo").ToString)
+        Next
         For Each Chosen As Boolean In {True, False}
             For Each R As DataRow In Ds.Tables("Tbl1").Rows
                 If NewQty <= 0 Then Exit Sub
-                If (R("SysBatchNo").ToString = Row.Cells(BatchCell).Value.ToString) = Chosen Then
+                If (Val(R("SysBatchNo").ToString) = Batch) = Chosen Then
                     Dim Qty As Double = Math.Min(NewQty, Val(R("Qty").ToString))
                     Book(Val(R("SysBatchNo").ToString), Qty)
                     NewQty = NewQty - Qty
                 End If
             Next
         Next
+        If NewQty > 0 Then Book(Batch, NewQty)
     End Sub
 
     ''' <summary>

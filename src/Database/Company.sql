@@ -164,13 +164,14 @@ CREATE TABLE Reminder (
 );
 
 -- Saved queries
--- Remaining quantity of each inward stock row: its InWard less all OutWard of the same batch and godown.
+-- Remaining quantity of each batch in each godown, on its first inward row there: all InWard less all OutWard of the batch and godown.
 CREATE VIEW SysBatchWiseStock AS
 SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date,
-  (A.InWard - (SELECT Sum(OutWard) FROM ItemStock WHERE SysBatchNo = A.SysBatchNo AND Godown = A.Godown)) AS Qty,
+  (SELECT Sum(InWard - OutWard) FROM ItemStock WHERE SysBatchNo = A.SysBatchNo AND Godown = A.Godown) AS Qty,
   A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo
 FROM ItemStock AS A
-WHERE (A.InWard - (SELECT Sum(OutWard) FROM ItemStock WHERE SysBatchNo = A.SysBatchNo AND Godown = A.Godown)) > 0;
+WHERE A.SrNo = (SELECT Min(SrNo) FROM ItemStock WHERE SysBatchNo = A.SysBatchNo AND Godown = A.Godown AND InWard > 0)
+  AND (SELECT Sum(InWard - OutWard) FROM ItemStock WHERE SysBatchNo = A.SysBatchNo AND Godown = A.Godown) > 0;
 
 -- Signed balance (Dr positive) of every account: opening balance plus cleared ledger lines.
 CREATE VIEW AcClBalQuery AS

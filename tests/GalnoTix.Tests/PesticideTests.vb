@@ -158,10 +158,12 @@ Public Class PesticideTests
     End Sub
 
     <Fact>
-    Public Sub ABillFromASaleOrderTakesItsQuantityOutOfTheBatch()
+    Public Sub ABillFromASaleOrderTakesItsQuantityOutOfTheBatchItNames()
         LogInDemo(Licensed:=True)
         SeedItems()
+        ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SubTrNo,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown,Batch_No) values(9,9,'ITEM_MASTER',0,9,1,#01-Apr-2026#,10,0,80,'MAIN','B3')")
         Dim O As FrmTransaction = TransactionTests.Open("Sale Order")
+        O.TxtBatchNo.Text = "B3"
         TransactionTests.AddLine(O, 1, 3, 100)
         TransactionTests.Save(O, 14)
         O.Close()
@@ -170,10 +172,10 @@ Public Class PesticideTests
             F.TxtAcID.Text = "14" : F.TxtAccountName.Text = "Kisan Kendra"
             F.CmbOrderNo.SelectedIndex = 0
             DismissingMessages(Sub() F.BtnSave1.PerformClick())
-            ' The next bill's stock grid shows the batch 3 lower.
+            ' The next bill's stock grid shows batch B3 3 lower and the older batch as it was.
             ReturnValue = 1
             CallPrivate(F, "GetItemInfo")
-            Assert.Equal(7.0, Val(F.DGVStock.Rows(0).Cells(1).Value.ToString))
+            Assert.Equal({10.0, 7.0}, {0, 1}.Select(Function(R) Val(F.DGVStock.Rows(R).Cells(1).Value.ToString)))
         Finally
             F.Close()
         End Try

@@ -246,6 +246,30 @@ Public Class VoucherTests
     End Sub
 
     <Fact>
+    Public Sub ABatchSentBackCountsInFullAndASaleBeyondTheBatchesIsBookedWhole()
+        LogInDemo(Licensed:=True)
+        Items()
+        Parties()
+        For Each T In {({"MAIN", "SHOP", "30"}), ({"SHOP", "MAIN", "5"})}
+            Dim F As New FrmStockTransfer
+            F.Show()
+            F.CmbFromGodown.Text = T(0) : F.CmbToGodown.Text = T(1)
+            F.TxtITemID.Text = "1" : F.TxtQty.Text = T(2) : F.LblCrStock.Text = "100" : F.TxtRate.Text = "50" : F.TxtSysBatchNo.Text = "1"
+            DismissingMessages(Sub() CallPrivate(F, "BtnAdd_Click", F, EventArgs.Empty))
+            Save(F)
+            F.Close()
+        Next
+        Assert.Equal("75", ViewSingleRecord("Select Qty from SysBatchWiseStock where Godown='MAIN'"))
+        ' Two lines of 40 against 75: each passes alone, and all 80 are booked out.
+        Dim S As FrmTransaction = TransactionTests.Open("Credit Sale")
+        TransactionTests.AddLine(S, 1, 40, 60)
+        TransactionTests.AddLine(S, 1, 40, 60)
+        TransactionTests.Save(S, 21)
+        S.Close()
+        Assert.Equal(-5.0, FunModule.GetItemClBal(1, Now.Date.AddDays(1), "MAIN"))
+    End Sub
+
+    <Fact>
     Public Sub UnitConvertTakesOneItemOutAndBringsTheOtherIn()
         LogInDemo(Licensed:=True)
         Items()
