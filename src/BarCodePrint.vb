@@ -75,7 +75,9 @@ Public Class BarCodePrint
             End If
 
             If CmpName <> "" Then
-                e.Graphics.DrawString(CmpName, New Font("Arial", 6, FontStyle.Bold), Brushes.Black, New Rectangle(y + 10, x + 7, BoxWidth - 10, 13))
+                Using CmpFont As New Font("Arial", 6, FontStyle.Bold)
+                    e.Graphics.DrawString(CmpName, CmpFont, Brushes.Black, New Rectangle(y + 10, x + 7, BoxWidth - 10, 13))
+                End Using
             End If
 
             ' Columns 2, 3 and 5 must hold the code, name and rate.
@@ -83,10 +85,14 @@ Public Class BarCodePrint
             PName = DGV.Rows.Item(i).Cells(3).Value
             Rate = DGV.Rows.Item(i).Cells(5).Value
 
-            e.Graphics.DrawString(PName, New Font("Arial", 6, FontStyle.Regular), Brushes.Black, New Rectangle(y + 10, x + 15, BoxWidth - 10, 13))
+            Using NameFont As New Font("Arial", 6, FontStyle.Regular)
+                e.Graphics.DrawString(PName, NameFont, Brushes.Black, New Rectangle(y + 10, x + 15, BoxWidth - 10, 13))
+            End Using
 
             If True Then
-                e.Graphics.DrawString("Rate: Rs." + Rate, New Font("Arial", 6, FontStyle.Regular), Brushes.Black, New Rectangle(y + 10, x + 23, BoxWidth - 10, 13))
+                Using RateFont As New Font("Arial", 6, FontStyle.Regular)
+                    e.Graphics.DrawString("Rate: Rs." + Rate, RateFont, Brushes.Black, New Rectangle(y + 10, x + 23, BoxWidth - 10, 13))
+                End Using
             End If
 
             Dim Barcode As New BarcodeLib.Barcode
@@ -100,6 +106,7 @@ Public Class BarCodePrint
             Dim Image = Barcode.Encode(BarType, PCode, Color.Black, Color.White, _Width, _Height)
             ' The 300×150 image is stretched to fill the label below the text lines.
             e.Graphics.DrawImage(Image, New Rectangle(y + 10, x + 32, BoxWidth - 10, BoxHeight - 5 - 35))
+            Image.Dispose()
 
             ' Wrap to the next line when a second label would not fit across, not only the current
             ' one.
