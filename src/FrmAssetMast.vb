@@ -109,6 +109,7 @@ Public Class FrmAssetMast
                 MsgBox("Asset Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)
                 ' The next free code and the grid are refreshed because the deleted record may
                 ' have held the highest code.
+                UPD = False
                 TxtAssetCode.Text = NextNo("Select MAx(AssetCode) from AssetMast")
                 DGV1.DataSource = GridSet("Select AssetCode,AssetName, AssetType, Qty, Valuation from AssetMast Order By AssetCode")
             End If

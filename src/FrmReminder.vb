@@ -133,6 +133,7 @@ Public Class FrmReminder
                 Else
                     DGV1.DataSource = HPLib.DBHandel.GridSet("Select ID, EntryDate, Description, ReminderDate, ReminderMobile from Reminder where ShortName='" & Replace(LoginUser, "'", "''") & "' Order By ID")
                 End If
+                UPD = False
                 TxtID.Text = HPLib.DBHandel.NextNo("Select MAx(ID) from Reminder")
                 TxtDesc.Focus()
             End If
