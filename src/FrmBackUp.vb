@@ -42,8 +42,8 @@ Public Class FrmBackUp
             Dim Bk, Ans1, Ans2 As Integer
             FN = IO.Path.GetFileName(TxtBackupFile.Text)
             Bk = InStr(FN, "_")
-            ' With no underscore Bk is zero and Mid throws; the empty Catch then skips both
-            ' prompts and the copy below still runs.
+            ' With no underscore Bk is zero and Mid throws; the Catch then asks before the copy
+            ' below runs.
             CName = Mid(FN, 1, Bk - 1)
             FN = Mid(FN, Bk + 1)
             Bk = InStr(FN, "_")
@@ -59,6 +59,7 @@ Public Class FrmBackUp
                 If Ans2 = vbNo Then Exit Sub
             End If
         Catch ex As Exception
+            If MsgBox("Backup File Name Is Not Valid! Do you want to continue?", MsgBoxStyle.YesNo, Me.Text) = vbNo Then Exit Sub
         End Try
 
 
