@@ -108,7 +108,7 @@ Public Class FrmChartIncomeExp
                             .Rows.Add()
                             .Rows(srno).Cells(0).Value = srno + 1
                             .Rows(srno).Cells(1).Value = Dt.Rows(i).Item("Account_Name")
-                            .Rows(srno).Cells(4).Value = Format(DrAmt, "0.00")
+                            .Rows(srno).Cells(3).Value = Format(DrAmt, "0.00")
                             srno = srno + 1
                             grandTotal = grandTotal + DrAmt
                         End If
@@ -148,7 +148,7 @@ Public Class FrmChartIncomeExp
                             .Rows.Add()
                             .Rows(srno).Cells(0).Value = srno + 1
                             .Rows(srno).Cells(1).Value = Dt.Rows(i).Item("Account_Name")
-                            .Rows(srno).Cells(4).Value = Format(DrAmt, "0.00")
+                            .Rows(srno).Cells(3).Value = Format(DrAmt, "0.00")
                             srno = srno + 1
                             grandTotal = grandTotal + DrAmt
                         End If
@@ -326,7 +326,9 @@ Public Class FrmChartIncomeExp
         Dim rpt As New RptIEChart1
         rpt.SetDataSource(Dt)
 
+        Dim oldRpt As IDisposable = TryCast(CRV1.ReportSource, IDisposable)
         CRV1.ReportSource = rpt
+        If oldRpt IsNot Nothing Then oldRpt.Dispose()
 
         CRV1.DisplayGroupTree = False
         CRV1.DisplayToolbar = False
@@ -377,7 +379,9 @@ Public Class FrmChartIncomeExp
         Dim rpt As New RptIEChart1
         rpt.SetDataSource(Dt)
 
+        Dim oldRpt As IDisposable = TryCast(CRV2.ReportSource, IDisposable)
         CRV2.ReportSource = rpt
+        If oldRpt IsNot Nothing Then oldRpt.Dispose()
 
         CRV2.DisplayGroupTree = False
         CRV2.DisplayToolbar = False

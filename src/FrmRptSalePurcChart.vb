@@ -52,7 +52,9 @@ Public Class FrmRptSalePurcChart
         Next
         Dim RptChart As New RptSalePurc
         RptChart.SetDataSource(dtChart)
+        Dim OldRpt As Object = CRV1.ReportSource
         CRV1.ReportSource = RptChart
+        If TypeOf OldRpt Is IDisposable Then DirectCast(OldRpt, IDisposable).Dispose()
         CRV1.DisplayGroupTree = False
     End Sub
     Private Sub FrmRptSalePurcChart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
