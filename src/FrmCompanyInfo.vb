@@ -38,6 +38,7 @@ Public Class FrmCompanyInfo
       ' and saves find it.
       If Response = False Then
         ExecuteCMDfromOtherDB("Alter table CompanyInfo Add BillTopLine varchar(255)", MainDbCnStr)
+        Tbl.Columns.Add("BillTopLine", GetType(String))
       End If
       DrRow = Tbl.Rows(0)
       TxtCmpCode.Text = DrRow("CmpCode").ToString
@@ -148,7 +149,11 @@ Public Class FrmCompanyInfo
     Response = OpenFileDialog1.ShowDialog
     ' 1 is DialogResult.OK. Cancel leaves the logo and its flag untouched.
     If Response = 1 Then
-      PicPhoto.Image = Image.FromFile(OpenFileDialog1.FileName)
+      Dim OldImg As Image = PicPhoto.Image
+      Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
+        PicPhoto.Image = New Bitmap(Img)
+      End Using
+      If OldImg IsNot Nothing Then OldImg.Dispose()
       PhotoChange = True
     End If
   End Sub
@@ -163,7 +168,11 @@ Public Class FrmCompanyInfo
     Dim Response As Integer
     Response = OpenFileDialog1.ShowDialog
     If Response = 1 Then
-      picphoto2.Image = Image.FromFile(OpenFileDialog1.FileName)
+      Dim OldImg As Image = picphoto2.Image
+      Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
+        picphoto2.Image = New Bitmap(Img)
+      End Using
+      If OldImg IsNot Nothing Then OldImg.Dispose()
       PhotoChange2 = True
     End If
 
