@@ -76,7 +76,7 @@ Public Class FrmFieldsSeting
                 If LblTransactionType.Text = "Account Master" Then Str = "Update AcMastSetting set AlliesName='" & .Rows(i).Cells(2).Value.ToString.Replace("'", "''") & "', IsVisible='" & .Rows(i).Cells(3).Value.ToString & "', AllowNull='" & .Rows(i).Cells(4).Value.ToString & "' where IndexNo=" & .Rows(i).Cells(0).Value.ToString & " and ACType='" & LblTrFor.Text.Replace("'", "''") & "'"
 
                 ExecuteCmd(Str)
-                UpdateLog("UPDATE", "Item Master Setting", 0)
+                UpdateLog("UPDATE", LblTransactionType.Text, 0)
             Next
         End With
         Me.Close()
