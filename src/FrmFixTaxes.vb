@@ -181,7 +181,16 @@ Public Class FrmFixTaxes
                         There = Val(TxtTotalAmount.Text) * Val(.Rows(i).Cells(3).Value.ToString) / 100
                         .Rows(i).Cells(4).Value = Format(There, "0.00")
                     ElseIf .Rows(i).Cells(1).Value.ToString = "Net Amount" Then
-                        There = Val(TxtNetAmount.Text) * Val(.Rows(i).Cells(3).Value.ToString) / 100
+                        Dim NetBefore As Double = Val(TxtTotalAmount.Text)
+                        Dim k As Integer
+                        For k = 0 To i - 1
+                            If .Rows(k).Cells(2).Value.ToString = "+" Then
+                                NetBefore = NetBefore + Val(.Rows(k).Cells(4).Value.ToString)
+                            Else
+                                NetBefore = NetBefore - Val(.Rows(k).Cells(4).Value.ToString)
+                            End If
+                        Next
+                        There = NetBefore * Val(.Rows(i).Cells(3).Value.ToString) / 100
                         .Rows(i).Cells(4).Value = Format(There, "0.00")
                     Else
                         Dim j As Integer
@@ -210,6 +219,15 @@ Public Class FrmFixTaxes
 
                     If .Rows(i).Cells(1).Value.ToString = "Total Amount" Then
                         There = Val(TxtTotalAmount.Text) * Val(.Rows(i).Cells(3).Value.ToString) / 100
+                        .Rows(i).Cells(4).Value = Format(There, "0.00")
+                    ElseIf .Rows(i).Cells(1).Value.ToString = "Gross Amount" Then
+                        ' The gross so far: the net with the tax rows above this one, as a bill
+                        ' takes it.
+                        Dim GrossBefore As Double = Val(TxtNetAmount.Text)
+                        For k As Integer = 0 To i - 1
+                            GrossBefore += If(.Rows(k).Cells(2).Value.ToString = "+", 1, -1) * Val(.Rows(k).Cells(4).Value.ToString)
+                        Next
+                        There = GrossBefore * Val(.Rows(i).Cells(3).Value.ToString) / 100
                         .Rows(i).Cells(4).Value = Format(There, "0.00")
                     ElseIf .Rows(i).Cells(1).Value.ToString = "Net Amount" Then
                         There = Val(TxtNetAmount.Text) * Val(.Rows(i).Cells(3).Value.ToString) / 100
