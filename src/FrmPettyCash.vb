@@ -175,6 +175,7 @@ Public Class FrmPettyCash
         MsgBox("Record Sucessfully Submited!", MsgBoxStyle.Information, Me.Text)
         ClearForm(Me)
         AddCOlumnsInGrid()
+        UPD = False
         TxtEntryNo.Text = NextNo("Select MAX(EntryNo) from PettyCash")
         AddCombo("Select distinct Particular From PettyCash", CmbParticular, "")
         DTPDate.Focus()
