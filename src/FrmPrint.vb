@@ -18,6 +18,12 @@ Public Class FrmPrint
     Public CustomA4Print As Integer = 0
     Private Sub FrmPrint_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The form is disposed as it closes, so the same instance cannot be shown again.
+        If TypeOf CRV1.ReportSource Is ReportDocument Then
+            Dim LoadedRpt As ReportDocument = CType(CRV1.ReportSource, ReportDocument)
+            CRV1.ReportSource = Nothing
+            LoadedRpt.Close()
+            LoadedRpt.Dispose()
+        End If
         Me.Dispose()
     End Sub
 
@@ -66,7 +72,7 @@ Public Class FrmPrint
         Dim bMastRow As DataRow
         Dim TDRow As DataRow
         bMastRow = DBHandel.ViewRecord("Select * from TransactionMast where UTNO=" & GlobalData.ReturnValue)
-        TDRow = DBHandel.ViewRecord("Select sum(Amount) TaxableAmt , sum(  from TransactionDetail where UTNO=" & GlobalData.ReturnValue)
+        TDRow = DBHandel.ViewRecord("Select sum(Amount) TaxableAmt from TransactionDetail where UTNO=" & GlobalData.ReturnValue)
         TaxDisDt.Columns.Add("SrNo", GetType(Integer))
         TaxDisDt.Columns.Add("Particular")
         TaxDisDt.Columns.Add("Amount", GetType(Double))
@@ -223,9 +229,8 @@ Public Class FrmPrint
                 ' rounding. An empty or zero size makes the Font constructor throw.
                 Dim iFSize As Integer = Val(TDroww.Item("Font_Size").ToString())
                 Dim MFont As Font
-                ' Bold is checked first, so a row marked both bold and italic prints bold only.
                 If TDroww.Item("Font_Bold").ToString() = "Y" Then
-                    MFont = New Font(sFont, iFSize, FontStyle.Bold)
+                    MFont = New Font(sFont, iFSize, If(TDroww.Item("Font_Italic").ToString() = "Y", FontStyle.Bold Or FontStyle.Italic, FontStyle.Bold))
                 ElseIf TDroww.Item("Font_Italic").ToString() = "Y" Then
                     MFont = New Font(sFont, iFSize, FontStyle.Italic)
                 Else
@@ -281,7 +286,7 @@ Public Class FrmPrint
             Dim TransactionDt As DataTable
             TransactionDt = New DataTable
             TransactionDt = DBHandel.GridSet(SQuery)
-            ' An empty result throws here and the Catch swallows it, leaving the viewer blank.
+            ' An empty result throws here and the Catch reports it, leaving the viewer blank.
             Dim TrType As String = TransactionDt.Rows(0).Item("Tr_Type").ToString()
             Dim TaxDisDt As New DataTable
             Dim TaxDisRow As DataRow
@@ -379,7 +384,7 @@ Public Class FrmPrint
             CRV1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
             CRV1.Show()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub fnCustomHalfPrint()
@@ -518,10 +523,10 @@ Public Class FrmPrint
                 CRV1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
                 CRV1.Show()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>

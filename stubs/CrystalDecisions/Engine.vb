@@ -29,6 +29,11 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub SetParameterValue(ByVal name As String, ByVal val As Object)
             ParameterValues(name) = val
         End Sub
+
+        Public Sub Close()
+            FileName = Nothing
+            DataSource = Nothing
+        End Sub
     End Class
 
     Public Class ReportClass
