@@ -51,6 +51,7 @@ Public Class FrmPrintDirect
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbCritical + vbOKOnly, Me.Text)
 
         End Try
 
