@@ -4,6 +4,8 @@ Public Class FrmPrintHalf
     Private Sub FrmPrintHalf_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The report and viewer are released as soon as the form closes, so it cannot be shown
         ' again.
+        OB.Close()
+        OB.Dispose()
         Me.Dispose()
     End Sub
     Private Sub FrmPrintHalf_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -160,10 +162,8 @@ Public Class FrmPrintHalf
                 ' A fractional size is rounded to a whole number; a size of 0 or less makes the
                 ' Font constructor throw.
                 Dim FontSize As Integer = Val(Settingrow.Item("Font_Size").ToString)
-                ' Bold is checked first, so a row with both Bold and Italic set to Y prints bold
-                ' only.
                 If Settingrow.Item("Font_Bold").ToString = "Y" Then
-                    Style = New Font(FontName, FontSize, FontStyle.Bold)
+                    Style = New Font(FontName, FontSize, If(Settingrow.Item("Font_Italic").ToString = "Y", FontStyle.Bold Or FontStyle.Italic, FontStyle.Bold))
                 ElseIf Settingrow.Item("Font_Italic").ToString = "Y" Then
                     Style = New Font(FontName, FontSize, FontStyle.Italic)
                 Else
@@ -176,6 +176,7 @@ Public Class FrmPrintHalf
                     ConvertCrystalTextObject(Settingrow.Item("ObjName").ToString).Text = Settingrow.Item("Obj_Caption").ToString
                     ConvertCrystalTextObject(Settingrow.Item("ObjName").ToString).ApplyFont(Style)
                 End If
+                Style.Dispose()
             End If
         Next
         ' Items are grouped by rate, and both the rate and its summed amount are doubled. For
