@@ -256,9 +256,11 @@ Public Class FrmPrintHalfSetting
         daMain = Nothing
         dsMain = Nothing
         cmdMain = Nothing
-        ' The log entry and the success message run whether or not a row was found.
-        UpdateLog("UPDATE", "Print Half Setting", 0)
-        MsgBox("Setting Sucessfully Updated!", vbInformation, Me.Text)
+        ' The log entry and the success message run only when a row was found.
+        If Not IsNothing(DRSetting) Then
+            UpdateLog("UPDATE", "Print Half Setting", 0)
+            MsgBox("Setting Sucessfully Updated!", vbInformation, Me.Text)
+        End If
     End Sub
     Private Sub GetValueFromDB()
         Dim SqlStr As String = "Select * from ReportHalfPrintSetting where SettingFor='" & LblSettingFor.Text.Replace("'", "''") & "' Order By SrNo"
@@ -272,7 +274,7 @@ Public Class FrmPrintHalfSetting
                 ' loading no element shows as selected.
                 CancelSelection()
                 Dim ObjCtrl As Control = Controls.Find(DRRec("ObjName").ToString, True)(0)
-                Dim ObjLbl As Label
+                Dim ObjLbl As Label = Nothing
                 If TypeOf ObjCtrl Is Label Then
                     ObjLbl = ObjCtrl
                 End If
@@ -323,7 +325,7 @@ Public Class FrmPrintHalfSetting
                         End If
                         If DRRec("Font_Italic").ToString = "Y" Then
                             Dim FontSize As Single = Val(DRRec("Font_Size").ToString)
-                            Dim ObjFont As Font = New Font(DRRec("Font_Name").ToString, FontSize, FontStyle.Italic)
+                            Dim ObjFont As Font = New Font(DRRec("Font_Name").ToString, FontSize, If(DRRec("Font_Bold").ToString = "Y", FontStyle.Bold Or FontStyle.Italic, FontStyle.Italic))
                             ObjLbl.Font = ObjFont
                         End If
                         ' Flags that are neither Y nor both N, such as empty values, keep the
