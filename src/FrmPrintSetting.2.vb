@@ -76,10 +76,12 @@ Partial Public Class FrmPrintSetting
         Adp = Nothing
         ds = Nothing
         Cb = Nothing
-        ' The log entry and the success message come after the If block. They appear whether or
-        ' not a row was found.
-        GlobalData.UpdateLog("UPDATE", "Print A4 Setting", 0)
-        MsgBox("Setting Sucessfully Updated!", MsgBoxStyle.Information, Me.Text)
+        ' The log entry and the success message come after the If block. They appear only when
+        ' a row was found.
+        If IsNothing(RsTmp) = False Then
+            GlobalData.UpdateLog("UPDATE", "Print A4 Setting", 0)
+            MsgBox("Setting Sucessfully Updated!", MsgBoxStyle.Information, Me.Text)
+        End If
     End Sub
 
     ''' <summary>
@@ -105,6 +107,7 @@ Partial Public Class FrmPrintSetting
                 ' Find(...)(0) throws when no control has that name. The empty Catch then skips
                 ' the rest of that row.
                 ctrl = Me.Controls.Find(RsTmp.Item("ObjName").ToString, True)(0)
+                lbl = Nothing
                 If TypeOf ctrl Is Label Then
                     lbl = ctrl
                 End If
@@ -149,8 +152,7 @@ Partial Public Class FrmPrintSetting
                             lbl.TextAlign = ContentAlignment.TopCenter
                         End If
                         ' The font is replaced only when a flag is "Y" or both flags are "N".
-                        ' Other values keep the current font. Each branch sets a single style,
-                        ' never a combination.
+                        ' Other values keep the current font.
                         If RsTmp.Item("Font_Bold").ToString = "Y" Then
                             ' Val returns 0 for an empty or non-numeric size. Font rejects a size
                             ' of 0 or less, so the exception skips the rest of the row.
@@ -160,7 +162,7 @@ Partial Public Class FrmPrintSetting
                         End If
                         If RsTmp.Item("Font_Italic").ToString = "Y" Then
                             font5 = CSng(Val(RsTmp.Item("Font_Size").ToString))
-                            Font1 = New Font(RsTmp.Item("Font_Name").ToString, font5, FontStyle.Italic)
+                            Font1 = New Font(RsTmp.Item("Font_Name").ToString, font5, If(RsTmp.Item("Font_Bold").ToString = "Y", FontStyle.Bold Or FontStyle.Italic, FontStyle.Italic))
                             lbl.Font = Font1
                         End If
 
