@@ -167,7 +167,7 @@ Public Class FrmRptAc
             DBHandel.GetSelectedTotal(Me.DGV1)
         End If
         If e.KeyCode = Keys.Enter Then
-            If Me.DGV1.CurrentRow.Cells(0).Value.ToString <> "" Then
+            If Me.DGV1.CurrentRow IsNot Nothing AndAlso Me.DGV1.CurrentRow.Cells(0).Value.ToString <> "" Then
                 GlobalData.ReturnValue = Me.DGV1.CurrentRow.Cells(0).Value.ToString
                 ' The grid is rebuilt after the ledger closes to show any changes made there.
                 My.Forms.FrmRptLedger.ShowDialog()

@@ -103,6 +103,7 @@ Public Class FrmRptAcTrialBalance
     End Sub
 
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
         If e.Control And e.KeyCode = Keys.D Then
             If ChkDetail.Checked = True Then
                 ' The account is found by the name in column 0, with quotes doubled for SQL. A

@@ -187,6 +187,7 @@ Public Class FrmRptBankReco
     End Sub
 
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             With DGV1
