@@ -278,14 +278,14 @@ Public Class FrmRptAcBS
 
             'OPENING STOCK
             Dim Stock As Double = 0
-            ' Opening stock uses the same query as closing stock, but at DTPDate1, so movements
-            ' dated on the start date itself count toward opening stock.
+            ' Opening stock uses the same query as closing stock, but before DTPDate1, so movements
+            ' dated on the start date itself count in the period, not in opening stock.
             Dim SqlStr As String = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, " & _
-                "(Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "#)) AS Qty," & _
+                "(Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER'))) AS Qty," & _
                 " A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
             SqlStr = SqlStr & " FROM ItemStock AS A"
-            SqlStr = SqlStr & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "#))>0))"
-            SqlStr = SqlStr & " and A.TDate<=#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "#"
+            SqlStr = SqlStr & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER')))>0))"
+            SqlStr = SqlStr & " and (A.TDate<#" & Format(Me.DTPDate1.Value, "dd-MMM-yyyy") & "# or A.TrEntryType='ITEM_MASTER')"
             Dim dtStock As DataTable = GridSet(SqlStr)
             For r = 0 To dtStock.Rows.Count - 1
                 Stock = Stock + Val(dtStock.Rows(r)("Qty").ToString) * dtStock.Rows(r)("Rate").ToString

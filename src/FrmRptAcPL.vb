@@ -102,14 +102,14 @@ Public Class FrmRptAcPL
             Dim cnt As Integer = 0, cnt1 As Integer = 0
             Dim Trading_Obal As Double = 0
 
-            ' Opening stock is valued at DTPDate1, inclusive. For each ItemStock row dated on or
-            ' before it, quantity left is its Inward minus all OutWard for the same SysBatchNo and
-            ' Godown up to that date. Only rows with a positive remainder are returned. The #
-            ' marks are Access date literals.
-            Dim SQL As String = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#)) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
+            ' Opening stock is valued at the start of DTPDate1. For each opening stock row, or
+            ' ItemStock row dated before it, quantity left is its Inward minus all OutWard for the
+            ' same SysBatchNo and Godown before that date. Only rows with a positive remainder are
+            ' returned. The # marks are Access date literals.
+            Dim SQL As String = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER'))) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
             SQL = SQL & " FROM ItemStock AS A"
-            SQL = SQL & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#))>0))"
-            SQL = SQL & " and A.TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#"
+            SQL = SQL & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER')))>0))"
+            SQL = SQL & " and (A.TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or A.TrEntryType='ITEM_MASTER')"
             Dim DT As DataTable = DBHandel.GridSet(SQL)
 
             For i = 0 To DT.Rows.Count - 1
@@ -124,11 +124,11 @@ Public Class FrmRptAcPL
             .Rows(cnt).Cells(4).Value = Format(Trading_Obal, "0.00")
             cnt = cnt + 1
             ' Balance is the opening balance (positive for DR, negative otherwise) plus ledger dr
-            ' minus cr, with nulls as 0. It covers IsClere='YES' entries up to DTPDate2, with no
-            ' lower date bound. For example, balance 100 gives Dr 100 and Cr 0, and balance -250
+            ' minus cr, with nulls as 0. It covers IsClere='YES' entries from DTPDate1 to DTPDate2.
+            ' For example, balance 100 gives Dr 100 and Cr 0, and balance -250
             ' gives Dr 0 and Cr 250.
             SQL = "SELECT account_name, Under, iif(balance>-0.01,balance,0) as Dr_Balance, iif(balance<0,abs(balance),0) as Cr_Balance"
-            SQL = SQL & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
+            SQL = SQL & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate>=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
             Dim DT1 As DataTable = DBHandel.GridSet(SQL)
 
 
@@ -328,7 +328,7 @@ Public Class FrmRptAcPL
             End If
 
             Dim SQL As String = "SELECT account_name, Under, iif(balance>-0.01,balance,0) as Dr_Balance, iif(balance<0,abs(balance),0) as Cr_Balance"
-            SQL = SQL & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
+            SQL = SQL & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate>=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
             Dim DT As DataTable = DBHandel.GridSet(SQL)
 
             '-----------------------------------------------------------------------DEBIT LOSS FROM ACMASTER---------------------------------------------------------------------

@@ -57,14 +57,14 @@ Public Class FrmRptAcTrading
 
             Dim DrCrString As Integer
             Dim StockSum As Double = 0
-            ' Opening stock is valued as of the start date. For each inward batch row, the
-            ' quantity left is its inward less all outward for the same SysBatchNo and Godown up
-            ' to that date. For example, inward 100 less outward 40 at rate 12.5 gives 60 * 12.5 =
+            ' Opening stock is valued as at the start of the start date. For each opening stock
+            ' row, or inward batch row before it, the quantity left is its inward less all outward
+            ' for the same SysBatchNo and Godown before that date. For example, inward 100 less outward 40 at rate 12.5 gives 60 * 12.5 =
             ' 750.
-            Dim Query As String = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#)) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
+            Dim Query As String = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER'))) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
             Query = Query & " FROM ItemStock AS A"
-            Query = Query & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#))>0))"
-            Query = Query & " and A.TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#"
+            Query = Query & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER')))>0))"
+            Query = Query & " and (A.TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or A.TrEntryType='ITEM_MASTER')"
             DT = DBHandel.GridSet(Query)
             For i = 0 To DT.Rows.Count - 1
                 StockSum = StockSum + Val(DT.Rows(i).Item("Qty").ToString) * DT.Rows(i).Item("Rate").ToString
@@ -76,10 +76,10 @@ Public Class FrmRptAcTrading
             DgvRow2 += 1
 
             ' Each account's balance is its opening balance, taken as negative when crdr is not
-            ' 'DR', plus cleared ledger dr minus cr up to the end date. For example, an opening of
+            ' 'DR', plus cleared ledger dr minus cr from the start date to the end date. For example, an opening of
             ' 500 CR with dr 200 and cr 50 gives -350, so Cr_Balance is 350.
             Query = "SELECT account_name, Under, iif(balance>-0.01,balance,0) as Dr_Balance, iif(balance<0,abs(balance),0) as Cr_Balance"
-            Query = Query & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
+            Query = Query & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster  union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal from ledger where EntryDate>=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id ) AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
             DT = DBHandel.GridSet(Query)
 
 

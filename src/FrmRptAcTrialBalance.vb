@@ -63,12 +63,12 @@ Public Class FrmRptAcTrialBalance
         DT = DBHandel.GridSet(SQLStr)
 
         Dim TotStock As Double = 0
-        ' Stock is valued as at the start date. Each row's inward is reduced by all outward for
+        ' Stock is valued as at the start of the start date. Each row's inward is reduced by all outward for
         ' the same SysBatchNo and Godown, and only positive remainders are kept.
-        SQLStr = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#)) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
+        SQLStr = "SELECT A.SrNo, A.ITEM_ID, A.TDate AS Transaction_Date, (Inward-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER'))) AS Qty, A.Rate, A.Narration, A.Batch_No, A.ExpiryDate, A.Godown, A.SysBatchNo"
         SQLStr = SQLStr & " FROM ItemStock AS A"
-        SQLStr = SQLStr & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#))>0))"
-        SQLStr = SQLStr & " and A.TDate<=#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "#"
+        SQLStr = SQLStr & " WHERE ((([Inward]-(Select Sum(OutWard) from ItemStock where SysBatchNo=A.SysBatchNo and Godown=A.Godown and (TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or TrEntryType='ITEM_MASTER')))>0))"
+        SQLStr = SQLStr & " and (A.TDate<#" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# or A.TrEntryType='ITEM_MASTER')"
 
         Dim DT1 As DataTable = DBHandel.GridSet(SQLStr)
         Dim I As Integer
