@@ -40,9 +40,10 @@ Public Class FrmRptAcTrialBalance
         Dim SQLStr As String
 
         ' Unchecked groups balances by Under; checked lists each account. The sign of the balance
-        ' picks the column: positive goes to Dr, negative goes to Cr as its absolute value.
+        ' picks the column: positive goes to Dr, and a negative of at least one cent goes to Cr as
+        ' its absolute value; a smaller negative residue counts as zero.
         If ChkDetail.Checked = False Then
-            SQLStr = "SELECT Under, iif(Sum(balance)>-0.01,Sum(balance),0) as Dr_Balance, iif(Sum(balance)<0,abs(Sum(balance)),0) as Cr_Balance"
+            SQLStr = "SELECT Under, iif(Sum(balance)>0,Sum(balance),0) as Dr_Balance, iif(Sum(balance)<=-0.01,abs(Sum(balance)),0) as Cr_Balance"
             ' Opening balances count positive when crdr is 'DR' and negative otherwise. Ledger
             ' movements are added only up to the end date and only where IsClere is 'YES'. Null dr
             ' or cr counts as zero.
@@ -52,7 +53,7 @@ Public Class FrmRptAcTrialBalance
                                     & " AS tbl GROUP BY ac_id) AS tbl2 INNER JOIN acmaster ON tbl2.ac_id=acmaster.ac_id"
             SQLStr = SQLStr & " Group By Under"
         Else
-            SQLStr = "SELECT account_name, iif(balance>-0.01,balance,0) as Dr_Balance, iif(balance<0,abs(balance),0) as Cr_Balance"
+            SQLStr = "SELECT account_name, iif(balance>0,balance,0) as Dr_Balance, iif(balance<=-0.01,abs(balance),0) as Cr_Balance"
             SQLStr = SQLStr & " FROM (SELECT ac_id, sum(bal) AS balance FROM (select ac_id, iif(crdr='DR', opening_balance, -1 * opening_balance) as bal from acmaster " _
                                     & " union all select ac_id, sum(iif(isnull(dr),0,dr)-iif(isnull(cr),0,cr)) as bal" _
                                     & " from ledger where EntryDate<=#" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and IsClere='YES' group by ac_id )" _
