@@ -123,6 +123,7 @@ Public Class FrmRptDayBook
         If e.Control And e.KeyCode = Keys.S Then
             GetSelectedTotal(DGV1)
         End If
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
 
         If CmbDayBookFor.Text = "STOCK" Then
             If e.KeyCode = Keys.Enter Then
