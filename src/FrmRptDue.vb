@@ -44,7 +44,7 @@ Public Class FrmRptDue
             Total = Val(ViewSingleRecord(Str)) - CLBal
 
             Str = "Select * from Ledger where AC_ID=" & CInt(TxtAcCode.Text) & "" & _
-                    " and EntryDate between #" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and #" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and DR>0"
+                    " and EntryDate between #" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and #" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "# and DR>0 Order by EntryDate"
             dt = GridSet(Str)
             For I = 0 To dt.Rows.Count - 1
                 Dim DtRow As DataRow
@@ -55,7 +55,7 @@ Public Class FrmRptDue
                 DtRow("DR_Amount") = dt.Rows(I).Item("DR")
                 ' Debits take from the pool in the order the query returns them. After the pool
                 ' reaches zero, every later debit is fully due.
-                If Total > Val(dt.Rows(I).Item("DR").ToString) Then
+                If Total >= Val(dt.Rows(I).Item("DR").ToString) Then
                     DtRow("Receipt_Amount") = Val(dt.Rows(I).Item("DR").ToString)
                     Total = Total - Val(dt.Rows(I).Item("DR").ToString)
                     DtRow("Due_Amount") = 0
