@@ -1,6 +1,7 @@
 Imports HPLib
 
 Public Class FrmRptDueAmt
+    Private Shared ReadOnly AlertFnt As New Font("Arial", 12, FontStyle.Bold)
     ''' <summary>
     ''' Highlighting is reapplied whenever the form gains focus; it only adds the red style and
     ''' never clears it.
@@ -80,7 +81,7 @@ Public Class FrmRptDueAmt
                 ' 5000 < 6200.5, so the balance turns red. A blank limit marks every positive
                 ' balance.
                 If Val(.Rows(I).Cells(2).Value.ToString) < Val(.Rows(I).Cells(3).Value.ToString) Then
-                    .Rows(I).Cells(3).Style.Font = New Font("Arial", 12, FontStyle.Bold)
+                    .Rows(I).Cells(3).Style.Font = AlertFnt
                     .Rows(I).Cells(3).Style.ForeColor = Color.Red
                 End If
             Next
