@@ -24,7 +24,7 @@ Public Class FrmRptEWM
         strSql = "Select A.ID, B.Account_Name, A.MobileNo, A.CustomerName, A.CustMobileNo, A.CustAddress, A.WorkDescription, A.AppointmentDate, A.Status from EWM A, AcMaster B"
         strSql = strSql & " where A.Ac_ID=B.Ac_ID"
         If TxtAcCode2.Text <> "" Then
-            strSql = strSql & " and A.Ac_ID=" & TxtAcCode2.Text
+            strSql = strSql & " and A.Ac_ID=" & Val(TxtAcCode2.Text)
         End If
         If ChkDate.Checked = True Then
             ' Slashes are escaped so the culture's date separator is not substituted, and HH gives
