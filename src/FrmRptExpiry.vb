@@ -41,7 +41,7 @@ Public Class FrmRptExpiry
     End Sub
 
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
-        PrintDGV.Print_DataGridView(DGV1, CmpFullName, "Expiry Report", "Expiry Before: " & Format(DTPDate1.Value, "dd-MMM-yyyy"))
+        PrintDGV.Print_DataGridView(DGV1, CmpFullName, "Expiry Report", If(ChkDate.Checked, "Expiry Before: " & Format(DTPDate1.Value, "dd-MMM-yyyy"), "All Batches With Stock"))
     End Sub
 
     Private Sub ShowRecordInGrid()
