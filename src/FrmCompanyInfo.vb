@@ -58,7 +58,10 @@ Public Class FrmCompanyInfo
       If IsDBNull(DrRow("Logo")) = False Then
         Dim Data As Byte() = CType(DrRow("Logo"), Byte())
         Dim Stream As New MemoryStream(Data)
-        Dim Bmp As New Bitmap(Stream)
+        Dim Bmp As Bitmap
+        Using Src As New Bitmap(Stream)
+          Bmp = New Bitmap(Src)
+        End Using
         Stream.Close()
         PicPhoto.Image = Bmp
       End If
@@ -66,7 +69,10 @@ Public Class FrmCompanyInfo
       If IsDBNull(DrRow("Logo2")) = False Then
         Dim Data As Byte() = CType(DrRow("Logo2"), Byte())
         Dim Stream As New MemoryStream(Data)
-        Dim Bmp As New Bitmap(Stream)
+        Dim Bmp As Bitmap
+        Using Src As New Bitmap(Stream)
+          Bmp = New Bitmap(Src)
+        End Using
         Stream.Close()
         picphoto2.Image = Bmp
       End If

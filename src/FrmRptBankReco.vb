@@ -102,7 +102,7 @@ Public Class FrmRptBankReco
         DtLedger.Columns.Add("EntryDate", Type.GetType("System.DateTime"))
         DtLedger.Columns.Add("EntryType")
 
-        DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int16"))
+        DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int32"))
         DtLedger.Columns.Add("Particular")
         DtLedger.Columns.Add("Amount", Type.GetType("System.Double"))
 

@@ -21,7 +21,10 @@ Public Class FrmRptLedger
                 If Not IsDBNull(row("Photo")) Then
                     Dim arrImage() As Byte = row("Photo") 'GEt Image from table in the form of array
                     Dim ms As New IO.MemoryStream(arrImage) 'convert array into stream of memory
-                    Dim image As New Bitmap(ms) 'create an object of BitMap(Image) from stream
+                    Dim image As Bitmap
+                    Using src As New Bitmap(ms) 'create an object of BitMap(Image) from stream
+                        image = New Bitmap(src)
+                    End Using
                     ms.Close()
                     PicPhoto.Image = image
                 Else
@@ -44,7 +47,7 @@ Public Class FrmRptLedger
             DtLedger.Columns.Clear()
             DtLedger.Columns.Add("EntryDate", Type.GetType("System.DateTime"))
             DtLedger.Columns.Add("EntryType")
-            DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int16"))
+            DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int32"))
             DtLedger.Columns.Add("Particular")
             DtLedger.Columns.Add("DR", Type.GetType("System.Double"))
             DtLedger.Columns.Add("CR", Type.GetType("System.Double"))
@@ -161,7 +164,7 @@ Public Class FrmRptLedger
         Dim Qry As String
         Qry = "SELECT c.Item_Name, A.Qty"
         Qry = Qry & " FROM (TransactionDetail AS A INNER JOIN TransactionMast AS B ON A.UTNO=B.UTNO) INNER JOIN ItemMast AS c ON A.ITEM_ID=c.ITEM_ID"
-        Qry = Qry & " WHERE (((A.UTNO)=A.UTNO And (B.RefNo)= " & Val(ByRefno) & "  and (B.AcId)= " & Val(AcId) & " and (B.Tr_type)= '" & Replace(EntryType, "'", "''") & "' and   ) And ((A.ITEM_ID) = c.ITEM_ID));"
+        Qry = Qry & " WHERE (((A.UTNO)=A.UTNO And (B.RefNo)= " & Val(ByRefno) & "  and (B.Ac_ID)= " & Val(AcId) & " and (B.Tr_type)= '" & Replace(EntryType, "'", "''") & "' ) And ((A.ITEM_ID) = c.ITEM_ID));"
         Dim MDt As DataTable = HPLib.DBHandel.GridSet(Qry)
         For Each curr_MRow As DataRow In MDt.Rows
             If PDetails <> "" Then PDetails = PDetails & " , "
@@ -214,7 +217,10 @@ Public Class FrmRptLedger
                 If Not IsDBNull(row("Photo")) Then
                     Dim arrImage() As Byte = row("Photo") 'GEt Image from table in the form of array
                     Dim ms As New IO.MemoryStream(arrImage) 'convert array into stream of memory
-                    Dim image As New Bitmap(ms) 'create an object of BitMap(Image) from stream
+                    Dim image As Bitmap
+                    Using src As New Bitmap(ms) 'create an object of BitMap(Image) from stream
+                        image = New Bitmap(src)
+                    End Using
                     ms.Close()
                     PicPhoto.Image = image
                 Else
@@ -329,7 +335,9 @@ Public Class FrmRptLedger
             RptODBC.SetParameterValue("TxtHead", "Ledger Report of " & TxtAcName.Text & " (" & Format(DTPDate1.Value, "dd-MMM-yyyy") & " to " & Format(DTPDate2.Value, "dd-MMM-yyy") & ")")
 
             CRV1.Dock = DockStyle.Fill
+            Dim OldRpt As Object = CRV1.ReportSource
             CRV1.ReportSource = RptODBC
+            If TypeOf OldRpt Is IDisposable Then DirectCast(OldRpt, IDisposable).Dispose()
             CRV1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
             CRV1.Show()
         End If
