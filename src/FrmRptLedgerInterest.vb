@@ -31,7 +31,10 @@ Public Class FrmRptLedgerInterest
                 If IsDBNull(drac("Photo")) = False Then
                     Dim bytes As Byte() = DirectCast(drac("Photo"), Byte())
                     Dim ms As New System.IO.MemoryStream(bytes)
-                    Dim bmp As New Bitmap(ms)
+                    Dim bmp As Bitmap
+                    Using src As New Bitmap(ms)
+                        bmp = New Bitmap(src)
+                    End Using
                     ms.Close()
                     PicPhoto.Image = bmp
                 Else
@@ -71,8 +74,8 @@ Public Class FrmRptLedgerInterest
 
         DtLedger.Columns.Add("EntryDate", GetType(Date))
         DtLedger.Columns.Add("EntryType")
-        ' Int16 holds only -32768 to 32767, so a larger RefNo cannot be stored in this column.
-        DtLedger.Columns.Add("Entry_No", GetType(Int16))
+        ' Int32 holds the full range of RefNo values.
+        DtLedger.Columns.Add("Entry_No", GetType(Int32))
         DtLedger.Columns.Add("Particular")
         DtLedger.Columns.Add("DR", GetType(Double))
         DtLedger.Columns.Add("CR", GetType(Double))
@@ -101,7 +104,7 @@ Public Class FrmRptLedgerInterest
 
         lblOB.Text = Format(OPb, "0.00")
 
-        Dim sql As String = "Select   EntryDate, EntryType, RefNo as Entry_No, (OppAcName + ' ' + Narration)as Particular, DR, CR,ManualNo from LedgerReportQuery where Ac_ID=" & TxtAcCode.Text & ""
+        Dim sql As String = "Select   EntryDate, EntryType, RefNo as Entry_No, (OppAcName + ' ' + Narration)as Particular, DR, CR,ManualNo from LedgerReportQuery where Ac_ID=" & Val(TxtAcCode.Text) & ""
 
         ' Bounced entries are left out of both the listing and the running balance.
         sql = sql & " and IsClere<>'BOUNCE' and EntryDate between #" & Format(DTPDate1.Value, "dd-MMM-yyyy") & "# and #" & Format(DTPDate2.Value, "dd-MMM-yyyy") & "#"
@@ -179,6 +182,22 @@ Public Class FrmRptLedgerInterest
 
         Next
 
+        Dim TailDays As Integer = DateDiff(DateInterval.Day, interestdate.Date, DTPDate2.Value.Date)
+        If TailDays > 0 Then
+            Dim TailRate As Double = DayBaselineBalance * Val(txtInttRate.Text) / 100 / TotalDayies
+            Dim DRTail As DataRow = DtLedger.NewRow
+            DRTail("EntryDate") = DTPDate2.Value
+            DRTail("EntryType") = ""
+            DRTail("Particular") = "Closing Balance"
+            DRTail("DR") = 0
+            DRTail("CR") = 0
+            DRTail("Balance") = DayBaselineBalance
+            DRTail("Days") = TailDays
+            DRTail("Rate_Of_Interest") = Format(TailRate, "0.00")
+            DRTail("Interest") = Format(TailDays * TailRate, "0.00")
+            DtLedger.Rows.Add(DRTail)
+        End If
+
         Dim PrOB As Double = 0
         Dim TotalIntt As Double = 0
 
@@ -251,7 +270,7 @@ Public Class FrmRptLedgerInterest
         getProductDetails = ""
         Dim sql As String = "SELECT c.Item_Name, A.Qty"
         sql = sql & " FROM (TransactionDetail AS A INNER JOIN TransactionMast AS B ON A.UTNO=B.UTNO) INNER JOIN ItemMast AS c ON A.ITEM_ID=c.ITEM_ID"
-        sql = sql & " WHERE (((A.UTNO)=A.UTNO And (B.RefNo)= " & Val(ByRefno) & " " & " and (B.AcId)= " & Val(AcId) & " and (B.Tr_type)= '" & Replace(EntryType, "'", "''") & "' and   ) And ((A.ITEM_ID) = c.ITEM_ID));"
+        sql = sql & " WHERE (((A.UTNO)=A.UTNO And (B.RefNo)= " & Val(ByRefno) & " " & " and (B.Ac_ID)= " & Val(AcId) & " and (B.Tr_type)= '" & Replace(EntryType, "'", "''") & "' ) And ((A.ITEM_ID) = c.ITEM_ID));"
 
         Dim Dt As DataTable = GridSet(sql)
         For Each DR As DataRow In Dt.Rows
@@ -318,7 +337,10 @@ Public Class FrmRptLedgerInterest
                 If IsDBNull(drac("Photo")) = False Then
                     Dim bytes As Byte() = DirectCast(drac("Photo"), Byte())
                     Dim ms As New System.IO.MemoryStream(bytes)
-                    Dim bmp As New Bitmap(ms)
+                    Dim bmp As Bitmap
+                    Using src As New Bitmap(ms)
+                        bmp = New Bitmap(src)
+                    End Using
                     ms.Close()
                     PicPhoto.Image = bmp
                 Else
@@ -368,7 +390,9 @@ Public Class FrmRptLedgerInterest
 
         CRV1.Dock = DockStyle.Fill
 
+        Dim OldRpt As Object = CRV1.ReportSource
         CRV1.ReportSource = RptLedger
+        If TypeOf OldRpt Is IDisposable Then DirectCast(OldRpt, IDisposable).Dispose()
         CRV1.ToolPanelView = CrystalDecisions.Windows.Forms.ToolPanelViewType.None
         CRV1.Show()
     End Sub
