@@ -271,9 +271,8 @@ Public Class FrmPrint
     End Sub
     Private Sub fnCustomA4Print()
         Try
-            ' CurDir is the process's current directory, which can differ from the program folder,
-            ' so the report path follows it.
-            Dim sRptname As String = CurDir() & "\Reports\Transaction\PrintPO.rpt"
+            ' The Reports folder is looked up beside the executable, whatever the working directory.
+            Dim sRptname As String = Application.StartupPath & "\Reports\Transaction\PrintPO.rpt"
             Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim TrRow As DataRow = OtherDBModule.ViewRecordFromOtherDB("Select * from CompanyInfo where CmpCode='" & Replace(GlobalData.CmpName, "'", "''") & "'", GlobalData.MainDBCnStr)
             Dim TotalGstDt As DataTable
@@ -390,7 +389,7 @@ Public Class FrmPrint
     Private Sub fnCustomHalfPrint()
         Try
             Try
-                Dim sRptname As String = CurDir() & "\Reports\Transaction\PrintHalf.rpt"
+                Dim sRptname As String = Application.StartupPath & "\Reports\Transaction\PrintHalf.rpt"
                 Dim cryRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
                 Dim TrRow As DataRow = OtherDBModule.ViewRecordFromOtherDB("Select * from CompanyInfo where CmpCode='" & Replace(GlobalData.CmpName, "'", "''") & "'", GlobalData.MainDBCnStr)
                 Dim GstDt As New DataTable

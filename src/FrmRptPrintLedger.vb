@@ -4,6 +4,7 @@ Imports HPLib
 Public Class FrmRptPrintLedger
 
     Dim ob As RptLedger = New RptLedger()
+    Private crdoc As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
     ''' <summary>
     ''' KeyPreview is set on the form, so Escape reaches this handler even while the viewer has
@@ -18,6 +19,15 @@ Public Class FrmRptPrintLedger
     Private Sub FrmRptPrintLedger_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fnCustomPrint()
     End Sub
+
+    Private Sub FrmRptPrintLedger_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If crdoc IsNot Nothing Then
+            CRV1.ReportSource = Nothing
+            crdoc.Close()
+            crdoc.Dispose()
+            crdoc = Nothing
+        End If
+    End Sub
     ''' <summary>
     ''' Picks the voucher layout from GlobalData.LedgerType and fills it from the Ledger rows of
     ''' entry GlobalData.ReturnValue. The type strings must match exactly, case included: "PAYMENT",
@@ -28,22 +38,22 @@ Public Class FrmRptPrintLedger
         Try
             Dim RptFileName As String
             If GlobalData.LedgerType = "PAYMENT" Then
-                ' CurDir is the process working directory, not the program folder, so the Reports
-                ' folder is looked up wherever the working directory points at the time of the
+                ' Application.StartupPath is the program folder, so the Reports folder is looked
+                ' up beside the executable whatever the working directory is at the time of the
                 ' call.
-                RptFileName = CurDir() + "\Reports\Voucher\PaymentVoucher.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\PaymentVoucher.rpt"
             ElseIf GlobalData.LedgerType = "RECEIPT" Then
-                RptFileName = CurDir() + "\Reports\Voucher\ReceiptVoucher.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\ReceiptVoucher.rpt"
             ElseIf GlobalData.LedgerType = "DebitNote" Then
-                RptFileName = CurDir() + "\Reports\Voucher\DebitNote.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\DebitNote.rpt"
             ElseIf GlobalData.LedgerType = "CreditNote" Then
-                RptFileName = CurDir() + "\Reports\Voucher\CreditNote.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\CreditNote.rpt"
             ElseIf GlobalData.LedgerType = "BankEntry" Then
-                RptFileName = CurDir() + "\Reports\Voucher\BankEntry.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\BankEntry.rpt"
             ElseIf GlobalData.LedgerType = "JOURNAL" Then
-                RptFileName = CurDir() + "\Reports\Voucher\JournalEntry.rpt"
+                RptFileName = Application.StartupPath + "\Reports\Voucher\JournalEntry.rpt"
             End If
-            Dim crdoc As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            crdoc = New CrystalDecisions.CrystalReports.Engine.ReportDocument
             ' These column names and types are the fields the .rpt files bind to through
             ' SetDataSource, so renaming one breaks the report binding.
             Dim dtbl1 As DataTable = New DataTable
@@ -170,6 +180,7 @@ Public Class FrmRptPrintLedger
             CRV1.Show()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
