@@ -157,7 +157,7 @@ Public Class FrmRptStkDetail
                     ' added only once the Out side runs past the last row used so far.
                     If RcntOut >= Rcnt Then
                         .Rows.Add()
-                        .Rows(RcntOut).Cells(0).Value = RcntOut
+                        .Rows(RcntOut).Cells(0).Value = RcntOut + 1
                     End If
                     .Rows(RcntOut).Cells(9).Value = dtOut.Rows(K).Item("TDate")
                     .Rows(RcntOut).Cells(10).Value = dtOut.Rows(K).Item("TrEntryType").ToString
