@@ -46,7 +46,7 @@ Public Class FrmSettingItemPesticide
             dgc1.Items.Add("Y")
             dgc1.Items.Add("N")
             .Columns.Add(dgc1)
-            For i As Integer = 3 To 1
+            For i As Integer = 3 To 3
                 Me.DGV1.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             Next
         End With
