@@ -8,16 +8,15 @@ Public Class FrmSystemAc
     End Sub
 
     Private Sub FrmSystemAc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Const Query = "SELECT SystemAc.SrNo, SystemAc.Account_For, SystemAc.Ac_ID, AcMaster.Account_Name FROM SystemAc INNER JOIN AcMaster ON SystemAc.Ac_ID = AcMaster.Ac_ID Order By SrNo"
+        Const Query = "SELECT SystemAc.SrNo, SystemAc.Account_For, SystemAc.Ac_ID, AcMaster.Account_Name FROM SystemAc LEFT JOIN AcMaster ON SystemAc.Ac_ID = AcMaster.Ac_ID Order By SrNo"
         Dim Dt As DataTable = GridSet(Query)
-        ' Row i fills box i+1 by its position in SrNo order, while saving writes box i to SrNo=i,
-        ' so the two agree only when SrNo runs 1 to 13 with no gaps. The inner join drops any row
-        ' whose Ac_ID has no AcMaster entry, which shifts every later row up one box.
+        ' Each row fills the box numbered by its SrNo, matching how saving writes box i to SrNo=i.
+        ' The left join keeps a row whose Ac_ID has no AcMaster entry, with an empty name.
         For i As Integer = 0 To Dt.Rows.Count - 1
-            ' With more than 13 rows, Find returns an empty array for box 14 and indexing it
+            ' With a SrNo above 13, Find returns an empty array for that box and indexing it
             ' throws.
-            Controls.Find("TxtAc" & i + 1, True)(0).Text = Dt.Rows(i).Item("Ac_ID").ToString
-            Controls.Find("TxtAcName" & i + 1, True)(0).Text = Dt.Rows(i).Item("Account_Name").ToString
+            Controls.Find("TxtAc" & Dt.Rows(i).Item("SrNo").ToString, True)(0).Text = Dt.Rows(i).Item("Ac_ID").ToString
+            Controls.Find("TxtAcName" & Dt.Rows(i).Item("SrNo").ToString, True)(0).Text = Dt.Rows(i).Item("Account_Name").ToString
         Next
     End Sub
 
