@@ -28,7 +28,7 @@ Public Class FrmTermsMast
             TxtTerms.Text = RW("Terms").ToString
             ' Only the exact text YES ticks the box; any other stored value, including an empty
             ' one, leaves it unticked.
-            If RW("UseProfitAnalysis") = "YES" Then
+            If RW("UseProfitAnalysis").ToString = "YES" Then
                 ChkProfitAnalysis.Checked = True
             Else
                 ChkProfitAnalysis.Checked = False
