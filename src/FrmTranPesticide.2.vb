@@ -223,7 +223,7 @@ Partial Public Class FrmTranPesticide
                         TxtSysBatchNo.Text = DGVStock.Rows(0).Cells(7).Value.ToString
                     End If
 
-                    Dim kk As Integer
+                    Dim kk As Double
                     kk = 0
                     Dim I As Integer
                     For I = 0 To DGVStock.RowCount - 1
