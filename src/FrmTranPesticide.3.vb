@@ -122,47 +122,47 @@ Partial Public Class FrmTranPesticide
             If ro > -1 Then
                 With DGV1
 
-                    TxtITemID.Text = .CurrentRow.Cells(1).Value.ToString
-                    TxtItemCode.Text = .CurrentRow.Cells(2).Value.ToString
-                    TxtBrandName.Text = .CurrentRow.Cells(3).Value.ToString
-                    TxtItemName.Text = .CurrentRow.Cells(4).Value.ToString
-                    TxtItemDesc.Text = .CurrentRow.Cells(5).Value.ToString
-                    TxtItemType.Text = .CurrentRow.Cells(6).Value.ToString
-                    TxtCompany.Text = .CurrentRow.Cells(7).Value.ToString
-                    TxtPackingSize.Text = .CurrentRow.Cells(8).Value.ToString
-                    TxtColour.Text = .CurrentRow.Cells(9).Value.ToString
-                    TxtItemSize.Text = .CurrentRow.Cells(10).Value.ToString
-                    TxtModel.Text = .CurrentRow.Cells(11).Value.ToString
-                    TxtBatchNo.Text = .CurrentRow.Cells(12).Value.ToString
+                    TxtITemID.Text = .Rows(ro).Cells(1).Value.ToString
+                    TxtItemCode.Text = .Rows(ro).Cells(2).Value.ToString
+                    TxtBrandName.Text = .Rows(ro).Cells(3).Value.ToString
+                    TxtItemName.Text = .Rows(ro).Cells(4).Value.ToString
+                    TxtItemDesc.Text = .Rows(ro).Cells(5).Value.ToString
+                    TxtItemType.Text = .Rows(ro).Cells(6).Value.ToString
+                    TxtCompany.Text = .Rows(ro).Cells(7).Value.ToString
+                    TxtPackingSize.Text = .Rows(ro).Cells(8).Value.ToString
+                    TxtColour.Text = .Rows(ro).Cells(9).Value.ToString
+                    TxtItemSize.Text = .Rows(ro).Cells(10).Value.ToString
+                    TxtModel.Text = .Rows(ro).Cells(11).Value.ToString
+                    TxtBatchNo.Text = .Rows(ro).Cells(12).Value.ToString
 
-                    If .CurrentRow.Cells(13).Value.ToString <> "" Then
-                        TxtExpDate.Text = Format(.CurrentRow.Cells(13).Value, "dd/MM/yyyy")
+                    If .Rows(ro).Cells(13).Value.ToString <> "" Then
+                        TxtExpDate.Text = Format(.Rows(ro).Cells(13).Value, "dd/MM/yyyy")
                     Else
                         TxtExpDate.Text = "  /  /"
                     End If
 
-                    TxtQty.Text = .CurrentRow.Cells(14).Value.ToString
-                    TxtUnit.Text = .CurrentRow.Cells(15).Value.ToString
-                    TxtRate.Text = .CurrentRow.Cells(16).Value.ToString
-                    TxtMRP.Text = .CurrentRow.Cells(17).Value.ToString
-                    TxtAmount.Text = .CurrentRow.Cells(18).Value.ToString
-                    TxtFreeQty.Text = .CurrentRow.Cells(19).Value.ToString
-                    TxtDisPer.Text = .CurrentRow.Cells(20).Value.ToString
-                    TxtDiscount.Text = .CurrentRow.Cells(21).Value.ToString
-                    TxtVATPer.Text = .CurrentRow.Cells(22).Value.ToString
-                    TxtVAT.Text = .CurrentRow.Cells(23).Value.ToString
-                    TxtExpPer.Text = .CurrentRow.Cells(24).Value.ToString
-                    TxtExp.Text = .CurrentRow.Cells(25).Value.ToString
-                    TxtTotal.Text = .CurrentRow.Cells(26).Value.ToString
-                    TxtUNO.Text = .CurrentRow.Cells(27).Value.ToString
-                    TxtSysBatchNo.Text = .CurrentRow.Cells(28).Value.ToString
-                    txtMRK.Text = .CurrentRow.Cells(29).Value.ToString
-                    txtPest.Text = .CurrentRow.Cells(30).Value.ToString
-                    txtcrop.Text = .CurrentRow.Cells(31).Value.ToString
+                    TxtQty.Text = .Rows(ro).Cells(14).Value.ToString
+                    TxtUnit.Text = .Rows(ro).Cells(15).Value.ToString
+                    TxtRate.Text = .Rows(ro).Cells(16).Value.ToString
+                    TxtMRP.Text = .Rows(ro).Cells(17).Value.ToString
+                    TxtAmount.Text = .Rows(ro).Cells(18).Value.ToString
+                    TxtFreeQty.Text = .Rows(ro).Cells(19).Value.ToString
+                    TxtDisPer.Text = .Rows(ro).Cells(20).Value.ToString
+                    TxtDiscount.Text = .Rows(ro).Cells(21).Value.ToString
+                    TxtVATPer.Text = .Rows(ro).Cells(22).Value.ToString
+                    TxtVAT.Text = .Rows(ro).Cells(23).Value.ToString
+                    TxtExpPer.Text = .Rows(ro).Cells(24).Value.ToString
+                    TxtExp.Text = .Rows(ro).Cells(25).Value.ToString
+                    TxtTotal.Text = .Rows(ro).Cells(26).Value.ToString
+                    TxtUNO.Text = .Rows(ro).Cells(27).Value.ToString
+                    TxtSysBatchNo.Text = .Rows(ro).Cells(28).Value.ToString
+                    txtMRK.Text = .Rows(ro).Cells(29).Value.ToString
+                    txtPest.Text = .Rows(ro).Cells(30).Value.ToString
+                    txtcrop.Text = .Rows(ro).Cells(31).Value.ToString
 
                     ' Setting the row number makes the grid block below overwrite the row instead
                     ' of appending one.
-                    TxtRwNo.Text = DGV1.CurrentRow.Index
+                    TxtRwNo.Text = ro
 
                 End With
 
@@ -277,11 +277,21 @@ Partial Public Class FrmTranPesticide
         Dim GAmt As Double = Val(TxtQty.Text) * Val(TxtRate.Text)
         TxtAmount.Text = Format(GAmt, "0.00")
 
+        'Discount
+        If Val(TxtDisPer.Text) > 0 Then
+            Dis = (GAmt * Val(TxtDisPer.Text)) / 100
+            TxtDiscount.Text = Format(Dis, "0.00")
+        Else
+            ' When the percent is zero, a discount typed directly into TxtDiscount is replaced
+            ' with 0.
+            TxtDiscount.Text = Format(0, "0.00")
+        End If
+
         'Tax Calculation
         If Val(TxtVATPer.Text) > 0 Then
             Dim tx As Double
-            ' Reads the discount currently in TxtDiscount. The discount is only recomputed further
-            ' down, so the order of these blocks decides which discount value the VAT and Exp use.
+            ' Reads the discount currently in TxtDiscount. The discount is recomputed above, so
+            ' the VAT and Exp use the current discount value.
             tx = ((GAmt - Val(TxtDiscount.Text)) * Val(TxtVATPer.Text)) / 100
             TxtVAT.Text = Format(tx, "0.00")
         Else
@@ -296,16 +306,6 @@ Partial Public Class FrmTranPesticide
             TxtExp.Text = Format(exps, "0.00")
         Else
             TxtExp.Text = Format(0, "0.00")
-        End If
-
-        'Discount
-        If Val(TxtDisPer.Text) > 0 Then
-            Dis = (GAmt * Val(TxtDisPer.Text)) / 100
-            TxtDiscount.Text = Format(Dis, "0.00")
-        Else
-            ' When the percent is zero, a discount typed directly into TxtDiscount is replaced
-            ' with 0.
-            TxtDiscount.Text = Format(0, "0.00")
         End If
 
         TxtAmount.Text = Format(GAmt - Val(TxtDiscount.Text), "0.00")
@@ -353,7 +353,9 @@ Partial Public Class FrmTranPesticide
         ' Scales the rate by the ratio of the typed total to the total at the current rate. For
         ' example, wanting 236 where rate 100 gives 118 sets the rate to 200. CalculateTotal also
         ' rewrites the amount, VAT and discount fields using the old rate.
-        Dim Rate As Double = Val(TxtTotal.Text) * Val(TxtRate.Text) / CalculateTotal()
+        Dim CurTotal As Double = CalculateTotal()
+        If CurTotal = 0 Then Exit Sub
+        Dim Rate As Double = Val(TxtTotal.Text) * Val(TxtRate.Text) / CurTotal
         TxtRate.Text = Format(Rate, "0.00")
         BtnAdd.Focus()
     End Sub
