@@ -239,7 +239,7 @@ Partial Public Class FrmTranPesticide
         RW("GrossAmount") = Val(TxtGrossAmount.Text)
         RW("AmountInText") = TxtAmtInText.Text
         RW("Cash") = If(cmbPaytype.Text = "CASH", Val(TxtCash.Text), 0)
-        RW("BalanceCash") = Format(Val(TxtGrossAmount.Text) - Val(TxtCash.Text), "0.00")
+        RW("BalanceCash") = Format(Val(TxtGrossAmount.Text) - RW("Cash"), "0.00")
         RW("PartyAddress") = TxtPartyAddress.Text
         RW("Area") = CmbArea.Text
         RW("DisDocNo") = TxtDisDocNo.Text

@@ -74,7 +74,7 @@ Partial Public Class FrmTransaction
             RW("BalanceCash") = Format((Val(TxtGrossAmount.Text) - Val(TxtCash.Text)), "0.00")
         Else
             RW("Cash") = 0
-            RW("BalanceCash") = Format((Val(TxtGrossAmount.Text) - Val(TxtCash.Text)), "0.00")
+            RW("BalanceCash") = Format(Val(TxtGrossAmount.Text), "0.00")
         End If
         RW("PartyAddress") = TxtPartyAddress.Text
         RW("Area") = CmbArea.Text
