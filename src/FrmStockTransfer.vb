@@ -685,7 +685,7 @@ Public Class FrmStockTransfer
                         TxtExpDate.Text = DGVStock.Rows(0).Cells(5).Value.ToString
                     End If
                     TxtSysBatchNo.Text = DGVStock.Rows(0).Cells(7).Value.ToString
-                    Dim SQty As Integer = 0
+                    Dim SQty As Double = 0
                     ' The current stock shown is the sum over every batch of the item in the
                     ' source godown.
                     For I As Integer = 0 To DGVStock.RowCount - 1

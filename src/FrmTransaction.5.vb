@@ -175,7 +175,7 @@ Partial Public Class FrmTransaction
                         TxtSysBatchNo.Text = DGVStock.Rows(0).Cells(7).Value.ToString
                     End If
 
-                    Dim Qty As Integer
+                    Dim Qty As Double
                     Qty = 0
                     For I = 0 To DGVStock.RowCount - 1
                         Qty = Qty + Val(DGVStock.Rows(I).Cells(1).Value.ToString)
