@@ -123,9 +123,15 @@ Partial Public Class FrmTransaction
             ' one is 1 plus the RefNo of this type's row with the highest UTNO, not the largest
             ' RefNo; a latest RefNo of 41 gives 42.
             If TxtRefNo.Text = "" Then
-                TxtRefNo.Text = 1 + CDbl(HPLib.DBHandel.ViewSingleRecord("Select Top 1 RefNo from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "' order by UTNO desc"))
+                Dim LastRef As String = HPLib.DBHandel.ViewSingleRecord("Select Top 1 RefNo from TransactionMast where Tr_Type='" & Replace(LblTransactionType.Text, "'", "''") & "' order by UTNO desc")
+                If LastRef = "" Then
+                    TxtRefNo.Text = "1"
+                Else
+                    TxtRefNo.Text = 1 + CDbl(LastRef)
+                End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
