@@ -104,9 +104,11 @@ Public Class FrmUnitConvert
             TxtSysBatchNo.Text = DGVStock.CurrentRow.Cells(7).Value.ToString
             LblCrStock.Text = Val(DGVStock.CurrentRow.Cells(1).Value.ToString)
             TxtBatchNo.Text = DGVStock.CurrentRow.Cells(4).Value.ToString
-            ' A blank expiry leaves the previous text in TxtExpDate.
+            ' A blank expiry clears TxtExpDate.
             If DGVStock.CurrentRow.Cells(5).Value.ToString <> "" Then
                 TxtExpDate.Text = DGVStock.CurrentRow.Cells(5).Value.ToString
+            Else
+                TxtExpDate.Text = ""
             End If
             TxtQty.Focus()
             ' Marking the key handled stops the grid from moving to the next row on Enter.
