@@ -67,6 +67,7 @@ Public Class FrmUserMaster
             If intmsg = 6 Then
                 qry = "Delete from UserMaster where ShortName='" & Replace(DGV1.CurrentRow.Cells(0).Value.ToString, "'", "''") & "' and CmpCode='" & Replace(CmpName, "'", "''") & "'"
                 ExecuteCMDfromOtherDB(qry, MainDBCnStr)
+                If UPD AndAlso String.Equals(DGV1.CurrentRow.Cells(0).Value.ToString, TxtShortName.Text, StringComparison.OrdinalIgnoreCase) Then UPD = False : TxtShortName.Enabled = True
                 MsgBox("Record Sucessfully Deleted!", MsgBoxStyle.Information, Me.Text)
                 DGV1.DataSource = ViewTableFromOtherDB("Select ShortName, Full_Name, MobileNo,User_Role  from UserMaster where CmpCode='" & Replace(CmpName, "'", "''") & "' Order By ShortName", MainDBCnStr) : TxtShortName.Focus()
             End If
