@@ -30,6 +30,7 @@ Public Class FrmYearEnd
             ' The new year starts as a full copy. Masters are kept, and only the copy's
             ' transaction tables are emptied below, never the current database.
             File.Copy(DatabasePath, NewDBPath)
+            Try
             PB1.Value = PB1.Value + 1
 
             NewCnStr = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & NewDBPath & "; Jet OLEDB:Database Password=<DB_PASSWORD>;"
@@ -103,7 +104,7 @@ Public Class FrmYearEnd
                 Else
                     CRDR = "DR"
                 End If
-                CmdStr = "Update AcMaster set Opening_Balance=" & ClBal & ", CRDR='" & CRDR & "' where Ac_ID=" & RsAcMast.Rows(i)("Ac_ID") & ""
+                CmdStr = "Update AcMaster set Opening_Balance=" & ClBal.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", CRDR='" & CRDR & "' where Ac_ID=" & RsAcMast.Rows(i)("Ac_ID") & ""
                 ExecuteCMDfromOtherDB(CmdStr, NewCnStr)
             Next
             PB1.Value = PB1.Value + 1
@@ -151,6 +152,12 @@ Public Class FrmYearEnd
                 Next
             Next
             PB1.Value = PB1.Value + 1
+            Catch
+                ' An unfinished new-year file is removed so the process can be run again.
+                OleDbConnection.ReleaseObjectPool()
+                If File.Exists(NewDBPath) Then File.Delete(NewDBPath)
+                Throw
+            End Try
 
             PB1.Visible = True
             PB1.Value = 0

@@ -30,6 +30,10 @@ Namespace Global.System.Data.OleDb
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub
+
+        Public Shared Sub ReleaseObjectPool()
+            SqliteConnection.ClearAllPools()
+        End Sub
     End Class
 
     Public Class OleDbCommand
