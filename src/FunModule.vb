@@ -40,11 +40,12 @@ Module FunModule
         Dim Url As String
         Dim mob As String = ViewSingleRecord("Select Mobile From AcMaster where Ac_ID=" & AcID)
         If mob <> "" Then
-            Url = SMSApi & "&mobiles=" & mob & "&message=" & SMSMSg & "&sender=" & SenderID & "&route=4"
+            Url = SMSApi & "&mobiles=" & mob & "&message=" & Uri.EscapeDataString(SMSMSg) & "&sender=" & SenderID & "&route=4"
             ' A scheduled send adds the gateway's schtime parameter, with the time formatted like
             ' 2024-03-05 14:30:00.
             If IsScheduleSMS = True Then Url = Url + "&schtime=" + Format(SendDate, "yyyy-MM-dd HH:mm:ss")
             With New WebBrowser
+                AddHandler .DocumentCompleted, AddressOf DisposeBrowser
                 .Navigate(Url)
             End With
         End If
@@ -58,27 +59,30 @@ Module FunModule
         ' Ac_ClosingBalanceQuery.
         SMSMSg = SMSMSg.Replace("[TB]", TBal)
         If mob <> "" Then
-            Url = "whatsapp://send?phone=" + mob + "&text=" + SMSMSg + ""
+            Url = "whatsapp://send?phone=" + mob + "&text=" + Uri.EscapeDataString(SMSMSg) + ""
         End If
         With New WebBrowser
+            AddHandler .DocumentCompleted, AddressOf DisposeBrowser
             .Navigate(Url)
         End With
     End Sub
     Public Sub SendWhatsappMob(ByVal Mob As String, ByVal SMSMSg As String)
         Dim Url As String = ""
         If Mob <> "" Then
-            Url = "whatsapp://send?phone=" + Mob + "&text=" + SMSMSg + ""
+            Url = "whatsapp://send?phone=" + Mob + "&text=" + Uri.EscapeDataString(SMSMSg) + ""
         End If
         With New WebBrowser
+            AddHandler .DocumentCompleted, AddressOf DisposeBrowser
             .Navigate(Url)
         End With
     End Sub
     Public Sub SendSMSOnMob(ByVal Mob As String, ByVal SMSMSg As String, ByVal SendDate As Date, Optional ByVal IsScheduleSMS As Boolean = False)
         Dim Url As String = ""
         If Mob <> "" Then
-            Url = SMSApi & "&mobiles=" & Mob & "&message=" & SMSMSg & "&sender=" & SenderID & "&route=4"
+            Url = SMSApi & "&mobiles=" & Mob & "&message=" & Uri.EscapeDataString(SMSMSg) & "&sender=" & SenderID & "&route=4"
             If IsScheduleSMS = True Then Url = Url + "&schtime=" + Format(SendDate, "yyyy-MM-dd HH:mm:ss")
             With New WebBrowser
+                AddHandler .DocumentCompleted, AddressOf DisposeBrowser
                 .Navigate(Url)
             End With
         End If
@@ -227,15 +231,15 @@ Module FunModule
     End Function
 
     ''' <summary>
-    ''' Any error is skipped silently because of On Error Resume Next. The last column letter comes
-    ''' from A to Z only, so the layout covers at most 26 grid columns.
+    ''' Any error is skipped silently because of On Error Resume Next. The last column letter is
+    ''' worked out from the grid's column count.
     ''' </summary>
     Public Sub ExcelToPrint(ByVal DGV As DataGridView, ByVal RptName As String, Optional ByVal PortLand As Integer = 1, Optional ByVal Heading1 As String = "", Optional ByVal Heading2 As String = "")
         On Error Resume Next
         Dim ChrLastCol As String
         Dim Col, i, SrNo As Integer
         With DGV
-            ChrLastCol = GetChar("ABCDEFGHIJKLMNOPQRSTUVWXYZ", .Columns.Count)
+            ChrLastCol = ExcelColName(.Columns.Count)
             Dim objExcel As Object
             objExcel = New Microsoft.Office.Interop.Excel.Application
 
@@ -303,7 +307,7 @@ Module FunModule
 
             With objExcel.activesheet.PageSetup
 
-                .PaperSize(Microsoft.Office.Interop.Excel.XlPaperSize.xlPaperA4)
+                .PaperSize = Microsoft.Office.Interop.Excel.XlPaperSize.xlPaperA4
                 .LeftMargin = objExcel.InchesToPoints(1)
                 .RightMargin = objExcel.InchesToPoints(0.5)
                 .TopMargin = objExcel.InchesToPoints(0.5)
@@ -333,6 +337,7 @@ Module FunModule
             objWorkBook.Worksheets(1).PrintOut()
             objWorkBook.SaveAs(Application.StartupPath & "\Reports\Rpt.Xls")
             objWorkBook.Close()
+            objExcel.Quit()
             objExcel.Close()
             objWorkBook.Dispose()
             objExcel.Dispose()
@@ -407,5 +412,18 @@ Module FunModule
         Next
 
     End Sub
+
+    Private Sub DisposeBrowser(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs)
+        CType(sender, WebBrowser).Dispose()
+    End Sub
+
+    Private Function ExcelColName(ByVal ColNo As Integer) As String
+        Dim Name As String = ""
+        Do While ColNo > 0
+            Name = Chr(65 + (ColNo - 1) Mod 26) & Name
+            ColNo = (ColNo - 1) \ 26
+        Loop
+        Return Name
+    End Function
 
 End Module
