@@ -134,6 +134,11 @@ Public Class AdminTests
         Dim Said = DismissingMessages(Sub() F.BtnRestore.PerformClick(), "No")
         Assert.Contains("Missmatch", String.Join("|", Said))
         Assert.Equal("Kept", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
+        ' A file whose name the restore cannot read is asked about too.
+        F.TxtBackupFile.Text = Path.Combine(Path.GetTempPath(), "Other.accdb")
+        File.Copy(Bk, F.TxtBackupFile.Text, True)
+        Assert.Contains("Not Valid", String.Join("|", DismissingMessages(Sub() F.BtnRestore.PerformClick(), "No")))
+        Assert.Equal("Kept", ViewSingleRecord("Select Terms from GenralSetting where ID=1"))
         F.Close()
     End Sub
 
@@ -212,8 +217,11 @@ Public Class AdminTests
     <Fact>
     Public Sub AChangedSystemAccountIsUsedAtOnce()
         LogInDemo()
+        ' An account that is gone leaves its box empty, and the others stay in their own boxes.
+        ExecuteCmd("Delete from AcMaster where Ac_ID=1")
         Dim F As New FrmSystemAc
         F.Show()
+        Assert.Equal("4", F.TxtAc2.Text)
         F.TxtAc6.Text = "7"
         DismissingMessages(Sub() F.BtnSave.PerformClick())
         Assert.Equal(7, GlobalData.SaleAc)

@@ -152,6 +152,14 @@ Public Class PesticideTests
             Assert.Equal("391.35", F.TxtTotalAmount.Text)
             Assert.Equal("-0.35", F.TxtRoundOf.Text)
             Assert.Equal("391.00", F.TxtGrossAmount.Text)
+            ' With 10% off 3 at 10, the GST is on the 27 left after the discount.
+            ReturnValue = 2
+            CallPrivate(F, "GetItemInfo")
+            CallPrivate(F, "DGVStock_KeyDown", F.DGVStock, New KeyEventArgs(Keys.Enter))
+            F.TxtQty.Text = "3" : F.TxtRate.Text = "10" : F.TxtDisPer.Text = "10"
+            CallPrivate(F, "TxtRate_Leave", F.TxtRate, EventArgs.Empty)
+            F.BtnAdd.PerformClick()
+            Assert.Equal({"27.00", "3.00", "2.43", "2.43", "31.86"}, {18, 21, 23, 25, 26}.Select(Function(C) F.DGV1.Rows(2).Cells(C).Value.ToString))
         Finally
             F.Close()
         End Try

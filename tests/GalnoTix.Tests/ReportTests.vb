@@ -100,6 +100,13 @@ Public Class ReportTests
         Assert.Equal("Owner Capital", B.DGV1.Rows(Column(B.DGV1, 6).IndexOf("Capital") + 1).Cells(7).Value.ToString)
         Assert.Equal("Ram Traders", B.DGV1.Rows(Column(B.DGV1, 1).IndexOf("Sundry Debtors") + 1).Cells(2).Value.ToString)
         B.Close()
+        ' A purchase on the first day counts in the period, not in the opening stock.
+        ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown,Batch_No) values(4,3,'Credit Purchase',3,1,#01-Apr-" & Left(GlobalData.CurrentYear, 4) & "#,5,0,20,'Main','')")
+        T = New FrmRptAcTrading
+        T.Show()
+        T.BtnShow.PerformClick()
+        Assert.Equal("200.00", Row(T.DGV1, 1, "Opening Stock").Cells(4).Value.ToString)
+        T.Close()
     End Sub
 
     <Fact>
