@@ -223,15 +223,15 @@ Partial Public Class FrmTranPesticide
                         TxtSysBatchNo.Text = DGVStock.Rows(0).Cells(7).Value.ToString
                     End If
 
-                    Dim kk As Double
-                    kk = 0
+                    Dim StockQty As Double
+                    StockQty = 0
                     Dim I As Integer
                     For I = 0 To DGVStock.RowCount - 1
                         ' Current stock is the sum of Qty over every batch row for this item and
                         ' godown.
-                        kk = kk + Val(DGVStock.Rows(I).Cells(1).Value.ToString)
+                        StockQty = StockQty + Val(DGVStock.Rows(I).Cells(1).Value.ToString)
                     Next
-                    LblCrStock.Text = kk
+                    LblCrStock.Text = StockQty
                 End If
 
                 ' The profit panel needs the rate box shown, profit analysis on, and
