@@ -1,4 +1,0 @@
-Partial Class FrmPrintSetting
-    Inherits System.Windows.Forms.Form
-
-End Class
