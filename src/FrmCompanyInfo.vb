@@ -153,8 +153,8 @@ Public Class FrmCompanyInfo
   Private Sub LnkSelect_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkSelect.LinkClicked
     Dim Response As Integer
     Response = OpenFileDialog1.ShowDialog
-    ' 1 is DialogResult.OK. Cancel leaves the logo and its flag untouched.
-    If Response = 1 Then
+    ' Cancel leaves the logo and its flag untouched.
+    If Response = DialogResult.OK Then
       Dim OldImg As Image = PicPhoto.Image
       Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
         PicPhoto.Image = New Bitmap(Img)
@@ -173,7 +173,7 @@ Public Class FrmCompanyInfo
   Private Sub Linkselect2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Linkselect2.LinkClicked
     Dim Response As Integer
     Response = OpenFileDialog1.ShowDialog
-    If Response = 1 Then
+    If Response = DialogResult.OK Then
       Dim OldImg As Image = picphoto2.Image
       Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
         picphoto2.Image = New Bitmap(Img)

@@ -183,8 +183,7 @@ Public Class FrmRptOutstanding
     Private Sub LnkSendSMS_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkSendSMS.LinkClicked
         If CmbRptBy.Text = "Customer" Then
             Dim Ans As Integer = MsgBox("Are you sure to Send SMS", MsgBoxStyle.YesNo, Me.Text)
-            ' 6 is the Yes result.
-            If Ans = 6 Then
+            If Ans = vbYes Then
                 PB1.Minimum = 0
                 PB1.Maximum = DGV1.Rows.Count
                 PB1.Value = 0
@@ -218,7 +217,7 @@ Public Class FrmRptOutstanding
         If WHReq = "1" Then
             If CmbRptBy.Text = "Customer" Then
                 Dim Ans As Integer = MsgBox("Are you sure to Send Whatsapp Message", MsgBoxStyle.YesNo, Me.Text)
-                If Ans = 6 Then
+                If Ans = vbYes Then
                     PB1.Minimum = 0
                     PB1.Maximum = DGV1.Rows.Count
                     PB1.Value = 0

@@ -64,7 +64,7 @@ Public Class FrmUserMaster
         End If
         If e.KeyCode = Keys.Delete Then
             Dim intmsg As Integer = MsgBox("Are you sure to delete this Record?", MsgBoxStyle.YesNo)
-            If intmsg = 6 Then
+            If intmsg = vbYes Then
                 qry = "Delete from UserMaster where ShortName='" & Replace(DGV1.CurrentRow.Cells(0).Value.ToString, "'", "''") & "' and CmpCode='" & Replace(CmpName, "'", "''") & "'"
                 ExecuteCMDfromOtherDB(qry, MainDBCnStr)
                 If UPD AndAlso String.Equals(DGV1.CurrentRow.Cells(0).Value.ToString, TxtShortName.Text, StringComparison.OrdinalIgnoreCase) Then UPD = False : TxtShortName.Enabled = True
