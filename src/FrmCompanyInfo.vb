@@ -38,6 +38,7 @@ Public Class FrmCompanyInfo
       ' and saves find it.
       If Response = False Then
         ExecuteCMDfromOtherDB("Alter table CompanyInfo Add BillTopLine varchar(255)", MainDbCnStr)
+        Tbl.Columns.Add("BillTopLine", GetType(String))
       End If
       DrRow = Tbl.Rows(0)
       TxtCmpCode.Text = DrRow("CmpCode").ToString
@@ -57,7 +58,10 @@ Public Class FrmCompanyInfo
       If IsDBNull(DrRow("Logo")) = False Then
         Dim Data As Byte() = CType(DrRow("Logo"), Byte())
         Dim Stream As New MemoryStream(Data)
-        Dim Bmp As New Bitmap(Stream)
+        Dim Bmp As Bitmap
+        Using Src As New Bitmap(Stream)
+          Bmp = New Bitmap(Src)
+        End Using
         Stream.Close()
         PicPhoto.Image = Bmp
       End If
@@ -65,7 +69,10 @@ Public Class FrmCompanyInfo
       If IsDBNull(DrRow("Logo2")) = False Then
         Dim Data As Byte() = CType(DrRow("Logo2"), Byte())
         Dim Stream As New MemoryStream(Data)
-        Dim Bmp As New Bitmap(Stream)
+        Dim Bmp As Bitmap
+        Using Src As New Bitmap(Stream)
+          Bmp = New Bitmap(Src)
+        End Using
         Stream.Close()
         picphoto2.Image = Bmp
       End If
@@ -146,9 +153,13 @@ Public Class FrmCompanyInfo
   Private Sub LnkSelect_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LnkSelect.LinkClicked
     Dim Response As Integer
     Response = OpenFileDialog1.ShowDialog
-    ' 1 is DialogResult.OK. Cancel leaves the logo and its flag untouched.
-    If Response = 1 Then
-      PicPhoto.Image = Image.FromFile(OpenFileDialog1.FileName)
+    ' Cancel leaves the logo and its flag untouched.
+    If Response = DialogResult.OK Then
+      Dim OldImg As Image = PicPhoto.Image
+      Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
+        PicPhoto.Image = New Bitmap(Img)
+      End Using
+      If OldImg IsNot Nothing Then OldImg.Dispose()
       PhotoChange = True
     End If
   End Sub
@@ -162,8 +173,12 @@ Public Class FrmCompanyInfo
   Private Sub Linkselect2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Linkselect2.LinkClicked
     Dim Response As Integer
     Response = OpenFileDialog1.ShowDialog
-    If Response = 1 Then
-      picphoto2.Image = Image.FromFile(OpenFileDialog1.FileName)
+    If Response = DialogResult.OK Then
+      Dim OldImg As Image = picphoto2.Image
+      Using Img As Image = Image.FromFile(OpenFileDialog1.FileName)
+        picphoto2.Image = New Bitmap(Img)
+      End Using
+      If OldImg IsNot Nothing Then OldImg.Dispose()
       PhotoChange2 = True
     End If
 

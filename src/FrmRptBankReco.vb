@@ -102,7 +102,7 @@ Public Class FrmRptBankReco
         DtLedger.Columns.Add("EntryDate", Type.GetType("System.DateTime"))
         DtLedger.Columns.Add("EntryType")
 
-        DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int16"))
+        DtLedger.Columns.Add("Entry_No", Type.GetType("System.Int32"))
         DtLedger.Columns.Add("Particular")
         DtLedger.Columns.Add("Amount", Type.GetType("System.Double"))
 
@@ -187,6 +187,7 @@ Public Class FrmRptBankReco
     End Sub
 
     Private Sub DGV1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DGV1.KeyDown
+        If DGV1.CurrentRow Is Nothing Then Exit Sub
         If e.KeyCode = Keys.Enter Then
             e.Handled = True
             With DGV1
