@@ -150,6 +150,7 @@ Public Class FrmBankEntry
         Else
             TxtAcCode2.Text = CashAc
             TxtAcName2.Text = ViewSingleRecord("Select Account_Name from AcMaster where Ac_ID=" & CashAc)
+            GBToBy.Visible = True
         End If
     End Sub
     Private Sub BtnAcCode1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAcCode1.Click

@@ -112,6 +112,21 @@ Public Class FrmContraEntry
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
 
         Dim File1 As String
+        If Val(Me.TxtAmount1.Text) < 1 Then
+            MsgBox("Enter Amount!", MsgBoxStyle.Critical, Me.Text)
+            Me.TxtAmount1.Focus()
+            Exit Sub
+        End If
+        If Me.TxtAcCode1.Text = "" Then
+            MsgBox("Select Account 1", MsgBoxStyle.Critical, Me.Text)
+            Me.BtnAcCode1.Focus()
+            Exit Sub
+        End If
+        If Me.TxtAcCode2.Text = "" Then
+            MsgBox("Select Account 2", MsgBoxStyle.Critical, Me.Text)
+            Me.BtnAcCode2.Focus()
+            Exit Sub
+        End If
         ' On update, both existing rows of the voucher are deleted before the two rows are
         ' inserted again.
         If UPD = True Then

@@ -139,9 +139,9 @@ Public Class FrmGenMast
             End If
         Else
 
-            ' Item Type skips the duplicate check so rates can be changed under the same name,
-            ' which would otherwise match its own row.
-            If GenMaster = "Item Type" Then
+            ' An item type kept under its own name skips the duplicate check so its rates can be
+            ' changed, as that name would otherwise match its own row.
+            If GenMaster = "Item Type" And UCase(TxtFieldValue.Text) = UCase(Me.TxtSearch.Text) Then
             Else
                 Sql = "Select * from " & TblName & " where " & FieldName & "='" & TxtFieldValue.Text.Replace("'", "''") & "'"
                 If RowStatus(Sql) = True Then

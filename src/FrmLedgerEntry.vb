@@ -150,11 +150,12 @@ Public Class FrmLedgerEntry
             End If
         Next
 
-        ' GetMessageSetting runs only on this branch. A form opened on an existing voucher
-        ' therefore keeps WHReq at 0 for every later entry as well.
+        ' The message settings are loaded on both branches, so new vouchers saved after an opened
+        ' one still send their messages.
         If ReturnValue <> "" Then
             DisplayRecord()
             ReturnValue = ""
+            GetMessageSetting()
         Else
             NewEntry()
             GetMessageSetting()

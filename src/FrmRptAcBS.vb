@@ -520,12 +520,15 @@ Public Class FrmRptAcBS
                 Next
             Next
 
+            ' A gross profit opens the credit side, on the credit row counter j.
             If GrossProfit < 0 Then
-                .Rows.Add()
-                .Rows(i).Cells(0).Value = i + 1
-                .Rows(i).Cells(7).Value = "Gross Profit"
-                .Rows(i).Cells(9).Value = Format(System.Math.Abs(GrossProfit), "0.00")
-                i = i + 1
+                If j >= i Then
+                    .Rows.Add()
+                    .Rows(j).Cells(0).Value = j + 1
+                End If
+                .Rows(j).Cells(7).Value = "Gross Profit"
+                .Rows(j).Cells(9).Value = Format(System.Math.Abs(GrossProfit), "0.00")
+                j = j + 1
             End If
 
             GetDR = GetGroupNames("Profit and Loss Account", "CR")

@@ -405,7 +405,7 @@ Public Class FrmRptBankReco
         End Using
     End Sub
 
-    Private Sub FrmRptBankReco_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub FrmRptBankReco_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ShowLedger()
     End Sub
 

@@ -34,8 +34,8 @@ Public Class FrmStockTransfer
                 Q = "Select * from ItemTranferDetail where EntryNo=" & Val(ReturnValue) & " Order By SrNo"
                 Dim DT As DataTable = DBHandel.GridSet(Q)
                 Dim RW1 As DataRow
-                ' Rows are filled by index i, so the grid is expected to be empty when a transfer
-                ' is opened.
+                ' Rows are filled by index i, so the grid is emptied first.
+                DGV1.Rows.Clear()
                 For i As Integer = 0 To DT.Rows.Count - 1
                     RW1 = DT.Rows(i)
                     With DGV1
@@ -458,7 +458,7 @@ Public Class FrmStockTransfer
                 Q = Q & " Order By SrNo"
                 Dim DT As DataTable = DBHandel.GridSet(Q)
                 Dim I1 As Integer = 0
-                While NewQty > 0
+                While NewQty > 0 And I1 < DT.Rows.Count
                     Dim Bqty As Double = Val(DT.Rows(I1).Item(1).ToString)
                     If NewQty <= Bqty Then
                         Qty = NewQty
@@ -471,6 +471,12 @@ Public Class FrmStockTransfer
                     I1 = I1 + 1
                     NewQty = NewQty - Qty
                 End While
+                ' What no batch holds is booked to the line's own batch, so the line moves in full.
+                If NewQty > 0 Then
+                    Qty = NewQty : SysBatchNo = Val(DGV1.Rows(RwNo).Cells(18).Value.ToString)
+                    DBHandel.SaveRecord("Select * from ItemStock", False, 3, Me)
+                    DBHandel.SaveRecord("Select * from ItemStock", False, 4, Me)
+                End If
             End If
         Next
         UpdateLog("UPDATE", "Stock Sransfer", TxtEntryNo.Text)

@@ -93,8 +93,6 @@ Public Class FrmTRPrintTo
                 tmpSTR = Strings.Left(tmpSTR, 54)
             End If
             sw.WriteLine(tmpSTR)
-            ' A single space rather than an empty line, because doc_Print stops at the first empty
-            ' line it reads.
             sw.WriteLine(" ")
             tmpSTR = drCInfo("CmpName").ToString
             If Len(tmpSTR) > 54 Then
@@ -310,9 +308,9 @@ Public Class FrmTRPrintTo
         ' For example, a margin height of 1000 with a font height of 10 gives 100 lines per page.
         While count < linesPerPage
             line = streamToPrint.ReadLine()
-            ' ReadLine returns Nothing at the end of the text, and Nothing = "" is True in VB, so
-            ' the end of the text and any empty line both stop drawing.
-            If line = "" Then
+            ' ReadLine returns Nothing at the end of the text, which stops drawing. An empty line,
+            ' such as a blank address, is drawn as a blank line.
+            If line Is Nothing Then
                 Exit While
             End If
             Dim yPos As Double = 0
@@ -321,9 +319,9 @@ Public Class FrmTRPrintTo
             e.Graphics.DrawString(line, fnt, pb, leftMargin, yPos, New StringFormat())
             count += 1 ' increment the number of new lines
         End While
-        ' More pages are requested only when the loop stopped because the page was full while the
-        ' last line read still had text.
-        If line <> "" Then
+        ' More pages are requested only when the loop stopped because the page was full before the
+        ' end of the text.
+        If line IsNot Nothing Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

@@ -251,11 +251,15 @@ Partial Public Class FrmTransaction
         Total = (Val(TxtQty.Text) * Val(TxtRate.Text))
         TxtAmount.Text = Format(Total, "0.00")
 
+        If Val(TxtDisPer.Text) > 0 Then
+            Dis = Total * Val(TxtDisPer.Text) / 100
+            TxtDiscount.Text = Format(Dis, "0.00")
+        Else
+            TxtDiscount.Text = Format(0, "0.00")
+        End If
         If Val(TxtVATPer.Text) > 0 Then
-            ' Taxes are taken on the amount less the discount already in TxtDiscount. The discount
-            ' is recalculated from TxtDisPer only further down, so a new percentage shows in the
-            ' taxes on the next call. For example, qty 2 at 50 with 10 in TxtDiscount and VAT 9%
-            ' gives 9% of 90 = 8.10.
+            ' Taxes are taken on the amount less the discount just worked out from TxtDisPer. For
+            ' example, qty 2 at 50 with Dis % 10 and VAT 9% gives 9% of 90 = 8.10.
             Tax = ((Total - Val(TxtDiscount.Text)) * Val(TxtVATPer.Text)) / 100
             TxtVAT.Text = Format(Tax, "0.00")
         Else
@@ -274,12 +278,6 @@ Partial Public Class FrmTransaction
             txtIGST.Text = Format(Exp, "0.00")
         Else
             txtIGST.Text = Format(0, "0.00")
-        End If
-        If Val(TxtDisPer.Text) > 0 Then
-            Dis = Total * Val(TxtDisPer.Text) / 100
-            TxtDiscount.Text = Format(Dis, "0.00")
-        Else
-            TxtDiscount.Text = Format(0, "0.00")
         End If
         TxtAmount.Text = Format((Total - (Val(TxtDiscount.Text))), "0.00")
         Total = Total + Val(TxtVAT.Text) + Val(TxtExp.Text) + Val(txtIGST.Text) - Val(TxtDiscount.Text)
@@ -328,14 +326,16 @@ Partial Public Class FrmTransaction
     End Sub
 
     Private Sub TxtTotal_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotal.Leave
-        ' Totals under 1 leave the rate unchanged, which also keeps the result from being a
-        ' division by a zero total.
+        ' Totals under 1 leave the rate unchanged.
         If Val(TxtTotal.Text) < 1 Then Exit Sub
         ' This solves for the rate that gives the typed total. Every part of CalculateTotal grows
         ' in step with the rate when discount and taxes are given as percentages. For example,
         ' rate 100 with a computed total of 118 and a typed total of 236 gives rate 200.
-        ' CalculateTotal also rewrites the fields from the old rate first.
-        Dim Rate As Double = (Val(TxtTotal.Text) * Val(TxtRate.Text)) / CalculateTotal()
+        ' CalculateTotal also rewrites the fields from the old rate first. A total of 0 at the old
+        ' rate, as with no rate yet, has nothing to scale, and the rate is left unchanged.
+        Dim CurTotal As Double = CalculateTotal()
+        If CurTotal = 0 Then Exit Sub
+        Dim Rate As Double = (Val(TxtTotal.Text) * Val(TxtRate.Text)) / CurTotal
         TxtRate.Text = Format(Rate, "0.00")
         BtnAdd.Focus()
     End Sub

@@ -221,16 +221,20 @@ Partial Public Class FrmTransaction
                         .Rows.Item(RC).Cells(1).Value = DR1.Item("ITEM_ID").ToString
                         Dim Sql As String = "Select * from ItemMast where ITEM_ID=" & Val(DR1.Item("ITEM_ID").ToString) & ""
                         Dim DRI As DataRow = ViewRecord(Sql)
-                        .Rows.Item(RC).Cells(2).Value = DRI.Item("Item_Code").ToString
-                        .Rows.Item(RC).Cells(3).Value = DRI.Item("Brand_Name").ToString
-                        .Rows.Item(RC).Cells(4).Value = DRI.Item("Item_Name").ToString
-                        .Rows.Item(RC).Cells(5).Value = DRI.Item("Item_Description").ToString
-                        .Rows.Item(RC).Cells(6).Value = DRI.Item("Item_Type").ToString
-                        .Rows.Item(RC).Cells(7).Value = DRI.Item("Company_Name").ToString
-                        .Rows.Item(RC).Cells(8).Value = DRI.Item("Packing_Size").ToString
-                        .Rows.Item(RC).Cells(9).Value = DRI.Item("Colour").ToString
-                        .Rows.Item(RC).Cells(10).Value = DRI.Item("ItemSize").ToString
-                        .Rows.Item(RC).Cells(11).Value = DRI.Item("ModelNo").ToString
+                        ' An item no longer in ItemMast leaves its descriptive cells and unit empty,
+                        ' as DisplayRecord does.
+                        If IsNothing(DRI) = False Then
+                            .Rows.Item(RC).Cells(2).Value = DRI.Item("Item_Code").ToString
+                            .Rows.Item(RC).Cells(3).Value = DRI.Item("Brand_Name").ToString
+                            .Rows.Item(RC).Cells(4).Value = DRI.Item("Item_Name").ToString
+                            .Rows.Item(RC).Cells(5).Value = DRI.Item("Item_Description").ToString
+                            .Rows.Item(RC).Cells(6).Value = DRI.Item("Item_Type").ToString
+                            .Rows.Item(RC).Cells(7).Value = DRI.Item("Company_Name").ToString
+                            .Rows.Item(RC).Cells(8).Value = DRI.Item("Packing_Size").ToString
+                            .Rows.Item(RC).Cells(9).Value = DRI.Item("Colour").ToString
+                            .Rows.Item(RC).Cells(10).Value = DRI.Item("ItemSize").ToString
+                            .Rows.Item(RC).Cells(11).Value = DRI.Item("ModelNo").ToString
+                        End If
                         .Rows.Item(RC).Cells(12).Value = DR1.Item("BatchNo").ToString
                         If IsDBNull(DR1.Item("ExpDate")) = False Then
                             .Rows.Item(RC).Cells(13).Value = DR1.Item("ExpDate")
@@ -238,7 +242,7 @@ Partial Public Class FrmTransaction
                             .Rows.Item(RC).Cells(13).Value = ""
                         End If
                         .Rows.Item(RC).Cells(14).Value = DR1.Item("Qty").ToString
-                        .Rows.Item(RC).Cells(15).Value = DRI.Item("Unit").ToString
+                        If IsNothing(DRI) = False Then .Rows.Item(RC).Cells(15).Value = DRI.Item("Unit").ToString
                         .Rows.Item(RC).Cells(16).Value = DR1.Item("Rate").ToString
                         .Rows.Item(RC).Cells(17).Value = DR1.Item("MRP").ToString
                         .Rows.Item(RC).Cells(18).Value = DR1.Item("Amount").ToString

@@ -211,7 +211,17 @@ Public Class AdminTests
         T = GalnoTix.My.MyProject.Forms.FrmTransaction
         T.Show()
         Assert.Equal(0, Field(T, "WHReq"))
-        T.Close() : F.Close()
+        T.Close()
+        ' A receipt screen opened on a saved voucher reads its own setting as well.
+        F.CmbObjName.SelectedItem = "RECEIPT"
+        F.TxtMessage.Text = "[customer]: Rs [amount]"
+        F.ChkIsReq.Checked = True
+        DismissingMessages(Sub() F.BtnSave.PerformClick())
+        GlobalData.LedgerType = "RECEIPT" : GlobalData.ReturnValue = "1"
+        Dim V As New FrmLedgerEntry
+        V.Show()
+        Assert.Equal(1, GetType(FrmLedgerEntry).GetField("WHReq", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(V))
+        V.Close() : F.Close()
     End Sub
 
     <Fact>

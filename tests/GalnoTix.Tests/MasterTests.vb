@@ -10,7 +10,7 @@ Public Class MasterTests
     End Sub
 
     ''' <summary>Runs Act while a timer picks, in any open lookup of type T, the row whose column Col reads Text.</summary>
-    Private Shared Sub Picking(Of T As Form)(Act As Action, Col As Integer, Text As String)
+    Friend Shared Sub Picking(Of T As Form)(Act As Action, Col As Integer, Text As String)
         Dim Tm As New Timer With {.Interval = 50}
         AddHandler Tm.Tick, Sub()
                                 For Each L As Form In Application.OpenForms.OfType(Of T).ToList
@@ -90,6 +90,16 @@ Public Class MasterTests
         G.TxtCGST.Text = "9" : G.TxtSGST.Text = "9" : G.TxtIGST.Text = "18"
         DismissingMessages(Sub() G.BtnSave.PerformClick())
         Assert.Equal("18", ViewSingleRecord("Select IGSTRate from ItemTypeMast where ItemType='Fertilizer'"))
+        ' Another type renamed to it is refused; under its own name its rates change.
+        G.TxtFieldValue.Text = "Seeds"
+        DismissingMessages(Sub() G.BtnSave.PerformClick())
+        PressOnRow(G.DGV1, 0, "Seeds", Keys.F2, G)
+        G.TxtFieldValue.Text = "Fertilizer"
+        Assert.Contains("This Value is alredy Exists!", DismissingMessages(Sub() G.BtnSave.PerformClick()))
+        PressOnRow(G.DGV1, 0, "Fertilizer", Keys.F2, G)
+        G.TxtIGST.Text = "12"
+        DismissingMessages(Sub() G.BtnSave.PerformClick())
+        Assert.Equal("12", ViewSingleRecord("Select IGSTRate from ItemTypeMast where ItemType='Fertilizer'"))
         DismissingMessages(Sub() PressOnRow(G.DGV1, 0, "Fertilizer", Keys.Delete, G), "Yes")
         Assert.False(RowStatus("Select * from ItemTypeMast where ItemType='Fertilizer'"))
         G.Close()
@@ -204,7 +214,13 @@ Public Class MasterTests
         F.TxtExpDate.Text = "31/12/2027"
         DismissingMessages(Sub() CallPrivate(F, "BtnAdd_Click", F, EventArgs.Empty))
         DismissingMessages(Sub() F.BtnSave.PerformClick())
+        ' Opened over two lines not yet saved, the transfer shows and saves its own line alone.
+        For Each Qty In {"2", "3"}
+            F.TxtITemID.Text = "1" : F.TxtQty.Text = Qty : F.LblCrStock.Text = "100"
+            DismissingMessages(Sub() CallPrivate(F, "BtnAdd_Click", F, EventArgs.Empty))
+        Next
         Picking(Of FrmList)(Sub() CallPrivate(F, "FrmStockTransfer_KeyDown", F, New KeyEventArgs(Keys.Control Or Keys.F)), 0, "1")
+        Assert.Equal(1, F.DGV1.Rows.Count)
         DismissingMessages(Sub() F.BtnSave.PerformClick())
         Assert.Equal(New Date(2027, 12, 31), CDate(ViewSingleRecord("Select ExpDate from ItemTranferDetail where EntryNo=1")))
         F.Close()

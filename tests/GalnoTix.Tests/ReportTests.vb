@@ -100,6 +100,13 @@ Public Class ReportTests
         Assert.Equal("Owner Capital", B.DGV1.Rows(Column(B.DGV1, 6).IndexOf("Capital") + 1).Cells(7).Value.ToString)
         Assert.Equal("Ram Traders", B.DGV1.Rows(Column(B.DGV1, 1).IndexOf("Sundry Debtors") + 1).Cells(2).Value.ToString)
         B.Close()
+        ' A credit of 5 on an expense account adds to the gross profit of 90.
+        ExecuteCmd("Update AcMaster set Opening_Balance=5, CRDR='CR' where Ac_ID=10")
+        B = New FrmRptAcBS
+        B.Show()
+        B.BtnShow.PerformClick()
+        Assert.Equal("95.00", Row(B.DGV1, 6, "Net Profit").Cells(9).Value.ToString)
+        B.Close()
         ' A purchase on the first day counts in the period, not in the opening stock.
         ExecuteCmd("Insert into ItemStock(SrNo,TrEntryNo,TrEntryType,SysBatchNo,ITEM_ID,TDate,InWard,OutWard,Rate,Godown,Batch_No) values(4,3,'Credit Purchase',3,1,#01-Apr-" & Left(GlobalData.CurrentYear, 4) & "#,5,0,20,'Main','')")
         T = New FrmRptAcTrading
@@ -286,6 +293,8 @@ Public Class ReportTests
         F.Show()
         F.BtnShow.PerformClick()
         F.DGV1.CurrentCell = Row(F.DGV1, 1, "PAYMENT").Cells(0)
+        ' A repaint keeps the chosen row.
+        F.Refresh()
         DismissingMessages(Sub() CallPrivate(F, "DGV1_KeyDown", F.DGV1, New KeyEventArgs(Keys.Control Or Keys.L)), "Yes")
         Assert.Equal({"PAYMENT", "15", "400"}, {F.LblVouType.Text, F.TxtAcCode1.Text, F.TxtAmount1.Text})
         DismissingMessages(Sub() F.BtnClereEntry.PerformClick())

@@ -134,6 +134,16 @@ Public Class TransactionTests
         Assert.Equal(3.0, Stock(2))
         Assert.Equal(240.0, Posted(Sale, 102))
         Assert.Equal("1", ViewSingleRecord("Select Count(*) from TransactionMast where Tr_Type='Sale Order'"))
+        ' A quotation whose item has left the item master is still taken in with Ctrl+Q.
+        F = Open("Quotation")
+        AddLine(F, 1, 4, 10)
+        Dim Quote = Save(F, 102)
+        F.Close()
+        ExecuteCmd("Delete from ItemMast where ITEM_ID=1")
+        F = Open("Credit Sale")
+        MasterTests.Picking(Of FrmList)(Sub() CallPrivate(F, "FrmTransaction_KeyDown", F, New KeyEventArgs(Keys.Control Or Keys.Q)), 0, CStr(Quote))
+        Assert.Equal({"1", "4"}, {1, 14}.Select(Function(c) F.DGV1.Rows(0).Cells(c).Value.ToString))
+        F.Close()
     End Sub
 
     <Fact>
@@ -237,6 +247,16 @@ Public Class TransactionTests
         Assert.Equal(-900.0, Posted(UTNO, 101))
         Assert.Equal(1000.0, Posted(UTNO, GlobalData.PurcAc))
         AssertBalanced(UTNO)
+        ' A Dis % typed and left takes the GST on the amount after it: 9% of 90.
+        F = Open("Credit Purchase")
+        F.TxtQty.Text = "2" : F.TxtRate.Text = "50" : F.TxtVATPer.Text = "9" : F.TxtDisPer.Text = "10"
+        CallPrivate(F, "TxtDisPer_Leave", F.TxtDisPer, EventArgs.Empty)
+        Assert.Equal("8.10", F.TxtVAT.Text)
+        ' A total typed before any rate leaves the rate empty.
+        F.TxtRate.Text = "" : F.TxtTotal.Text = "100"
+        CallPrivate(F, "TxtTotal_Leave", F.TxtTotal, EventArgs.Empty)
+        Assert.Equal("", F.TxtRate.Text)
+        F.Close()
     End Sub
 
     <Fact>

@@ -173,6 +173,9 @@ Public Class VoucherTests
         GlobalData.ReturnValue = "1"
         CallPrivate(F, "DisplayRecord")
         Assert.Equal({"12", "3"}, {F.TxtAcCode1.Text, F.TxtAcCode2.Text})
+        ' A withdrawal shows the account 2 group that a deposit hides.
+        F.CmbCashBank.Text = "WITHDRAWAL"
+        Assert.True(F.GBToBy.Visible)
         F.Close()
     End Sub
 
@@ -181,6 +184,10 @@ Public Class VoucherTests
         LogInDemo(Licensed:=True)
         Dim F As New FrmContraEntry
         F.Show()
+        ' Saved with no accounts chosen, it is refused and nothing is posted.
+        F.TxtAmount1.Text = "250"
+        Assert.Contains("Select Account 1", DismissingMessages(Sub() CallPrivate(F, "BtnSave_Click", F, EventArgs.Empty)))
+        Assert.False(RowStatus("Select * from Ledger"))
         F.TxtAcCode1.Text = "3" : F.TxtAcCode2.Text = "12" : F.TxtAmount1.Text = "250"
         Save(F)
         Assert.Equal(-250.0, FunModule.GetAcClBal(3, Now.Date.AddDays(1)))
@@ -242,6 +249,15 @@ Public Class VoucherTests
         Assert.Equal(1, Rows("Select * from ItemTransfer where FromGodown='MAIN' and ToGodown='SHOP'").Rows.Count)
         Assert.Equal(70.0, FunModule.GetItemClBal(1, Now.Date.AddDays(1), "MAIN"))
         Assert.Equal(30.0, FunModule.GetItemClBal(1, Now.Date.AddDays(1), "SHOP"))
+        ' Two lines of 40 against the 70 left: each passes alone, and all 80 move.
+        F.CmbFromGodown.Text = "MAIN" : F.CmbToGodown.Text = "SHOP"
+        For Each Qty In {"40", "40"}
+            F.TxtITemID.Text = "1" : F.TxtQty.Text = Qty : F.LblCrStock.Text = "70" : F.TxtRate.Text = "50" : F.TxtSysBatchNo.Text = "1"
+            DismissingMessages(Sub() CallPrivate(F, "BtnAdd_Click", F, EventArgs.Empty))
+        Next
+        Save(F)
+        Assert.Equal(-10.0, FunModule.GetItemClBal(1, Now.Date.AddDays(1), "MAIN"))
+        Assert.Equal(110.0, FunModule.GetItemClBal(1, Now.Date.AddDays(1), "SHOP"))
         F.Close()
     End Sub
 
